@@ -1,0 +1,136 @@
+Public Class HFDataSetConfiguration
+    Public WithEvents taFeedCats As dsHappyFishTableAdapters.feedcategoriesTableAdapter
+
+    Public WithEvents taFeedSync As dsHappyFishTableAdapters.feedsynchronizationsTableAdapter
+
+    Public WithEvents taItemCats As dsHappyFishTableAdapters.itemcategoriesTableAdapter
+
+    Public WithEvents taItemSyncs As dsHappyFishTableAdapters.itemsynchronizationsTableAdapter
+
+    Public WithEvents taAppSettings As dsHappyFishTableAdapters.applicationsettingsTableAdapter
+
+    Public WithEvents taDevices As dsHappyFishTableAdapters.devicesTableAdapter
+
+    Public WithEvents taFeedGroupMembership As dsHappyFishTableAdapters.feedgroupmembershipTableAdapter
+
+    Public WithEvents taFeedGroups As dsHappyFishTableAdapters.feedgroupsTableAdapter
+
+    Public WithEvents taFeeds As dsHappyFishTableAdapters.feedsTableAdapter
+
+    Public WithEvents taItems As dsHappyFishTableAdapters.itemsTableAdapter
+
+    Public WithEvents taFeedGroupMembers As dsHappyFishTableAdapters.feedgroupmembersTableAdapter
+
+    Public WithEvents taUngroupedFeeds As dsHappyFishTableAdapters.ungroupedfeedsTableAdapter
+
+    Private _dsHF As dsHappyFish
+
+    Public ReadOnly Property HFDataSet() As dsHappyFish
+
+        Get
+            ' Every read builds a new dataset and reloads every table from the database, so
+            ' callers should keep the returned instance rather than read the property repeatedly.
+            _dsHF = New dsHappyFish()
+
+            FillDS()
+            Return _dsHF
+
+        End Get
+
+    End Property
+
+    Public Sub New(ByVal ConnStr As String)
+        taFeedCats = New dsHappyFishTableAdapters.feedcategoriesTableAdapter()
+        taFeedSync = New dsHappyFishTableAdapters.feedsynchronizationsTableAdapter()
+        taItemCats = New dsHappyFishTableAdapters.itemcategoriesTableAdapter()
+        taItemSyncs = New dsHappyFishTableAdapters.itemsynchronizationsTableAdapter()
+        taAppSettings = New dsHappyFishTableAdapters.applicationsettingsTableAdapter()
+        taDevices = New dsHappyFishTableAdapters.devicesTableAdapter()
+        taFeedGroupMembership = New dsHappyFishTableAdapters.feedgroupmembershipTableAdapter()
+        taFeedGroups = New dsHappyFishTableAdapters.feedgroupsTableAdapter()
+        taFeeds = New dsHappyFishTableAdapters.feedsTableAdapter()
+        taItems = New dsHappyFishTableAdapters.itemsTableAdapter()
+        taFeedGroupMembers = New dsHappyFishTableAdapters.feedgroupmembersTableAdapter()
+        taUngroupedFeeds = New dsHappyFishTableAdapters.ungroupedfeedsTableAdapter()
+
+        ' Setting this makes MySettings rewrite hfConnStr as data source="<path>", and
+        ' UpgradeDatabase reads the database path back from hfConnStr.
+        My.Settings.altHFConnStrPath = ConnStr
+
+    End Sub
+
+    Private Sub FillDS()
+
+        Try
+            ' Without this, filling a child table before its parent could fail on relations or
+            ' keys, so the fill order below would matter.
+            _dsHF.EnforceConstraints = False
+            taAppSettings.Fill(_dsHF.applicationsettings)
+            taFeeds.Fill(_dsHF.feeds)
+            taFeedCats.Fill(_dsHF.feedcategories)
+            taFeedGroups.Fill(_dsHF.feedgroups)
+            taFeedGroupMembership.Fill(_dsHF.feedgroupmembership)
+            taFeedSync.Fill(_dsHF.feedsynchronizations)
+            taItems.Fill(_dsHF.items)
+            taItemCats.Fill(_dsHF.itemcategories)
+            taItemSyncs.Fill(_dsHF.itemsynchronizations)
+            taFeedGroupMembers.Fill(_dsHF.feedgroupmembers)
+            taUngroupedFeeds.Fill(_dsHF.ungroupedfeeds)
+            taDevices.Fill(_dsHF.devices)
+        Catch ex As Exception
+            ' Only a missing-column error starts the upgrade. Any other error is ignored, and the
+            ' dataset keeps only the tables filled before it.
+            If ex.Message.Contains("no such column") Then
+                UpgradeDatabase()
+            End If
+        End Try
+
+    End Sub
+
+    Private Sub UpgradeDatabase()
+        Try
+            Dim cmd As System.Data.SQLite.SQLiteCommand
+            Dim connection As System.Data.SQLite.SQLiteConnection
+
+            ' Turns data source="data\hf.db" into data\hf.db. Only the lower-case prefix is
+            ' removed.
+            Dim dbFile As String = My.Settings.hfConnStr.Replace("data source=", "").Replace(Chr(34), "")
+            Dim fileInfo As New IO.FileInfo(dbFile)
+            ' With overwrite False, an existing backup makes this throw, so no upgrade runs. This
+            ' also stops a second upgrade when the refill below fails again.
+            fileInfo.CopyTo(fileInfo.DirectoryName & "\data\hf backup.db", False)
+            connection = New System.Data.SQLite.SQLiteConnection("Data Source=" & fileInfo.DirectoryName & "\data\hf.db")
+
+            cmd = connection.CreateCommand()
+
+            ' Dropping and recreating these tables deletes all existing device and sync rows. Only
+            ' the backup keeps them.
+            cmd.CommandText = _
+                "ALTER TABLE applicationsettings ADD COLUMN defaultSyncItemCount integer; " & _
+                "UPDATE applicationsettings SET defaultSyncItemCount = '5'; " & _
+                "DROP TABLE devices; " & _
+                "DROP TABLE feedsynchronizations; " & _
+                "DROP TABLE itemsynchronizations; " & _
+                "CREATE TABLE devices(deviceid integer primary key, devicetype integer, devicetag varchar(50), name varchar(50), autosync integer, syncdir varchar(2048), devicespecificsettings varchar(50)); " & _
+                "CREATE TABLE feedsynchronizations(" & vbTab & "feedsyncid integer primary key, feedid integer, deviceid integer, syncProfileType integer, recentCount integer, dosync integer, syncdone integer); " & _
+                "CREATE TABLE itemsynchronizations(" & vbTab & "itemsyncid integer primary key, itemid integer, deviceid integer, dosync integer, syncdone integer);"
+
+            connection.Open()
+            cmd.ExecuteNonQuery()
+
+            connection.Close()
+            cmd.Dispose()
+            connection.Dispose()
+
+            MsgBox("HappyFish has modified your database to work with the new features in this version." & _
+                        vbNewLine & "A backup copy of your database was created before changes were made.  The backup is at:" & vbNewLine & _
+                        fileInfo.DirectoryName & "\data\hf backup.db", MsgBoxStyle.OkOnly, "Database Upgrade Complete")
+            ' Refill now that the schema matches.
+            FillDS()
+        Catch ex As Exception
+            ' Failures are only logged, so callers see a partly filled or empty dataset and no
+            ' exception.
+            Console.WriteLine(ex.ToString)
+        End Try
+    End Sub
+End Class

@@ -1,0 +1,182 @@
+Imports System.Data.SQLite
+Imports System.Data.Common
+
+''' <summary>
+''' Every method builds a new connection from the stored string, so no connection is shared between
+''' calls.
+''' </summary>
+Public Class SQLiteDataPipe
+
+#Region " Properties "
+
+    Private _ConnectionString As String
+    Public ReadOnly Property ConnectionString() As String
+        Get
+            Return _ConnectionString
+        End Get
+    End Property
+
+#End Region
+
+#Region " Constructor "
+
+    Public Sub New(ByVal SQL_Server_Connection_String As String)
+        _ConnectionString = SQL_Server_Connection_String
+    End Sub
+
+#End Region
+
+#Region " Primary Functions "
+
+    Function GetSQLiteConnection() As SQLiteConnection
+        Return New SQLiteConnection(_ConnectionString)
+    End Function
+
+    Function GetSQLiteDataAdapter(ByVal SQL_String As String) As SQLiteDataAdapter
+        Return New SQLiteDataAdapter(SQL_String, GetSQLiteConnection())
+    End Function
+
+    Function GetSQLiteDataAdapter(ByVal Command As SQLiteCommand) As SQLiteDataAdapter
+        Return New SQLiteDataAdapter(Command)
+    End Function
+
+    Function GetDataSet(ByVal SQL_String As String, _
+    ByVal Table_Name As String) As DataSet
+        Dim Adapter As SQLiteDataAdapter = GetSQLiteDataAdapter(SQL_String)
+        Dim Set_To_Return As New DataSet
+        Adapter.Fill(Set_To_Return, Table_Name)
+        Return Set_To_Return
+    End Function
+
+    Function GetDataSet(ByVal Table_Names() As String) As DataSet
+        Dim Command As New SQLiteCommand
+        Dim I As Integer
+
+        Dim Set_To_Return As New DataSet
+        ' The adapter holds this same command object, so the Connection and CommandText set
+        ' afterwards still apply to each Fill.
+        Dim Adapter As SQLiteDataAdapter = GetSQLiteDataAdapter(Command)
+        Command.Connection = GetSQLiteConnection()
+
+        For I = 0 To Table_Names.GetUpperBound(0)
+            Command.CommandText = "SELECT * FROM " & Table_Names(I)
+            ' Fill opens and closes the connection itself when it is closed. An empty array gives
+            ' a set with no tables.
+            Adapter.Fill(Set_To_Return, Table_Names(I))
+        Next
+
+        Return Set_To_Return
+    End Function
+
+    Function GetDataSet(ByVal SQL_String() As String, ByVal Table_Name() As String) As DataSet
+        Dim I As Integer
+        If SQL_String.GetUpperBound(0) = Table_Name.GetUpperBound(0) Then
+            Dim Command As New SQLiteCommand
+            Dim Set_To_Return As New DataSet
+            Dim Adapter As SQLiteDataAdapter
+            Adapter = GetSQLiteDataAdapter(Command)
+            Command.Connection = GetSQLiteConnection()
+            For I = 0 To SQL_String.GetUpperBound(0)
+                Command.CommandText = SQL_String(I)
+                Adapter.Fill(Set_To_Return, Table_Name(I))
+            Next
+            Return Set_To_Return
+        Else
+
+        End If
+    End Function
+
+    Public Function ExecuteScalar(ByVal SQL_String As String) As Object
+        Dim Connection As SQLiteConnection = GetSQLiteConnection()
+        Connection.Open()
+        Dim Command As SQLiteCommand = _
+          New SQLiteCommand(SQL_String, Connection)
+        ' A query with no rows gives Nothing and a NULL value gives DBNull, so callers should test
+        ' for both.
+        Dim Result As Object = Command.ExecuteScalar
+        Connection.Close()
+        Return Result
+    End Function
+
+    Public Function ExecuteScalar(ByVal SQL_String As String, _
+        ByVal ParameterList As List(Of SQLiteParameter)) As Object
+
+        Dim Connection As SQLiteConnection = GetSQLiteConnection()
+        Dim Command As SQLiteCommand = _
+          New SQLiteCommand(SQL_String, Connection)
+        For Each iParameter As SQLiteParameter In ParameterList
+            Command.Parameters.Add(iParameter)
+        Next
+        Connection.Open()
+        ' The same rule applies: no rows gives Nothing, and NULL gives DBNull.
+        Dim Result As Object = Command.ExecuteScalar
+        Connection.Close()
+        Return Result
+    End Function
+
+    Public Function GetRecordForThisID(ByVal ID_Number As String, _
+        ByVal ID_Column_Name As String, ByVal table_name As String) As SQLiteDataReader
+
+        ' With LIKE, any % or _ inside the ID also matches other rows. A Nothing ID is sent as an
+        ' empty string.
+        Dim SQL_String As String = "SELECT * FROM " & table_name & _
+            " WHERE " & ID_Column_Name & " LIKE @ID_Number"
+        Dim Connection As SQLiteConnection = GetSQLiteConnection()
+        Dim Command As SQLiteCommand
+        Dim Reader As SQLiteDataReader
+        Connection.Open()
+        Command = New SQLiteCommand(SQL_String, Connection)
+        Command.Parameters.AddWithValue("@ID_Number", If(ID_Number, String.Empty))
+        ' CloseConnection ties the connection to the reader, so the caller must close the reader
+        ' to release it.
+        Reader = Command.ExecuteReader(CommandBehavior.CloseConnection)
+        Return Reader
+    End Function
+
+    Public Function GetDataReader(ByVal SQL_String As String) As SQLiteDataReader
+        Dim Connection As SQLiteConnection = GetSQLiteConnection()
+        Connection.Open()
+        Dim Command As New SQLiteCommand(SQL_String, Connection)
+        ' Closing the returned reader is the only thing that closes this connection.
+        Dim Reader As SQLiteDataReader = Command.ExecuteReader(CommandBehavior.CloseConnection)
+        Return Reader
+    End Function
+
+    Public Sub UpdateDataBaseFromDataSet(ByVal Altered_DataSet As DataSet, _
+        ByVal DataSet_Source_SQL_String As String, _
+        ByVal Table_To_Update As String)
+        ' This query should be the one that filled the set and must return a primary key or unique
+        ' column, or the builder cannot make an update command.
+        Dim Adapter As SQLiteDataAdapter = GetSQLiteDataAdapter(DataSet_Source_SQL_String)
+        Dim CommBuilder As New SQLiteCommandBuilder(Adapter)
+        ' The builder stays attached to the adapter, so added and deleted rows also get generated
+        ' commands during Update.
+        Adapter.UpdateCommand = CommBuilder.GetUpdateCommand
+        Adapter.Update(Altered_DataSet, Table_To_Update)
+    End Sub
+
+    Public Sub ExecuteNonQuery(ByVal SQL_String As String)
+        Dim Connection As SQLiteConnection = GetSQLiteConnection()
+        Connection.Open()
+        Dim Command As SQLiteCommand = _
+          New SQLiteCommand(SQL_String, Connection)
+        Command.ExecuteNonQuery()
+        Connection.Close()
+    End Sub
+
+    Public Sub ExecuteNonQuery(ByVal SQL_String As String, _
+            ByVal ParameterList As List(Of SQLiteParameter))
+        Dim Connection As SQLiteConnection = GetSQLiteConnection()
+        Dim Command As SQLiteCommand = _
+          New SQLiteCommand(SQL_String, Connection)
+        For Each iParameter As SQLiteParameter In ParameterList
+            Command.Parameters.Add(iParameter)
+        Next
+        Connection.Open()
+        Command.ExecuteNonQuery()
+        Connection.Close()
+    End Sub
+
+#End Region
+
+End Class

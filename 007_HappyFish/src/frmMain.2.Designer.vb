@@ -1,0 +1,49 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmSysTray_ShowHF As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmSysTray_Exit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuView_Downloads As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents sbStatusInfo As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ilGeneral As System.Windows.Forms.ImageList
+    Friend WithEvents lblSynchingGIF As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblSyncingDeviceList As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblCancelFeedCheck As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tmrStatusMessageReset As System.Windows.Forms.Timer
+    Friend WithEvents cmSysTray_ShowLatest As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbFeeds As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuOptions_KeepDevicesSynced As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmSysTray_CheckAllFeeds As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmSysTray_Info As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmSysTray_FeedDirectory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmSysTray_About As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbNewBrowsingTab As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuOptions_RestorePanelLayout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuView_ShowPanelToolbar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblDownloadingStatus As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tsbCancelDeviceSync As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents tbSearchStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents cboQuickSearchString As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents tsbQuickSearchOptions As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents tsmiQuickSearchTitle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQuickSearchDescription As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQuickSearchAuthor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQuickSearchItemCategory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EnclosureToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQuickSearchWithoutEnclosures As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQuickSearchWithEnclosures As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQuickSearchWithOrWithoutEnclosures As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQuickSearchTags As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbQuickSearch As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbCommon As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbCheckAllFeeds As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAddNewFeed As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAddNewGroup As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbAddNewSearch As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuView_ShowCommonToolbar As System.Windows.Forms.ToolStripMenuItem
+End Class
