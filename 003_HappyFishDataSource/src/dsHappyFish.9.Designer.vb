@@ -10,6 +10,12 @@ Partial Public Class dsHappyFish
         Private tableapplicationSettings As applicationSettingsDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
+            MyBase.New(rb)
+            Me.tableapplicationSettings = CType(Me.Table,applicationSettingsDataTable)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property appSettingID() As Integer
             Get
                 Return CType(Me(Me.tableapplicationSettings.appSettingIDColumn),Integer)

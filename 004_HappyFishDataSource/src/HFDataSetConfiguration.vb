@@ -23,6 +23,14 @@ Public Class HFDataSetConfiguration
 
     Public WithEvents taUngroupedFeeds As dsHappyFishTableAdapters.ungroupedfeedsTableAdapter
 
+    Public WithEvents taSearches As dsHappyFishTableAdapters.searchesTableAdapter
+
+    Public WithEvents taSearchRules As dsHappyFishTableAdapters.searchRulesTableAdapter
+
+    Public WithEvents taFeedGroupSearchMembers As dsHappyFishTableAdapters.feedGroupSearchMembersTableAdapter
+
+    Public WithEvents taUngroupedSearches As dsHappyFishTableAdapters.ungroupedSearchesTableAdapter
+
     Private _dsHF As dsHappyFish
 
     Public ReadOnly Property HFDataSet() As dsHappyFish
@@ -39,7 +47,12 @@ Public Class HFDataSetConfiguration
 
     End Property
 
-    Public Sub New(ByVal ConnStr As String)
+    ''' <summary>
+    ''' ConnStr is the path of the data file. With CreateDatabase a fresh database is made there
+    ''' first (an existing file at the path is replaced). The second and fourth arguments are
+    ''' passed as False by every caller and change nothing: no code tells what True would select.
+    ''' </summary>
+    Public Sub New(ByVal ConnStr As String, ByVal secondOption As Boolean, ByVal CreateDatabase As Boolean, ByVal fourthOption As Boolean)
         taFeedCats = New dsHappyFishTableAdapters.feedcategoriesTableAdapter()
         taFeedSync = New dsHappyFishTableAdapters.feedsynchronizationsTableAdapter()
         taItemCats = New dsHappyFishTableAdapters.itemcategoriesTableAdapter()
@@ -52,11 +65,45 @@ Public Class HFDataSetConfiguration
         taItems = New dsHappyFishTableAdapters.itemsTableAdapter()
         taFeedGroupMembers = New dsHappyFishTableAdapters.feedgroupmembersTableAdapter()
         taUngroupedFeeds = New dsHappyFishTableAdapters.ungroupedfeedsTableAdapter()
+        taSearches = New dsHappyFishTableAdapters.searchesTableAdapter()
+        taSearchRules = New dsHappyFishTableAdapters.searchRulesTableAdapter()
+        taFeedGroupSearchMembers = New dsHappyFishTableAdapters.feedGroupSearchMembersTableAdapter()
+        taUngroupedSearches = New dsHappyFishTableAdapters.ungroupedSearchesTableAdapter()
 
         ' Setting this makes MySettings rewrite hfConnStr as data source="<path>", and
         ' UpgradeDatabase reads the database path back from hfConnStr.
         My.Settings.altHFConnStrPath = ConnStr
+        If CreateDatabase Then
+            CreateNewDatabase(ConnStr)
+        End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Makes an empty database at dbPath with every table of dsHappyFish and the one
+    ''' applicationSettings row, from the script dsHappyFish.sql built into this library.
+    ''' </summary>
+    Private Sub CreateNewDatabase(ByVal dbPath As String)
+        Dim folder As String = IO.Path.GetDirectoryName(dbPath)
+        If folder <> "" Then
+            IO.Directory.CreateDirectory(folder)
+        End If
+        If IO.File.Exists(dbPath) Then
+            IO.File.Delete(dbPath)
+        End If
+        Dim script As String
+        Using reader As New IO.StreamReader(GetType(HFDataSetConfiguration).Assembly.GetManifestResourceStream("HappyFishDataSource.dsHappyFish.sql"))
+            script = reader.ReadToEnd()
+        End Using
+        Using connection As New System.Data.SQLite.SQLiteConnection(My.Settings.hfConnStr)
+            connection.Open()
+            Using cmd As System.Data.SQLite.SQLiteCommand = connection.CreateCommand()
+                cmd.CommandText = script
+                cmd.Parameters.AddWithValue("@installationID", Guid.NewGuid().ToString())
+                cmd.Parameters.AddWithValue("@defaultSavePath", folder)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
     End Sub
 
     Private Sub FillDS()
@@ -77,6 +124,10 @@ Public Class HFDataSetConfiguration
             taFeedGroupMembers.Fill(_dsHF.feedgroupmembers)
             taUngroupedFeeds.Fill(_dsHF.ungroupedfeeds)
             taDevices.Fill(_dsHF.devices)
+            taSearches.Fill(_dsHF.searches)
+            taSearchRules.Fill(_dsHF.searchRules)
+            taFeedGroupSearchMembers.Fill(_dsHF.feedGroupSearchMembers)
+            taUngroupedSearches.Fill(_dsHF.ungroupedSearches)
         Catch ex As Exception
             ' Only a missing-column error starts the upgrade. Any other error is ignored, and the
             ' dataset keeps only the tables filled before it.
@@ -98,8 +149,8 @@ Public Class HFDataSetConfiguration
             Dim fileInfo As New IO.FileInfo(dbFile)
             ' With overwrite False, an existing backup makes this throw, so no upgrade runs. This
             ' also stops a second upgrade when the refill below fails again.
-            fileInfo.CopyTo(fileInfo.DirectoryName & "\data\hf backup.db", False)
-            connection = New System.Data.SQLite.SQLiteConnection("Data Source=" & fileInfo.DirectoryName & "\data\hf.db")
+            fileInfo.CopyTo(fileInfo.DirectoryName & "\hf backup.db", False)
+            connection = New System.Data.SQLite.SQLiteConnection("Data Source=" & dbFile)
 
             cmd = connection.CreateCommand()
 
@@ -124,7 +175,7 @@ Public Class HFDataSetConfiguration
 
             MsgBox("HappyFish has modified your database to work with the new features in this version." & _
                         vbNewLine & "A backup copy of your database was created before changes were made.  The backup is at:" & vbNewLine & _
-                        fileInfo.DirectoryName & "\data\hf backup.db", MsgBoxStyle.OkOnly, "Database Upgrade Complete")
+                        fileInfo.DirectoryName & "\hf backup.db", MsgBoxStyle.OkOnly, "Database Upgrade Complete")
             ' Refill now that the schema matches.
             FillDS()
         Catch ex As Exception

@@ -1,6 +1,7 @@
-Imports HappyFishDataSource
-Namespace Global.MideRen
-Partial Public Class dsVelbeNix
+Option Strict Off
+Option Explicit On
+
+Partial Public Class dsHappyFish
     Inherits Global.System.Data.DataSet
     
     Partial Public Class itemsDataTable
@@ -10,7 +11,7 @@ Partial Public Class dsVelbeNix
         Public Shared Function GetTypedTableSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
             Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
             Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
-            Dim ds As dsVelbeNix = New dsVelbeNix()
+            Dim ds As dsHappyFish = New dsHappyFish()
             xs.Add(ds.GetSchemaSerializable)
             Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
             any1.Namespace = "http://www.w3.org/2001/XMLSchema"
@@ -266,7 +267,7 @@ Partial Public Class dsVelbeNix
         Public Shared Function GetTypedTableSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
             Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
             Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
-            Dim ds As dsVelbeNix = New dsVelbeNix()
+            Dim ds As dsHappyFish = New dsHappyFish()
             xs.Add(ds.GetSchemaSerializable)
             Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
             any1.Namespace = "http://www.w3.org/2001/XMLSchema"
@@ -486,7 +487,7 @@ Partial Public Class dsVelbeNix
         Public Shared Function GetTypedTableSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
             Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
             Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
-            Dim ds As dsVelbeNix = New dsVelbeNix()
+            Dim ds As dsHappyFish = New dsHappyFish()
             xs.Add(ds.GetSchemaSerializable)
             Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
             any1.Namespace = "http://www.w3.org/2001/XMLSchema"
@@ -522,10 +523,6 @@ Partial Public Class dsVelbeNix
         Inherits Global.System.Data.DataTable
         Implements Global.System.Collections.IEnumerable
         
-        Private columnsearchID As Global.System.Data.DataColumn
-        
-        Private columnsearchTitle As Global.System.Data.DataColumn
-        
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub New()
             MyBase.New
@@ -535,15 +532,6 @@ Partial Public Class dsVelbeNix
             Me.EndInit
         End Sub
         
-        Public Event searchesRowChanging As searchesRowChangeEventHandler
-        
-        Public Event searchesRowChanged As searchesRowChangeEventHandler
-        
-        Public Event searchesRowDeleting As searchesRowChangeEventHandler
-        
-        Public Event searchesRowDeleted As searchesRowChangeEventHandler
-        
     End Class
     
 End Class
-End Namespace
