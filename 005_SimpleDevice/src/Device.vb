@@ -80,6 +80,15 @@ Public Class Device
     End Property
 
 
+    ''' <summary>
+    ''' The drive of the last synchronization is there.
+    ''' </summary>
+    Public ReadOnly Property IsAvailable() As Boolean Implements IDevice.IsAvailable
+        Get
+            Return _driveLetter <> Nothing AndAlso New DirectoryInfo(_driveLetter & ":\").Exists
+        End Get
+    End Property
+
     Public ReadOnly Property DeviceID() As Integer Implements IDevice.DeviceID
         Get
             Return _deviceID
@@ -266,19 +275,6 @@ Public Class Device
         SubDirectoryOption = 2
         CreatePlaylists = 3
     End Enum
-
-    Private Structure SHFILEOPSTRUCT
-        Dim hwnd As IntPtr
-        Dim wFunc As Integer
-        Dim pFrom As String
-        Dim pTo As String
-        Dim fFlags As Short
-        Dim fAnyOperationsAborted As Boolean
-        Dim hNameMappings As Integer
-        Dim lpszProgressTitle As String
-    End Structure
-
-    Private Declare Function SHFileOperation Lib "shell32.dll" Alias "SHFileOperationA" (ByRef lpFileOp As SHFILEOPSTRUCT) As Integer
 
     Public Sub AssociateDevice() Implements IDevice.AssociateDevice
         Dim fb As New System.Windows.Forms.FolderBrowserDialog
@@ -817,29 +813,9 @@ Public Class Device
                     Return True
                 End If
 
-                Dim sfo As SHFILEOPSTRUCT
-                sfo.wFunc = 2
-                sfo.pTo = dPath & lfi.EnclosureFileName
-                ' SHFileOperation expects a list of paths ended by an extra null. The appended
-                ' Chr(0) plus the marshalled string's own terminator supply it.
-                sfo.pFrom = lfi.EnclosureLocalPath & Chr(0)
-                sfo.fFlags = 80
-
-                Dim i As Integer
-                ' The structure is passed ByRef so that fAnyOperationsAborted comes back
-                ' filled in.
-                i = SHFileOperation(sfo)
-                If i = 0 Then
-                    'copy was successfull
-                    Return True
-                ElseIf sfo.fAnyOperationsAborted Then
-                    'copy was aborted
-                    Return False
-                Else
-                    If Err.LastDllError = 6 Then Return True
-                    'probably an error
-                    Return False
-                End If
+                FileIO.FileSystem.CopyFile(lfi.EnclosureLocalPath, dPath & lfi.EnclosureFileName)
+                'copy was successfull
+                Return True
             Catch ex As Exception
 
             End Try

@@ -60,6 +60,35 @@ Public Class AddFeedDialog
 
     End Sub
 
+    ''' <summary>
+    ''' Loads the feed at the entered URL (a URL that does not load gets the feed's own message),
+    ''' adds it and checks it for its items, cataloguing their enclosures without downloading them
+    ''' when cbxSkipDownload is checked. Refused while a feed check or another subscription runs.
+    ''' </summary>
+    Private Function Subscribe() As SubscriptionsResults
+        If frmMain._feedCheckOrSubscriptionInProgress Then
+            MessageBox.Show("Please try your request again once the current feed check is complete.", "Feed Check In Progress", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Return SubscriptionsResults.Failure
+        End If
+
+        frmMain._feedCheckOrSubscriptionInProgress = True
+        Cursor.Current = Cursors.WaitCursor
+        Try
+            Dim f As New Feed(frmMain, AddressOf frmMain.DelegateUpdateTable, Me.txtNewFeedURL.Text.Trim(), True, frmMain._proxyUserName, frmMain._proxyPassword)
+            If Not f.FeedLoadSucceeded Then Return SubscriptionsResults.Failure
+
+            Dim newFeedID As Integer = f.AddFeed(frmMain._appSettings, frmMain._dsHF, frmMain._dsConfig.taFeeds, frmMain._dsConfig.taFeedCats)
+            If newFeedID = 0 Then Return SubscriptionsResults.Failure
+
+            f.CheckFeed(newFeedID, frmMain._dsHF.items, cbxSkipDownload.Checked, True, frmMain._dsHF, frmMain._dsConfig.taFeeds, _
+                        frmMain._dsConfig.taFeedCats, frmMain._dsConfig.taItems, frmMain._dsConfig.taItemCats, frmMain._dsConfig.taItemSyncs)
+            Return SubscriptionsResults.Success
+        Finally
+            Cursor.Current = Cursors.Default
+            frmMain._feedCheckOrSubscriptionInProgress = False
+        End Try
+    End Function
+
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         ' Feed id 0 stands for no feed added.
         _caller._feedSubscriptionResult = New FeedSubscriptionResult(FeedSubscriptionResult.SubscriptionResults.Canceled, 0)

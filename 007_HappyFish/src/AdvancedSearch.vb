@@ -49,11 +49,11 @@ Public Class AdvancedSearch
                     ' The enclosure limit is read from rule 1 only. Every saved rule carries the
                     ' same value, because SaveSearch copies it onto all of them.
                     Select Case searchRule.FilterEnclosureOption
-                        Case SRule.FilterEnclosureOptions.FilterAllItems
+                        Case SRule.FilterEnclosureOptions.Both
                             rbLimitAll.Checked = True
-                        Case SRule.FilterEnclosureOptions.FilterOnlyItemsWithEnclosures
+                        Case SRule.FilterEnclosureOptions.WithEnclosures
                             rbLimitEnclosures.Checked = True
-                        Case SRule.FilterEnclosureOptions.FilterOnlyItemsWithoutEnclosures
+                        Case SRule.FilterEnclosureOptions.WithoutEnclosures
                             rbLimitNews.Checked = True
                     End Select
                     srchRuleCtrl1.SrchRule = searchRule
@@ -174,11 +174,11 @@ Public Class AdvancedSearch
         End If
 
         ' Insert search rules into searchRules table keyed on searchID
-        Dim searchEnclosureFilterOption As SRule.FilterEnclosureOptions = CType(SRule.FilterEnclosureOptions.FilterAllItems, SRule.FilterEnclosureOptions)
-        If rbLimitEnclosures.Checked Then searchEnclosureFilterOption = CType(SRule.FilterEnclosureOptions.FilterOnlyItemsWithEnclosures, SRule.FilterEnclosureOptions)
+        Dim searchEnclosureFilterOption As SRule.FilterEnclosureOptions = CType(SRule.FilterEnclosureOptions.Both, SRule.FilterEnclosureOptions)
+        If rbLimitEnclosures.Checked Then searchEnclosureFilterOption = CType(SRule.FilterEnclosureOptions.WithEnclosures, SRule.FilterEnclosureOptions)
         ' The radio buttons share one group box, so at most one of these checks is true; All Items
         ' is the default.
-        If rbLimitNews.Checked Then searchEnclosureFilterOption = CType(SRule.FilterEnclosureOptions.FilterOnlyItemsWithoutEnclosures, SRule.FilterEnclosureOptions)
+        If rbLimitNews.Checked Then searchEnclosureFilterOption = CType(SRule.FilterEnclosureOptions.WithoutEnclosures, SRule.FilterEnclosureOptions)
 
         ' The limit is copied onto every rule before it is serialized, so each stored rule carries
         ' it.
@@ -320,9 +320,9 @@ Public Class AdvancedSearch
     Private Sub btnFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFind.Click
         ' Rules are added in slot order, so the list is ordered by sequence number.
         Dim srchRuleList As New List(Of SRule)
-        Dim searchEnclosureFilterOption As SRule.FilterEnclosureOptions = CType(SRule.FilterEnclosureOptions.FilterAllItems, SRule.FilterEnclosureOptions)
-        If rbLimitEnclosures.Checked Then searchEnclosureFilterOption = CType(SRule.FilterEnclosureOptions.FilterOnlyItemsWithEnclosures, SRule.FilterEnclosureOptions)
-        If rbLimitNews.Checked Then searchEnclosureFilterOption = CType(SRule.FilterEnclosureOptions.FilterOnlyItemsWithoutEnclosures, SRule.FilterEnclosureOptions)
+        Dim searchEnclosureFilterOption As SRule.FilterEnclosureOptions = CType(SRule.FilterEnclosureOptions.Both, SRule.FilterEnclosureOptions)
+        If rbLimitEnclosures.Checked Then searchEnclosureFilterOption = CType(SRule.FilterEnclosureOptions.WithEnclosures, SRule.FilterEnclosureOptions)
+        If rbLimitNews.Checked Then searchEnclosureFilterOption = CType(SRule.FilterEnclosureOptions.WithoutEnclosures, SRule.FilterEnclosureOptions)
 
         srchRuleCtrl1.EnclosureFilterOption = searchEnclosureFilterOption
         srchRuleList.Add(srchRuleCtrl1.SrchRule)

@@ -120,16 +120,15 @@ Public Class DownloadMonitorPanel
                                 ' Setting "In progress" before BeginInvoke makes the next check
                                 ' count it.
                                 If ActiveDownloadCount() < _caller._appSettings.MaxSimultaneousDownloads Then
-                                    Dim d As New DownloadEnclosureDelegate(AddressOf DownloadEnclosure)
                                     item.SubItems(3).Text = "In progress"
                                     glvDownloads.Refresh()
-                                    ' Delegate BeginInvoke runs DownloadEnclosure on a thread-pool
-                                    ' thread; all of that worker's updates to the row come back
+                                    ' StartDownloadThread runs DownloadEnclosure on a thread of its
+                                    ' own; all of that worker's updates to the row come back
                                     ' through Invoke.
-                                    d.BeginInvoke(item, _
+                                    StartDownloadThread(item, _
                                                   _caller._allFeeds(i).FeedID, _
                                                   _caller._appSettings.DownloadTimeout, _
-                                                  False, Nothing, Nothing)
+                                                  False)
 
                                 End If
                             End If
@@ -253,7 +252,7 @@ Public Class DownloadMonitorPanel
 
                             'Established whether there's a proxy and, if so, what it is
                             Select Case My.Settings.proxyOption
-                                Case frmMain.ProxyOptions.parseIEsettings
+                                Case frmMain.ProxyOptions.UseIEProxySettings
                                     'Setup the proxy server, if any, retrieved from the Operating System
                                     'Basically, we have to parse the key value and reconstruct the address:portnumber
                                     'string for handing off to WebProxy class.
@@ -272,7 +271,7 @@ Public Class DownloadMonitorPanel
                                             req.Proxy = New WebProxy(IEregstring)
                                         End If
                                     End If
-                                Case frmMain.ProxyOptions.useHappyFishProxySettings
+                                Case frmMain.ProxyOptions.UseCustomProxySettings
                                     req.Proxy = New WebProxy(My.Settings.proxyURL)
                                     If My.Settings.proxyRequiresAuthentication = True Then
                                         ' This prompts when either credential is blank, then uses
@@ -314,6 +313,7 @@ Public Class DownloadMonitorPanel
 
                                     dpa = New DownloadProgressArgs(0, 0, glvi)
                                     dpa.ResetDueToError = True
+                                    dpa.ResetType = DownloadProgressArgs.ResetTypes.Success
                                     ShowDownloadProgress(myThreadID, dpa)
 
                                     Try
@@ -344,6 +344,8 @@ Public Class DownloadMonitorPanel
                             End If
 
                         Catch ex As Exception
+                            ' A cancel aborts this thread: CancelDownload has already set the state.
+                            If TypeOf ex Is ThreadAbortException Then Exit Sub
 
                             dpa = New DownloadProgressArgs(0, 0, glvi)
 
@@ -455,6 +457,11 @@ Public Class DownloadMonitorPanel
                                 UpdateEnclosureInfoFromWorker(myThreadID, _caller._allFeeds(i).Items(j), EnclosureEntities.State, ILocalFeedItem.EnclosureStates.Complete)
                                 UpdateEnclosureInfoFromWorker(myThreadID, _caller._allFeeds(i).Items(j), EnclosureEntities.DownloadDate, Now.Date)
                                 UpdateEnclosureInfoFromWorker(myThreadID, _caller._allFeeds(i).Items(j), EnclosureEntities.LocalPath, local_file.FullName)
+                                ' With no Content-Length the count read never equals the total,
+                                ' so the row is settled here.
+                                dpa.ResetDueToError = True
+                                dpa.ResetType = DownloadProgressArgs.ResetTypes.Success
+                                ShowDownloadProgress(myThreadID, dpa)
 
                                 Try
                                     ReshapeID3TagAndFileName(_caller._allFeeds(i).FeedID, _caller._allFeeds(i).Items(j).ItemID)
@@ -468,6 +475,8 @@ Public Class DownloadMonitorPanel
                             Catch exError As Exception
                                 If Not out Is Nothing Then out.Close() 'if we were downloading, then we have to close the output
                                 If Not inp Is Nothing Then inp.Close() 'and the input.
+                                ' A cancel aborts this thread: CancelDownload has already set the state.
+                                If TypeOf exError Is ThreadAbortException Then Exit Sub
                                 Try
                                     UpdateEnclosureInfoFromWorker(myThreadID, _caller._allFeeds(i).Items(j), EnclosureEntities.HFComment, "Download interrupted. ")
                                 Catch ex As Exception
@@ -493,6 +502,23 @@ Public Class DownloadMonitorPanel
     End Sub
 
     ''' <summary>
+    ''' Runs DownloadEnclosure on a new thread rather than a pool thread: the thread is named with
+    ''' the enclosure URL (a name can be set only once), and CancelDownload aborts it by that name.
+    ''' As with the delegate's BeginInvoke before, an exception ends that download, not the program.
+    ''' </summary>
+    Private Sub StartDownloadThread(ByVal glvi As GLItem, ByVal lfID As Integer, ByVal DownloadTimeOut As Integer, ByVal IsSecondAttempt As Boolean)
+        Dim t As New Thread(Sub()
+                                Try
+                                    DownloadEnclosure(glvi, lfID, DownloadTimeOut, IsSecondAttempt)
+                                Catch ex As Exception
+                                    Console.WriteLine(ex.ToString)
+                                End Try
+                            End Sub)
+        t.IsBackground = True
+        t.Start()
+    End Sub
+
+    ''' <summary>
     ''' Runs on the UI thread. It updates the progress bar and, once a download ends, settles its
     ''' row and starts queued ones.
     ''' </summary>
@@ -506,9 +532,9 @@ Public Class DownloadMonitorPanel
 
             e.UpdateProgressBar()
 
-            ' A row is settled only when the byte count exactly equals the total or an error reset
-            ' arrives. The success path of DownloadEnclosure sends no separate reset, so
-            ' completion rests on this equality.
+            ' A row is settled only when the byte count exactly equals the total or a reset
+            ' arrives. The success path of DownloadEnclosure also sends a Success reset once the
+            ' body is read, so a row whose length was unknown is settled too.
             If e.BytesReadSoFar = e.TotalBytesToGet OrElse e.ResetDueToError = True Then
                 For x As Integer = 0 To glvDownloads.Items.Count - 1
                     ' Rows are matched by enclosure URL rather than by reference; if several
@@ -525,7 +551,7 @@ Public Class DownloadMonitorPanel
                     If My.Settings.showCompletedDownloads = True Then
                         If e.ResetDueToError Then
                             Select Case e.ResetType
-                                Case DownloadProgressArgs.ResetTypes.DownloadFailed
+                                Case DownloadProgressArgs.ResetTypes.Failure
                                     glvDownloads.Items(i).SubItems(3).Text = "Download Error"
                                 Case DownloadProgressArgs.ResetTypes.Success
                                     glvDownloads.Items(i).SubItems(3).Text = "Complete"
@@ -565,10 +591,9 @@ Public Class DownloadMonitorPanel
             If ActiveDownloadCount() < _caller._appSettings.MaxSimultaneousDownloads AndAlso _
             i.SubItems(3).Text = "Queued" Then
                 'Perform asynchronous call to DownloadEnclosure
-                Dim d As New DownloadEnclosureDelegate(AddressOf DownloadEnclosure)
                 i.SubItems(3).Text = "In progress"
                 glvDownloads.Refresh()
-                d.BeginInvoke(i, CType(i.SubItems(3).Tag, Integer), _caller._appSettings.DownloadTimeout, False, Nothing, Nothing)
+                StartDownloadThread(i, CType(i.SubItems(3).Tag, Integer), _caller._appSettings.DownloadTimeout, False)
             End If
         Next
 
@@ -809,9 +834,9 @@ Public Class DownloadMonitorPanel
                                 'IF MATCH SIGNAL IS GIVEN, REPLACE GENRE
                                 Try
                                     If _caller._allFeeds(i).ChangeGenre = True Then
-                                        ' "!matchFeedTitle!" is a sentinel genre meaning the feed
-                                        ' title is used.
-                                        If _caller._allFeeds(i).Genre = "!matchFeedTitle!" Then
+                                        ' "!matchFeedTitle!" (in any letter case: the preferences
+                                        ' panel writes it in lower case) means the feed title is used.
+                                        If _caller._allFeeds(i).Genre.ToLower = "!matchfeedtitle!" Then
                                             mp3.Genre = _caller._allFeeds(i).Title
                                         Else
                                             mp3.Genre = _caller._allFeeds(i).Genre

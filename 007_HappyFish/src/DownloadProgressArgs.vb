@@ -46,8 +46,9 @@ Public Class DownloadProgressArgs
         Else
             If DirectCast(Me.GlacialListViewItem.SubItems(2).Control, ProgressBar).Value > DirectCast(Me.GlacialListViewItem.SubItems(2).Control, ProgressBar).Maximum Then
                 DirectCast(Me.GlacialListViewItem.SubItems(2).Control, ProgressBar).Value = DirectCast(Me.GlacialListViewItem.SubItems(2).Control, ProgressBar).Maximum
-            Else
-                ' Maximum is reset from TotalBytesToGet on every call.
+            ElseIf TotalBytesToGet >= 0 Then
+                ' Maximum is reset from TotalBytesToGet on every call; an unknown length (-1)
+                ' leaves the bar as it is.
                 DirectCast(Me.GlacialListViewItem.SubItems(2).Control, ProgressBar).Maximum = TotalBytesToGet
                 ' The reported file size may be smaller than what is actually downloaded
                 If BytesReadSoFar > DirectCast(Me.GlacialListViewItem.SubItems(2).Control, ProgressBar).Maximum Then

@@ -15,12 +15,12 @@ Public Class Feed
 
     Private _SkipDownload As Boolean
     Private _Category As XmlNodeList
-    Private _ImageURL As String
-    Private _ImageTitle As String
-    Private _ImageLink As String
+    Private _ImageURL As String = ""
+    Private _ImageTitle As String = ""
+    Private _ImageLink As String = ""
     Private _ImageWidth As Integer = 88
     Private _ImageHeight As Integer = 31
-    Private _ImageDescription As String
+    Private _ImageDescription As String = ""
     Private _ItemNodes As XmlNodeList
     Private _FeedItems As New ArrayList
     Private _connStr As String

@@ -60,6 +60,39 @@ Public Class FeedCheckResultDialog
 
     End Sub
 
+    ''' <summary>
+    ''' Slides the window up by a few pixels a tick until it stands on the bottom of the working
+    ''' area (where it is then left), or down until it is below it, and then closes it. A window
+    ''' the user dragged elsewhere is closed at once.
+    ''' </summary>
+    Private Sub tmrMove_Tick(sender As Object, e As EventArgs) Handles tmrMove.Tick
+        Const stepPixels As Integer = 2
+        Dim wa As Rectangle = Screen.PrimaryScreen.WorkingArea
+
+        If _closeInsteadOfMove Then
+            tmrMove.Enabled = False
+            Me.Close()
+        ElseIf _bFadeIn Then
+            If Me.Top - stepPixels > wa.Bottom - Me.Height Then
+                Me.Top -= stepPixels
+            Else
+                Me.Top = wa.Bottom - Me.Height
+                tmrMove.Enabled = False
+                _originalLocation = Me.Location
+            End If
+        Else
+            If Me.Top < wa.Bottom Then
+                Me.Top += stepPixels
+            Else
+                tmrMove.Enabled = False
+                Me.Close()
+            End If
+        End If
+
+        Return
+
+    End Sub
+
     Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
         _caller.FeedCheckResultsDismissed()
         ' The tray icon goes back to Normal only when the download list is empty.
@@ -125,6 +158,8 @@ Public Class FeedCheckResultDialog
     End Sub
 
     Private Sub FeedCheckResultDialog_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+        If e.Button <> Windows.Forms.MouseButtons.Left Then Return
+        _downPoint = New Point(e.X, e.Y)
 
         Return
 

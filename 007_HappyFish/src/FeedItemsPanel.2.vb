@@ -66,8 +66,8 @@ Partial Public Class FeedItemsPanel
             If .showColDateAquired Then Me.lvFeedItems.Columns.Add("Date Aquired", Me._colDateAquiredWidth, HorizontalAlignment.Left)
             If .showColHFComments Then Me.lvFeedItems.Columns.Add("Comment", Me._colCommentWidth, HorizontalAlignment.Left)
             If .showColFeedTitle Then Me.lvFeedItems.Columns.Add("Feed Name", Me._colFeedNameWidth, HorizontalAlignment.Left)
-            If .showColAuthor Then Me.lvFeedItems.Columns.Add("Author", Me._colFeedNameWidth, HorizontalAlignment.Left)
-            If .showColCategories Then Me.lvFeedItems.Columns.Add("Categories", Me._colCommentWidth, HorizontalAlignment.Left)
+            If .showColAuthor Then Me.lvFeedItems.Columns.Add("Author", Me._colAuthorWidth, HorizontalAlignment.Left)
+            If .showColCategories Then Me.lvFeedItems.Columns.Add("Categories", Me._colCategories, HorizontalAlignment.Left)
         End With
 
         For Each lfi In lfis
@@ -153,7 +153,7 @@ Partial Public Class FeedItemsPanel
                 If .showColHFComments Then Me.lvFeedItems.Columns.Add("Comment", Me._colCommentWidth, HorizontalAlignment.Left)
                 If .showColFeedTitle Then Me.lvFeedItems.Columns.Add("Feed Name", Me._colFeedNameWidth, HorizontalAlignment.Left)
                 If .showColAuthor Then Me.lvFeedItems.Columns.Add("Author", Me._colAuthorWidth, HorizontalAlignment.Left)
-                If .showColCategories Then Me.lvFeedItems.Columns.Add("Categories", Me._colCommentWidth, HorizontalAlignment.Left)
+                If .showColCategories Then Me.lvFeedItems.Columns.Add("Categories", Me._colCategories, HorizontalAlignment.Left)
             End With
 
             For i = 0 To _caller._allFeeds.Count - 1
@@ -216,6 +216,8 @@ Partial Public Class FeedItemsPanel
                     Exit For
                 End If
             Next
+            ' No feed of interest shown: the list was cleared, so end the update begun above.
+            If i = _caller._allFeeds.Count Then Me.lvFeedItems.EndUpdate()
 
         Else
             Dim d As New RefreshDisplayedItemsDelegate(AddressOf RefreshDisplayedItems)
@@ -443,9 +445,11 @@ Partial Public Class FeedItemsPanel
                 If _caller._allFeeds(i).FeedID = _localFeedIDOfInterest Then
                     For j = 0 To _caller._allFeeds(i).Items.Length - 1
                         If Not _caller._allFeeds(i).Items(j).Deleted Then
-                            If _caller._allFeeds(i).Items(j).ItemID = CType(lvi.Tag, Integer) Then _caller._allFeeds(i).Items(j).IsRead = False
-                            lvi.Font = New System.Drawing.Font(lvi.Font, FontStyle.Bold)
-                            RefreshTabTitle(False)
+                            If _caller._allFeeds(i).Items(j).ItemID = CType(lvi.Tag, Integer) Then
+                                _caller._allFeeds(i).Items(j).IsRead = False
+                                lvi.Font = New System.Drawing.Font(lvi.Font, FontStyle.Bold)
+                                RefreshTabTitle(False)
+                            End If
                         End If
                     Next
                 End If

@@ -92,7 +92,7 @@ Partial Public Class FeedItemsPanel
     ''' stored for the sorter. Sorting reorders the rows, so the alternating backgrounds are
     ''' reapplied afterwards to keep the stripes in row order.
     ''' </summary>
-    Private Sub lvFeedItems_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub lvFeedItems_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvFeedItems.ColumnClick
 
         '***
         '*** Check to see if this is a new column to sort by or the same as before.
@@ -129,7 +129,7 @@ Partial Public Class FeedItemsPanel
     ''' Only the first selected row is rendered in the browser pane. Clearing the selection
     ''' leaves the last page shown.
     ''' </summary>
-    Private Sub lvFeedItems_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lvFeedItems_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvFeedItems.SelectedIndexChanged
 
         If Me.lvFeedItems.SelectedItems.Count > 0 Then
             Me.ShowFeedItemHTML(Me.lvFeedItems.SelectedItems(0))
@@ -141,15 +141,15 @@ Partial Public Class FeedItemsPanel
     ''' The list and the empty-view label share one right-click handler, so the context menu
     ''' still works when no rows are shown.
     ''' </summary>
-    Private Sub lvFeedItems_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub lvFeedItems_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lvFeedItems.MouseDown
         Me.lvFeedItemsRightClick(e)
     End Sub
 
-    Private Sub lblWarnEmptyView_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub lblWarnEmptyView_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblWarnEmptyView.MouseDown
         Me.lvFeedItemsRightClick(e)
     End Sub
 
-    Private Sub tsmiMarkItemUnread_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiMarkItemUnread_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiMarkItemUnread.Click
         Me.MarkItemUnread(Me._rightClickedListViewItem)
     End Sub
 
@@ -157,7 +157,7 @@ Partial Public Class FeedItemsPanel
     ''' The tab title "Search Results" is what distinguishes a search tab here. Renaming that
     ''' title changes which method runs.
     ''' </summary>
-    Private Sub tsmiMarkAllRead_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiMarkAllRead_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiMarkAllRead.Click
         If Me.Text = "Search Results" Then
             Me.ChangeReadStateOfAllSearchItems(True)
         Else
@@ -165,7 +165,7 @@ Partial Public Class FeedItemsPanel
         End If
     End Sub
 
-    Private Sub tsmiMarkAllUnread_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiMarkAllUnread_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiMarkAllUnread.Click
         If Me.Text = "Search Results" Then
             Me.ChangeReadStateOfAllSearchItems(False)
         Else
@@ -173,13 +173,13 @@ Partial Public Class FeedItemsPanel
         End If
     End Sub
 
-    Private Sub tsmiSelectAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiSelectAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiSelectAll.Click
 
         Me.SelectAllItems()
 
     End Sub
 
-    Private Sub tsmiInvertSelection_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiInvertSelection_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiInvertSelection.Click
 
         Me.InvertSelection()
 
@@ -203,7 +203,7 @@ Partial Public Class FeedItemsPanel
 
     End Sub
 
-    Private Sub tsmiGetEnclosure_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiGetEnclosure_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiGetEnclosure.Click
 
         Dim iFeed As Integer
         Dim iItem As Integer
@@ -265,7 +265,7 @@ Partial Public Class FeedItemsPanel
     ''' searched for each row's item ID, not only _localFeedIDOfInterest. That lets rows from
     ''' different feeds, as in search results, each find their own item.
     ''' </summary>
-    Private Sub tsmiGetCheckedEnclosures_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiGetCheckedEnclosures_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiGetCheckedEnclosures.Click
 
         Dim iFirstLoop As Integer
         Dim iSecondLoop As Integer
@@ -319,7 +319,7 @@ Partial Public Class FeedItemsPanel
 
     End Sub
 
-    Private Sub wbBrowser_DocumentCompleted(sender As System.Object, e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs)
+    Private Sub wbBrowser_DocumentCompleted(sender As System.Object, e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles wbBrowser.DocumentCompleted
 
         If Not wbBrowser.Url.ToString.StartsWith("file:///") Then
             Me.txtURL.Text = wbBrowser.Url.ToString
@@ -340,7 +340,7 @@ Partial Public Class FeedItemsPanel
     ''' check below uses the new bound. ProgressBar.Value throws outside Minimum..Maximum, and
     ''' CurrentProgress can be -1 when a load finishes, so such values are skipped.
     ''' </summary>
-    Private Sub wbBrowser_ProgressChanged(sender As System.Object, e As System.Windows.Forms.WebBrowserProgressChangedEventArgs)
+    Private Sub wbBrowser_ProgressChanged(sender As System.Object, e As System.Windows.Forms.WebBrowserProgressChangedEventArgs) Handles wbBrowser.ProgressChanged
 
         If Me._caller._dockPanel.ActiveContent Is Me Then
             Me.sbProgressBar.Maximum = CInt(e.MaximumProgress)
@@ -351,13 +351,13 @@ Partial Public Class FeedItemsPanel
 
     End Sub
 
-    Private Sub wbBrowser_StatusTextChanged(sender As Object, e As System.EventArgs)
+    Private Sub wbBrowser_StatusTextChanged(sender As Object, e As System.EventArgs) Handles wbBrowser.StatusTextChanged
 
         Me.sbStatusLabel.Text = wbBrowser.StatusText
 
     End Sub
 
-    Private Sub btnAutoDiscoverRSS_ButtonClick(sender As System.Object, e As System.EventArgs)
+    Private Sub btnAutoDiscoverRSS_ButtonClick(sender As System.Object, e As System.EventArgs) Handles btnAutoDiscoverRSS.Click
 
         Me.btnAutoDiscoverRSS.ShowDropDown()
 
@@ -366,25 +366,25 @@ Partial Public Class FeedItemsPanel
     ''' <summary>
     ''' The clicked entry's text is passed to AddNewFeed as the feed address.
     ''' </summary>
-    Private Sub btnAutoDiscoverRSS_DropDownItemClicked(sender As System.Object, e As System.Windows.Forms.ToolStripItemClickedEventArgs)
+    Private Sub btnAutoDiscoverRSS_DropDownItemClicked(sender As System.Object, e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles btnAutoDiscoverRSS.DropDownItemClicked
 
         Me._caller._persistentFeedPanel.AddNewFeed(e.ClickedItem.Text)
 
     End Sub
 
-    Private Sub tsmiDeleteItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiDeleteItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiDeleteItem.Click
 
         Me.DeleteItem()
 
     End Sub
 
-    Private Sub tsmiDeleteCheckedItems_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiDeleteCheckedItems_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiDeleteCheckedItems.Click
 
         Me.DeleteSelectedItems()
 
     End Sub
 
-    Private Sub btnShowItems_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnShowItems_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnShowItems.Click
 
         ' A SplitContainer cannot collapse both panels. The shown panel is expanded before the
         ' other is collapsed.
@@ -394,7 +394,7 @@ Partial Public Class FeedItemsPanel
 
     End Sub
 
-    Private Sub btnShowBoth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnShowBoth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowItemsAndBrowser.Click
 
         Me.scFeedItemsAndBrowser.Panel1Collapsed = False
         Me.scFeedItemsAndBrowser.Panel2Collapsed = False
@@ -402,7 +402,7 @@ Partial Public Class FeedItemsPanel
 
     End Sub
 
-    Private Sub btnShowBrowser_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnShowBrowser_Click(sender As System.Object, e As System.EventArgs) Handles btnShowBrowser.Click
 
         Me.scFeedItemsAndBrowser.Panel1Collapsed = True
         Me.scFeedItemsAndBrowser.Panel2Collapsed = False
@@ -416,7 +416,7 @@ Partial Public Class FeedItemsPanel
     ''' 2 offers a download. OnDiskMarkForDownload opens the local file if it exists. Any state
     ''' other than OnDisk offers a download, and OnDisk items are left untouched.
     ''' </summary>
-    Private Sub lvFeedItems_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lvFeedItems_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvFeedItems.DoubleClick
 
         Dim iFeed As Integer
         Dim iItem As Integer
@@ -581,21 +581,21 @@ Partial Public Class FeedItemsPanel
 
     End Sub
 
-    Private Sub btnShowNews_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnShowNews_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnShowNews.Click
 
         Me.ViewItemsWithoutEnclosures()
         Me.ShowItemViewOption(btnShowNews)
 
     End Sub
 
-    Private Sub btnShowNewsAndEnclosures_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnShowNewsAndEnclosures_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnShowNewsAndEnclosures.Click
 
         Me.ViewAllItems()
         Me.ShowItemViewOption(btnShowNewsAndEnclosures)
 
     End Sub
 
-    Private Sub btnShowEnclosures_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnShowEnclosures_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnShowEnclosures.Click
 
         Me.ViewItemsWithEnclosures()
         Me.ShowItemViewOption(btnShowEnclosures)
@@ -606,7 +606,7 @@ Partial Public Class FeedItemsPanel
     ''' The button's text is both its label and the toggle state. Changing either string breaks
     ''' the switch, and any text other than "Hide Read Items" falls to the show branch.
     ''' </summary>
-    Private Sub btnHideReadItems_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnHideReadItems_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnHideReadItems.Click
 
         Dim sHideReadItems As String = btnHideReadItems.Text
 
@@ -638,7 +638,7 @@ Partial Public Class FeedItemsPanel
     ''' items prompt, and Cancel exits before anything is removed. Every other state is deleted
     ''' with Delete(True) without asking.
     ''' </summary>
-    Private Sub lvFeedItems_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub lvFeedItems_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles lvFeedItems.KeyDown
 
         If e.KeyCode = Keys.Delete AndAlso Me.lvFeedItems.SelectedItems.Count <> 0 Then
 
@@ -722,35 +722,35 @@ Partial Public Class FeedItemsPanel
 
     End Sub
 
-    Private Sub cmTab_Close_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmTab_Close_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmTab_Close.Click
         Me.Close()
     End Sub
 
-    Private Sub tsbNavBack_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbNavBack_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbNavBack.Click
 
         Me.wbBrowser.GoBack()
 
     End Sub
 
-    Private Sub tsbNavForward_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbNavForward_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbNavForward.Click
 
         Me.wbBrowser.GoForward()
 
     End Sub
 
-    Private Sub tsbNavStop_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbNavStop_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbNavStop.Click
 
         Me.wbBrowser.Stop()
 
     End Sub
 
-    Private Sub tsbNavReload_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbNavReload_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbNavReload.Click
 
         Me.wbBrowser.Refresh()
 
     End Sub
 
-    Private Sub tsbNavHome_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbNavHome_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbNavHome.Click
 
         ' MicrosoftDefault uses the system browser home page. Any other option navigates to
         ' CustomHomePage as stored.
@@ -766,21 +766,21 @@ Partial Public Class FeedItemsPanel
 
     End Sub
 
-    Private Sub tsbNavGo_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbNavGo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbNavGo.Click
 
 
         Me.wbBrowser.Navigate(Me.txtURL.Text)
 
     End Sub
 
-    Private Sub tsbCurrentPageAsFeed_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbCurrentPageAsFeed_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbCurrentPageAsFeed.Click
 
         ' The URL box text is passed as shown, including an empty box after a local page.
         Me._caller._persistentFeedPanel.AddNewFeed(Me.txtURL.Text)
 
     End Sub
 
-    Private Sub txtURL_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtURL_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtURL.KeyDown
 
         ' Key value 13 is Enter. e.Handled is set for every key, not only Enter.
         If e.KeyValue = 13 Then
@@ -793,13 +793,13 @@ Partial Public Class FeedItemsPanel
 
     End Sub
 
-    Private Sub cmTab_CloseAllButThis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmTab_CloseAllButThis_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmTab_CloseAllButThis.Click
 
         Me._caller.CloseAllTabs(Me)
 
     End Sub
 
-    Private Sub cmTab_CloseAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmTab_CloseAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmTab_CloseAll.Click
 
         Me._caller.CloseAllTabs()
 
@@ -810,7 +810,7 @@ Partial Public Class FeedItemsPanel
     ''' exactly, including the spelling "date aquired". A header not listed here has its width
     ''' dropped.
     ''' </summary>
-    Private Sub lvFeedItems_ColumnWidthChanged(sender As Object, e As System.Windows.Forms.ColumnWidthChangedEventArgs)
+    Private Sub lvFeedItems_ColumnWidthChanged(sender As Object, e As System.Windows.Forms.ColumnWidthChangedEventArgs) Handles lvFeedItems.ColumnWidthChanged
         For Each clmn As ColumnHeader In Me.lvFeedItems.Columns
             If clmn.Index = e.ColumnIndex Then
 
@@ -835,13 +835,14 @@ Partial Public Class FeedItemsPanel
 
             End If
         Next
+        Me.SaveColumnWidths()
     End Sub
 
     ''' <summary>
     ''' This opens the feed's local directory, not the folder of the right-clicked item's own
     ''' file.
     ''' </summary>
-    Private Sub tsmiOpenContainingFolder_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiOpenContainingFolder_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiOpenContainingFolder.Click
 
         Dim i As Integer
         Dim diTmp As DirectoryInfo
@@ -877,7 +878,7 @@ Partial Public Class FeedItemsPanel
     ''' The list takes keyboard focus as soon as the pointer enters it, which can pull focus
     ''' away from the URL box.
     ''' </summary>
-    Private Sub lvFeedItems_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lvFeedItems_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvFeedItems.MouseEnter
         Me.lvFeedItems.Focus()
     End Sub
 
@@ -886,7 +887,7 @@ Partial Public Class FeedItemsPanel
     ''' redraws from its retained _searchResults so the results survive the column change. Other
     ''' tabs refresh their feed items.
     ''' </summary>
-    Private Sub tsmiColPubDate_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiColPubDate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiColPubDate.Click
 
         '***
         '*** Toggle column visible state
@@ -903,7 +904,7 @@ Partial Public Class FeedItemsPanel
 
     End Sub
 
-    Private Sub tsmiColFileSize_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiColFileSize_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiColFileSize.Click
 
         '***
         '*** Toggle column visible state
@@ -920,7 +921,7 @@ Partial Public Class FeedItemsPanel
 
     End Sub
 
-    Private Sub tsmiColDateAquired_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiColDateAquired_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiColDateAquired.Click
 
         '***
         '*** Toggle column visible state
@@ -937,7 +938,7 @@ Partial Public Class FeedItemsPanel
 
     End Sub
 
-    Private Sub tsmiColComments_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiColComments_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiColComments.Click
 
         '***
         '*** Toggle column visible state
@@ -954,7 +955,7 @@ Partial Public Class FeedItemsPanel
 
     End Sub
 
-    Private Sub tsmiColFeedName_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiColFeedName_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiColFeedName.Click
 
         '***
         '*** Toggle column visible state
@@ -971,7 +972,7 @@ Partial Public Class FeedItemsPanel
 
     End Sub
 
-    Private Sub tsmiColAuthor_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiColAuthor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiColAuthor.Click
 
         '***
         '*** Toggle column visible state
@@ -988,7 +989,7 @@ Partial Public Class FeedItemsPanel
 
     End Sub
 
-    Private Sub tsmiColCategories_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsmiColCategories_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiColCategories.Click
 
         '***
         '*** Toggle column visible state
@@ -1005,7 +1006,7 @@ Partial Public Class FeedItemsPanel
 
     End Sub
 
-    Private Sub lblWarnEmptyView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblWarnEmptyView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblWarnEmptyView.Click
     End Sub
 
 #End Region

@@ -15,7 +15,7 @@ Partial Public Class FeedItemsPanel
 
         Select Case Rule.FilterType
 
-            Case SearchWidget.SRule.FilterTypes.Textual
+            Case SearchWidget.SRule.FilterTypes.Text
 
                 ' Type text and operator are lower-cased before matching, so the rule strings
                 ' match in any case. They must otherwise equal these labels exactly, including the
@@ -213,7 +213,7 @@ Partial Public Class FeedItemsPanel
 
                 End Select
 
-            Case SearchWidget.SRule.FilterTypes.Date
+            Case SearchWidget.SRule.FilterTypes.Time
                 Select Case LCase(Rule.FilterTypeText)
                     Case "item pub date"
                         For Each item As LocalFeedItem In listOfAllItems
@@ -250,7 +250,7 @@ Partial Public Class FeedItemsPanel
                         Next
                 End Select
 
-            Case SearchWidget.SRule.FilterTypes.Numerical
+            Case SearchWidget.SRule.FilterTypes.Size
                 Select Case LCase(Rule.FilterTypeText)
 
                     Case "file size"
@@ -279,12 +279,12 @@ Partial Public Class FeedItemsPanel
         Dim listOfEnclosureItems As New List(Of LocalFeedItem)
         ' This option keeps only the has_enclosure state. Items in any other state, downloaded
         ' included, are dropped.
-        If Rule.FilterEnclosureOption = SearchWidget.SRule.FilterEnclosureOptions.only_check_items_with_enclosures Then
+        If Rule.FilterEnclosureOption = SearchWidget.SRule.FilterEnclosureOptions.WithEnclosures Then
             For Each item As LocalFeedItem In listOfItems
                 If item.EnclosureState = HFInterfaces.ILocalFeedItem.EnclosureStates.has_enclosure Then listOfEnclosureItems.Add(item)
             Next
 
-        ElseIf Rule.FilterEnclosureOption = SearchWidget.SRule.FilterEnclosureOptions.only_check_items_without_enclosures Then
+        ElseIf Rule.FilterEnclosureOption = SearchWidget.SRule.FilterEnclosureOptions.WithoutEnclosures Then
             For Each item As LocalFeedItem In listOfItems
                 ' This is the exact complement of the option above. Every state other than
                 ' has_enclosure, downloaded included, counts as without an enclosure here.

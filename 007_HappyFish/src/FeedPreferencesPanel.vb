@@ -323,6 +323,29 @@ Public Class FeedPreferencesPanel
     End Sub
 
     ''' <summary>
+    ''' Puts back the title the feed itself gives (read from the feed again) in place of one the
+    ''' user typed, and saves it as txtTitle_LostFocus does. A feed that does not load gets the
+    ''' feed's own message and the title stays.
+    ''' </summary>
+    Private Sub btnRestoreTitle_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim i As Integer
+        i = 0
+        Do While i <= _caller._allFeeds.Count - 1
+            If _caller._allFeeds(i).FeedID = _lfOfInterestID Then
+                Cursor.Current = Cursors.WaitCursor
+                Dim f As New Feed(_caller, AddressOf _caller.DelegateUpdateTable, _caller._allFeeds(i).FeedURL, True, _caller._proxyUserName, _caller._proxyPassword)
+                Cursor.Current = Cursors.Default
+                If f.FeedLoadSucceeded Then
+                    txtTitle.Text = f.Title
+                    txtTitle_LostFocus(txtTitle, EventArgs.Empty)
+                End If
+                Exit Sub
+            End If
+            i += 1
+        Loop
+    End Sub
+
+    ''' <summary>
     ''' The title is saved trimmed when the box loses focus, not on each keystroke. The node in the
     ''' persistent feed panel is refreshed to match.
     ''' </summary>
@@ -623,7 +646,7 @@ Public Class FeedPreferencesPanel
     Private Sub cboIntervalUnit_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboScheduleIntervalUnit.SelectedIndexChanged
         ' Chooses between the frequency and weekday boxes from the combo's display text.
         Select Case cboScheduleIntervalUnit.Text
-            Case "Weekly"
+            Case "Weeks"
                 gbFrequency.Enabled = False
                 gbWeekDays.Enabled = True
                 lblUnit.Text = ""

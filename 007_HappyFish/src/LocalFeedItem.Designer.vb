@@ -372,7 +372,7 @@ Property EnclosureState() As ILocalFeedItem.EnclosureStates Implements ILocalFee
     End Set
   End Property
 
-    Property DoSync(ByVal DeviceID As Integer) As Boolean
+    Property DoSync(ByVal DeviceID As Integer) As Boolean Implements ILocalFeedItem.DoSync
         Get
             Dim drwLFISync() As HappyFishDataSource.dsHappyFish.itemSynchronizationsRow
             drwLFISync = _dsHF.itemSynchronizations.Select("deviceid = '" & DeviceID & "' AND itemid = '" & _itemID & "'")
@@ -413,7 +413,7 @@ Property EnclosureState() As ILocalFeedItem.EnclosureStates Implements ILocalFee
         End Set
     End Property
 
-    Property SyncDone(ByVal DeviceID As Integer) As Boolean
+    Property SyncDone(ByVal DeviceID As Integer) As Boolean Implements ILocalFeedItem.SyncDone
         Get
             Dim drwLFISync() As HappyFishDataSource.dsHappyFish.itemSynchronizationsRow
             drwLFISync = _dsHF.itemSynchronizations.Select("deviceid = '" & DeviceID & "' AND itemid = '" & _itemID & "'")
@@ -470,7 +470,7 @@ Property EnclosureState() As ILocalFeedItem.EnclosureStates Implements ILocalFee
 
   Public Event UpdateRequested(ByVal ParentFeedID As Integer, ByVal RequestingItemID As Integer)
 
-  Public Sub Delete(ByVal RetainEnclosure As Boolean)
+  Public Sub Delete(ByVal RetainEnclosure As Boolean) Implements ILocalFeedItem.Delete
     'Flag the item as Deleted
     Deleted = True
     'Delete any mediafile associated with the item.
@@ -528,7 +528,7 @@ Property EnclosureState() As ILocalFeedItem.EnclosureStates Implements ILocalFee
         _taItemSyncs.Fill(_dsHF.itemSynchronizations)
     End Sub
 
-    Sub DeleteEnclosure(ByVal DeleteEnclosureAction As ILocalFeedItem.DeleteEnclosureActions)
+    Sub DeleteEnclosure(ByVal DeleteEnclosureAction As ILocalFeedItem.DeleteEnclosureActions) Implements ILocalFeedItem.DeleteEnclosure
         'Set to EnclosureState to "Deleted" to clue the iFR to not worry about it.
         EnclosureState = ILocalFeedItem.EnclosureStates.Deleted
         'in either case, we want the enclosure to be gone.
@@ -567,24 +567,6 @@ Property EnclosureState() As ILocalFeedItem.EnclosureStates Implements ILocalFee
             End Try
         End If
     End Sub
-
-#Region " API structures and constants "
-    Private Structure SHFILEOPSTRUCT
-        Dim hwnd As Integer
-        Dim wFunc As Integer
-        Dim pFrom As String
-        Dim pTo As String
-        Dim fFlags As Short
-        Dim fAnyOperationsAborted As Boolean
-        Dim hNameMappings As Integer
-        Dim lpszProgressTitle As String
-    End Structure
-    Private Declare Function SHFileOperation Lib "shell32.dll" Alias "SHFileOperationA" ( _
-                         ByRef lpFileOp As SHFILEOPSTRUCT) As Integer
-    Private Const FO_DELETE As Short = 3
-    Private Const FOF_ALLOWUNDO As Short = 64
-    Private Const FOF_NOCONFIRMATION As Short = 16
-#End Region
 
     Public Class CompareByItemID
         Implements IComparer
@@ -770,16 +752,8 @@ Property EnclosureState() As ILocalFeedItem.EnclosureStates Implements ILocalFee
         If Not System.IO.File.Exists(FullPath) Then
             MsgBox("Could not find " & FullPath & "." & vbCrLf & "Please verify the path.")
         Else
-            Dim UserMessage As SHFILEOPSTRUCT
-            With UserMessage
-                .wFunc = FO_DELETE
-                .pFrom = FullPath & Chr(0)
-                .pTo = Chr(0)
-                .fFlags = FOF_NOCONFIRMATION + FOF_ALLOWUNDO
-                .lpszProgressTitle = "Sending " & FullPath & " to the Recycle Bin..."
-            End With
             Try
-                SHFileOperation(UserMessage)
+                FileIO.FileSystem.DeleteFile(FullPath, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
             Catch MyException As Exception
                 MsgBox(MyException.Message)
             End Try

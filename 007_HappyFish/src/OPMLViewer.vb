@@ -181,6 +181,33 @@ Public Class OPMLViewer
 
     End Sub
 
+    ''' <summary>
+    ''' Subscribes to the feed a checked node holds (folder nodes hold no URL and are passed
+    ''' over). A feed that does not load or cannot be added is listed in _failedRegistrations.
+    ''' Runs on the worker thread of ManageRegisterSelectedFeeds.
+    ''' </summary>
+    Private Sub RegisterSelectedFeeds(ByVal checkedNode As TreeNode)
+        If checkedNode.Tag Is Nothing OrElse CStr(checkedNode.Tag).Trim = "" Then Exit Sub
+
+        Dim feedURL As String = CStr(checkedNode.Tag).Trim
+        WriteToStatusBar(Threading.Thread.CurrentThread, "Adding " + feedURL + "...")
+
+        Dim f As New Feed(_caller, AddressOf _caller.DelegateUpdateTable, feedURL, False, _caller._proxyUserName, _caller._proxyPassword)
+        Dim newFeedID As Integer = 0
+        If f.FeedLoadSucceeded Then
+            newFeedID = f.AddFeed(_caller._appSettings, _caller._dsHF, _caller._dsConfig.taFeeds, _caller._dsConfig.taFeedCats)
+        End If
+
+        If newFeedID = 0 Then
+            _failedRegistrations.Add(checkedNode.Text)
+        Else
+            _newFeedsAdded = True
+            If _configureFeedOnAdd Then
+                Me.Invoke(New ShowFeedConfigDialogDelegate(AddressOf ShowFeedConfigDialog), New Object() {newFeedID})
+            End If
+        End If
+    End Sub
+
     Private Sub RegisterFeedsComplete()
 
         lblWorkingText.Visible = False

@@ -34,7 +34,7 @@ Public Class OneClickMDI
     Public Shared ReadOnly Property ChannelName() As String
         Get
             Dim moduleName As String = Process.GetCurrentProcess().MainModule.ModuleName
-            Return Path.GetFullPath(moduleName).ToLower().Replace("\", "_")
+            Return Path.GetFullPath(moduleName).ToLower().Replace("\", "_").Replace("/", "_")
         End Get
     End Property
 
@@ -94,7 +94,8 @@ Public Class OneClickMDI
         Dim exeName As String = Process.GetCurrentProcess().MainModule.ModuleName
         Dim procs As Process() = Process.GetProcessesByName(IO.Path.GetFileNameWithoutExtension(exeName))
         Dim remote As MainFormActivator
-        Dim other As Boolean = procs.Length > 1
+        ' Under Mono every program runs as the process mono, so the first instance is also known by its port.
+        Dim other As Boolean = procs.Length > 1 OrElse PortInUse()
         If other Then
             ' activate the first instance
             Dim uri As String = String.Format("tcp://127.0.0.1:{0}/{1}", Port, ChannelName)
@@ -111,6 +112,20 @@ Public Class OneClickMDI
             RemotingServices.Marshal(New MainFormActivator(context, callback), ChannelName)
         End If
         Return other
+    End Function
+
+    ''' <summary>
+    ''' True when something already listens on this application's port on 127.0.0.1.
+    ''' </summary>
+    Private Shared Function PortInUse() As Boolean
+        Dim listener As New System.Net.Sockets.TcpListener(System.Net.IPAddress.Loopback, Port)
+        Try
+            listener.Start()
+            listener.Stop()
+            Return False
+        Catch ex As System.Net.Sockets.SocketException
+            Return True
+        End Try
     End Function
 
     ' channel object must be accessible after this method exits

@@ -319,7 +319,7 @@ Public Class SyncFilter
                             End If
                         Next
                 End Select
-            Case SearchWidget.SRule.FilterTypes.Date
+            Case SearchWidget.SRule.FilterTypes.Time
                 Select Case LCase(Rule.SrchRule.FilterTypeText)
                     ' The caption must equal this lower-cased text exactly, spelling included.
                     Case "date aquired"
@@ -334,7 +334,7 @@ Public Class SyncFilter
                             End Select
                         Next
                 End Select
-            Case SearchWidget.SRule.FilterTypes.FileSize
+            Case SearchWidget.SRule.FilterTypes.Size
                 Select Case LCase(Rule.SrchRule.FilterTypeText)
                     Case "file size"
                         For Each lfi In lfis

@@ -678,7 +678,7 @@ Public Class SynchronizationPanel
                     Dim tsmiTag As TSMITag = CType(tsmi.Tag, TSMITag)
                     ' A device counts as waiting when it is single-instance or has a drive letter,
                     ' is set to auto-sync, and is not already being synced.
-                    If tsmiTag.Device.IsSingleInstanceDevice Or (tsmiTag.DriveLetter <> "") Then
+                    If tsmiTag.Device.IsSingleInstanceDevice Or (tsmiTag.DriveLetter <> Nothing) Then
                         If tsmiTag.Device.AutoSync Then
                             If Not _devicesBeingSynched.Contains(tsmiTag) Then
                                 ManageDeviceSynchronization(tsmiTag, False)
@@ -760,13 +760,12 @@ Public Class SynchronizationPanel
             Dim tmpDevice As HFInterfaces.IDevice = CastDevice(CType(tsmi.Tag, TSMITag).DataRow)
             If Not tmpDevice Is Nothing Then
                 ' The reported tag is cut to the stored tag's length before comparing, so a stored
-                ' tag that is a prefix of the reported one counts as a match. The parameter itself
-                ' is shortened, so rows later in the loop compare against the already shortened
-                ' value.
-                If TagFromDevice.Length > tmpDevice.DeviceTag.Length Then
-                    TagFromDevice = TagFromDevice.Substring(0, tmpDevice.DeviceTag.Length)
+                ' tag that is a prefix of the reported one counts as a match.
+                Dim tagToCompare As String = TagFromDevice
+                If tagToCompare.Length > tmpDevice.DeviceTag.Length Then
+                    tagToCompare = TagFromDevice.Substring(0, tmpDevice.DeviceTag.Length)
                 End If
-                If tmpDevice.DeviceTag = TagFromDevice Then
+                If tmpDevice.DeviceTag = tagToCompare Then
                     Dim deviceBeingMouned As TSMITag = CType(tsmi.Tag, TSMITag)
                     deviceBeingMouned.DriveLetter = DriveLetter
                     tsmi.Image = ilIcon.Images(0)
@@ -843,7 +842,7 @@ Public Class SynchronizationPanel
             ' runs again.
             _selectedDevice = New TSMITag(CastDevice(dev.DataRow), dev.DataRow, dev.DriveLetter)
             ShowDeviceSettings()
-            btnManualSync.Enabled = Not dev.DriveLetter = ""
+            btnManualSync.Enabled = Not dev.DriveLetter = Nothing
             btnOptions.Enabled = True
         Else
             _selectedDevice = Nothing
@@ -934,7 +933,7 @@ Public Class SynchronizationPanel
         System.Console.WriteLine("Device: " & CStr(DeviceID) & "  State: " & CStr(CType(State, Integer)))
     End Sub
 
-    Public Sub ShowMirroredDeleteResults(ByRef lfi As HFInterfaces.ILocalFeedItem)
+    Public Sub ShowMirroredDeleteResults(ByRef lfi As HFInterfaces.ILocalFeedItem) Implements HFInterfaces.IParent.ShowMirroredDeleteResults
         _caller._persistentFeedItemsPanel.RefreshItemAfterMirroredDelete(System.Threading.Thread.CurrentThread, lfi.ItemID)
     End Sub
 

@@ -80,6 +80,11 @@ Partial Public Class frmMain
                         Case Windows.Forms.DialogResult.Cancel
                             NormalStartUp(False)
                     End Select
+                Else
+                    ' No data file yet: the converter needs one to import into, as in "Yes" above.
+                    _dsConfig = New HFDataSetConfiguration(My.Settings.localDataDirectory, False, True, False)
+                    System.Diagnostics.Process.Start(System.Windows.Forms.Application.StartupPath & "\HappyFish Data Converter SE.exe", "install")
+                    Me.Close()
                 End If
             Else
                 ' The user declined the import. True lets NormalStartUp create the missing

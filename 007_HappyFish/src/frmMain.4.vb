@@ -46,19 +46,19 @@ Partial Public Class frmMain
         ' Each call writes the pending changes of one DataTable through its table adapter. A value
         ' not listed does nothing.
         Select Case tableToUpdate
-            Case ThreadSafeUpdateTables.Feed
+            Case ThreadSafeUpdateTables.feeds
                 _dsConfig.taFeeds.Update(_dsHF.feeds)
-            Case ThreadSafeUpdateTables.FeedCategory
+            Case ThreadSafeUpdateTables.feedcats
                 _dsConfig.taFeedCats.Update(_dsHF.feedCategories)
-            Case ThreadSafeUpdateTables.Item
+            Case ThreadSafeUpdateTables.items
                 _dsConfig.taItems.Update(_dsHF.items)
-            Case ThreadSafeUpdateTables.ItemCategory
+            Case ThreadSafeUpdateTables.itemcats
                 _dsConfig.taItemCats.Update(_dsHF.itemCategories)
-            Case ThreadSafeUpdateTables.ItemSync
+            Case ThreadSafeUpdateTables.itemsyncs
                 _dsConfig.taItemSyncs.Update(_dsHF.itemSynchronizations)
-            Case ThreadSafeUpdateTables.Search
+            Case ThreadSafeUpdateTables.searches
                 _dsConfig.taSearches.Update(_dsHF.searches)
-            Case ThreadSafeUpdateTables.SearchRule
+            Case ThreadSafeUpdateTables.searchrules
                 _dsConfig.taSearchRules.Update(_dsHF.searchRules)
         End Select
     End Sub

@@ -555,17 +555,5 @@ Partial Public Class frmMain
     End Function
 #End Region
 
-#Region "Delegates"
-    ''' <summary>
-    ''' These delegates let worker-thread calls be re-invoked on the form's thread through Invoke,
-    ''' or run CheckFeed asynchronously.
-    ''' </summary>
-    Private Delegate Sub CheckFeedDelegate(ByVal FeedCheckArgs As FeedCheckArguments)
-    Public Delegate Sub FinishFeedCheckDelegate(ByVal sender As Object, ByVal isManualFeedCheck As Boolean)
-    Public Delegate Sub ShowNewItemFromFeedCheckResultsDialogDelegate(ByVal lfiTitle As String)
-    Public Delegate Sub FeedCheckResultsDismissedDelegate()
-    Public Delegate Sub DownloadAllNewlyAvailableEnclosuresDelegate(ByVal sender As Object)
-    Public Delegate Sub DownloadAllNewlyAvailableEnclosuresFromFeedDelegate(ByVal sender As Object, ByVal lfID As Integer)
-#End Region
 
 End Class

@@ -10,7 +10,6 @@ Imports HFInterfaces
 Imports System.Net.Sockets
 Imports System.IO
 Imports System.Drawing
-Imports HFInterfaces.ILocalFeed
 Imports System.Windows.Forms.ToolTip
 
 Partial Public Class frmMain
@@ -87,13 +86,13 @@ Partial Public Class frmMain
 
         'update tray tooltip
         Select Case State
-            Case SysTrayIconStates.FeedCheckEndedWithError
+            Case SysTrayIconStates.Alert
                 Me.niSysTray.Text = "Feed check ended with errors.  Click to reset."
-            Case SysTrayIconStates.HappyFishAway
+            Case SysTrayIconStates.Away
                 Me.niSysTray.Text = "HappyFish (Away Mode)"
             Case SysTrayIconStates.Downloading
                 Me.niSysTray.Text = "Downloading..."
-            Case SysTrayIconStates.NewContentDownloading
+            Case SysTrayIconStates.NewContent
                 Me.niSysTray.Text = "New content downloaded.  Click to reset."
             ' Any other state, Normal included, is resolved here. A lost network connection
             ' overrides everything else, and otherwise the new-content icon comes back while
@@ -108,7 +107,7 @@ Partial Public Class frmMain
                     'network is still good, but icon was changed to the default.  Set back to previous icon.
                     'set systray icon
                     If Me._newFeedItemsFound Then
-                        Me.niSysTray.Icon = System.Drawing.Icon.FromHandle(DirectCast(ilSysTrayIcons.Images(SysTrayIconStates.NewContentDownloading), Bitmap).GetHicon())
+                        Me.niSysTray.Icon = System.Drawing.Icon.FromHandle(DirectCast(ilSysTrayIcons.Images(SysTrayIconStates.NewContent), Bitmap).GetHicon())
                         'update tray tooltip
                         Me.niSysTray.Text = "New content downloaded.  Click to reset."
                     Else

@@ -29,6 +29,7 @@ Partial Public Class frmMain
         Alert
         Away
         NetworkConnectionLost
+        updateAvailable
     End Enum
 
     Public Enum ThreadSafeUpdateTables

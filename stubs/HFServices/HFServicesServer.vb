@@ -68,9 +68,11 @@ Public Class HFServicesServer
                 Dim report As String = request.SelectSingleNode("//t:PostError/t:ErrorMessage", ns).InnerText
                 File.WriteAllText(Path.Combine(_reportFolder, "report-" & DateTime.Now.ToString("yyyyMMdd-HHmmss") & "-" & Guid.NewGuid().ToString("N") & ".txt"), report)
                 result = "<PostErrorResponse xmlns=""" & TempUri & """ />"
+                Console.WriteLine("PostError: report stored in " & _reportFolder)
             Case TempUri & "NeedUpdate"
                 Dim part As Func(Of String, Integer) = Function(name) CInt(request.SelectSingleNode("//t:NeedUpdate/t:" & name, ns).InnerText)
                 Dim sent As New Version(part("requestingMajor"), part("requestingMinor"), part("requestingBuild"), part("requestingRevision"))
+                Console.WriteLine("NeedUpdate: " & sent.ToString() & " sent, " & (sent < _currentVersion).ToString())
                 result = "<NeedUpdateResponse xmlns=""" & TempUri & """><NeedUpdateResult>" & (sent < _currentVersion).ToString().ToLower() & "</NeedUpdateResult></NeedUpdateResponse>"
             Case Else
                 context.Response.StatusCode = 500

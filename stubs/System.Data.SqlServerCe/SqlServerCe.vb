@@ -107,26 +107,13 @@ Namespace System.Data.SqlServerCe
         End Function
     End Class
 
-    ''' <summary>A forward-only reader over a query's rows.</summary>
+    ''' <summary>A forward-only reader over a query's rows, as SqlCeDataPipe hands it to its callers
+    ''' (none in the tree reads from it yet).</summary>
     Public Class SqlCeDataReader
         Private ReadOnly _inner As SQLiteDataReader
 
         Friend Sub New(ByVal inner As SQLiteDataReader)
             _inner = inner
-        End Sub
-
-        Public Function Read() As Boolean
-            Return _inner.Read()
-        End Function
-
-        Default Public ReadOnly Property Item(ByVal name As String) As Object
-            Get
-                Return _inner(name)
-            End Get
-        End Property
-
-        Public Sub Close()
-            _inner.Close()
         End Sub
     End Class
 

@@ -75,6 +75,11 @@ Namespace WeifenLuo.WinFormsUI
             End Set
         End Property
 
+        ''' <summary>
+        ''' The menu shown on a right-click of the content's tab, in place of the panel's own.
+        ''' </summary>
+        Public Property TabPageContextMenuStrip() As ContextMenuStrip
+
         Public Overloads Sub Show(ByVal dockPanel As DockPanel)
             If _showHint = DockState.Unknown Then
                 Show(dockPanel, DockState.Document)

@@ -296,9 +296,14 @@ Namespace WeifenLuo.WinFormsUI
         End Sub
 
         ''' <summary>
-        ''' The tab's menu: close (when the content allows it) or move it to another state.
+        ''' The tab's menu: the content's TabPageContextMenuStrip when it has one, else close
+        ''' (when the content allows it) or move it to another state.
         ''' </summary>
         Private Sub ShowTabMenu(ByVal c As DockContent, ByVal owner As Control, ByVal location As Point)
+            If c.TabPageContextMenuStrip IsNot Nothing Then
+                c.TabPageContextMenuStrip.Show(owner, location)
+                Exit Sub
+            End If
             _tabMenu.Items.Clear()
             Dim closeItem As ToolStripItem = _tabMenu.Items.Add("Close", Nothing, Sub() c.Close())
             closeItem.Enabled = c.CloseButton

@@ -477,6 +477,94 @@ Partial Friend NotInheritable Class MySettings
         Set
             Me("showCompletedDownloads") = value
         End Set
+    End Property    
+    <Global.System.Configuration.UserScopedSettingAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Configuration.DefaultSettingValueAttribute("80")>  _
+    Public Property colPubDateWidth() As Integer
+        Get
+            Return CType(Me("colPubDateWidth"),Integer)
+        End Get
+        Set
+            Me("colPubDateWidth") = value
+        End Set
+    End Property    
+    <Global.System.Configuration.UserScopedSettingAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Configuration.DefaultSettingValueAttribute("250")>  _
+    Public Property colTitleWidth() As Integer
+        Get
+            Return CType(Me("colTitleWidth"),Integer)
+        End Get
+        Set
+            Me("colTitleWidth") = value
+        End Set
+    End Property    
+    <Global.System.Configuration.UserScopedSettingAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Configuration.DefaultSettingValueAttribute("70")>  _
+    Public Property colFileSizeWidth() As Integer
+        Get
+            Return CType(Me("colFileSizeWidth"),Integer)
+        End Get
+        Set
+            Me("colFileSizeWidth") = value
+        End Set
+    End Property    
+    <Global.System.Configuration.UserScopedSettingAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Configuration.DefaultSettingValueAttribute("80")>  _
+    Public Property colDateAquiredWidth() As Integer
+        Get
+            Return CType(Me("colDateAquiredWidth"),Integer)
+        End Get
+        Set
+            Me("colDateAquiredWidth") = value
+        End Set
+    End Property    
+    <Global.System.Configuration.UserScopedSettingAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
+    Public Property colCommentWidth() As Integer
+        Get
+            Return CType(Me("colCommentWidth"),Integer)
+        End Get
+        Set
+            Me("colCommentWidth") = value
+        End Set
+    End Property    
+    <Global.System.Configuration.UserScopedSettingAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Configuration.DefaultSettingValueAttribute("120")>  _
+    Public Property colFeedNameWidth() As Integer
+        Get
+            Return CType(Me("colFeedNameWidth"),Integer)
+        End Get
+        Set
+            Me("colFeedNameWidth") = value
+        End Set
+    End Property    
+    <Global.System.Configuration.UserScopedSettingAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Configuration.DefaultSettingValueAttribute("100")>  _
+    Public Property colAuthorWidth() As Integer
+        Get
+            Return CType(Me("colAuthorWidth"),Integer)
+        End Get
+        Set
+            Me("colAuthorWidth") = value
+        End Set
+    End Property    
+    <Global.System.Configuration.UserScopedSettingAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Configuration.DefaultSettingValueAttribute("120")>  _
+    Public Property colCategoriesWidth() As Integer
+        Get
+            Return CType(Me("colCategoriesWidth"),Integer)
+        End Get
+        Set
+            Me("colCategoriesWidth") = value
+        End Set
     End Property
 End Class
 

@@ -1,0 +1,252 @@
+Imports System.Linq
+Imports System.Net
+Imports System.Reflection
+Imports System.Threading
+Imports HappyFish
+Imports HappyFishDataSource
+Imports HFInterfaces
+
+''' <summary>
+''' Enclosure downloads through DownloadMonitorPanel (an MP3 served on 127.0.0.1, its ID3 tags read
+''' back with TagLibSharp) and the drive poll of the main window.
+''' </summary>
+<Collection("HappyFishDataSource settings")>
+Public Class DownloadTests
+    Implements IDisposable
+
+    Private ReadOnly _dir As String = Path.Combine(Path.GetTempPath(), "hfdl-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly _listener As New HttpListener
+    Private ReadOnly _url As String
+    Private ReadOnly _mp3 As Byte() = Mp3()
+    Private ReadOnly _main As New frmMain
+    Private _slowServe As Boolean = False
+
+    Public Sub New()
+        Directory.CreateDirectory(_dir)
+        Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        probe.Start()
+        _url = "http://127.0.0.1:" & CType(probe.LocalEndpoint, IPEndPoint).Port & "/"
+        probe.Stop()
+        _listener.Prefixes.Add(_url)
+        _listener.Start()
+        _listener.BeginGetContext(AddressOf Serve, Nothing)
+
+        Dim h As IntPtr = _main.Handle
+        h = _main._persistentDownloadMonitorPanel.Handle
+        _main._dsConfig = New HFDataSetConfiguration(Path.Combine(_dir, "hf.sdf"), False, True, False)
+        _main._dsHF = _main._dsConfig.HFDataSet
+        _main._appSettings = New ApplicationSettings(_main._dsHF, _main._dsConfig.taAppSettings)
+        ' Downloads go to "<dir>/dl\<file>" (under Mono one name in <dir>).
+        _main._appSettings.DefaultSavePath = _dir & "/dl"
+        _main._appSettings.MakeSubDirs = False
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _main.Dispose()
+        _listener.Close()
+        Try
+            Directory.Delete(_dir, True)
+        Catch
+        End Try
+    End Sub
+
+    ''' <summary>Twenty MPEG-1 Layer III frames (128 kbit/s, 44.1 kHz) of silence, no tag.</summary>
+    Private Shared Function Mp3() As Byte()
+        Dim frame(416) As Byte
+        frame(0) = &HFF : frame(1) = &HFB : frame(2) = &H90
+        Dim all As New List(Of Byte)
+        For i As Integer = 1 To 20
+            all.AddRange(frame)
+        Next
+        Return all.ToArray()
+    End Function
+
+    ''' <summary>feed.xml, ep1.mp3 (honouring "Range: bytes=N-"), anything else 404.</summary>
+    Private Sub Serve(ar As IAsyncResult)
+        Try
+            Dim ctx As HttpListenerContext = _listener.EndGetContext(ar)
+            _listener.BeginGetContext(AddressOf Serve, Nothing)
+            Dim body As Byte() = Nothing
+            Select Case ctx.Request.Url.AbsolutePath
+                Case "/feed.xml"
+                    body = Text.Encoding.UTF8.GetBytes("<?xml version=""1.0""?><rss version=""2.0""><channel><title>Fish Talk</title><link>http://127.0.0.1/</link><description>d</description><managingEditor>ed@example.org</managingEditor>" &
+                        "<item><title>Episode 1</title><guid>e1</guid><enclosure url=""" & _url & "ep1.mp3"" length=""8340"" type=""audio/mpeg""/></item>" &
+                        "<item><title>Episode 2</title><guid>e2</guid><enclosure url=""" & _url & "gone.mp3"" length=""10"" type=""audio/mpeg""/></item></channel></rss>")
+                Case "/ep1.mp3"
+                    body = _mp3
+                    Dim range As String = ctx.Request.Headers("Range")
+                    If range IsNot Nothing Then
+                        Dim from As Integer = CInt(range.Replace("bytes=", "").TrimEnd("-"c))
+                        body = _mp3.Skip(from).ToArray()
+                        ctx.Response.StatusCode = 206
+                        ctx.Response.AddHeader("Content-Range", "bytes " & from & "-" & (_mp3.Length - 1) & "/" & _mp3.Length)
+                    End If
+            End Select
+            If body Is Nothing Then
+                ctx.Response.StatusCode = 404
+                body = Text.Encoding.UTF8.GetBytes("no such file")
+            End If
+            ctx.Response.ContentLength64 = body.Length
+            For i As Integer = 0 To body.Length - 1 Step 1024
+                ctx.Response.OutputStream.Write(body, i, Math.Min(1024, body.Length - i))
+                If _slowServe Then Thread.Sleep(300)
+            Next
+            ctx.Response.Close()
+        Catch
+        End Try
+    End Sub
+
+    ''' <summary>Subscribes to the served feed as the program does and returns it.</summary>
+    Private Function Subscribe() As ILocalFeed
+        Dim f As New Feed(_main, AddressOf _main.DelegateUpdateTable, _url & "feed.xml", False, "", "")
+        Assert.True(f.FeedLoadSucceeded)
+        Dim id As Integer = f.AddFeed(_main._appSettings, _main._dsHF, _main._dsConfig.taFeeds, _main._dsConfig.taFeedCats)
+        f.CheckFeed(id, _main._dsHF.items, True, True, _main._dsHF, _main._dsConfig.taFeeds, _main._dsConfig.taFeedCats, _main._dsConfig.taItems, _main._dsConfig.taItemCats, _main._dsConfig.taItemSyncs)
+        _main.FillAllFeedsList()
+        Return _main._allFeeds(0)
+    End Function
+
+    Private Shared Function ItemTitled(lf As ILocalFeed, title As String) As ILocalFeedItem
+        Return lf.Items.First(Function(i) i.Title = title)
+    End Function
+
+    ''' <summary>Queues the item's download and pumps messages until its state is one of the wanted.</summary>
+    Private Sub Download(lf As ILocalFeed, lfi As ILocalFeedItem, ParamArray until As ILocalFeedItem.EnclosureStates())
+        _main._persistentDownloadMonitorPanel.DownloadEnclosures(Nothing, lf.FeedID, lfi.ItemID)
+        WaitFor(Function() until.Contains(lfi.EnclosureState))
+        ' The worker tags the file after setting the state.
+        Dim workers = CType(GetType(DownloadMonitorPanel).GetField("_threadList", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(_main._persistentDownloadMonitorPanel), List(Of Thread))
+        WaitFor(Function() workers.All(Function(t) Not t.IsAlive))
+    End Sub
+
+    Private Shared Sub WaitFor(done As Func(Of Boolean))
+        Dim stopAt As Date = Now.AddSeconds(20)
+        Do Until done() OrElse Now > stopAt
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+        Assert.True(done())
+    End Sub
+
+    Private Function Rows() As GlacialComponents.Controls.GLItemCollection
+        Dim list As Object = GetType(DownloadMonitorPanel).GetProperty("glvDownloads", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(_main._persistentDownloadMonitorPanel)
+        Return CType(list, GlacialComponents.Controls.GlacialList).Items
+    End Function
+
+    Private Function Row(title As String) As String
+        Dim status As String = Nothing
+        For Each glvi As GlacialComponents.Controls.GLItem In Rows()
+            If glvi.SubItems(1).Text = title Then status = glvi.SubItems(3).Text
+        Next
+        Return status
+    End Function
+
+    ''' <summary>The served bytes, between the ID3v2 tag in front and the 128-byte ID3v1 tag behind.</summary>
+    Private Sub AssertAudioIntact(file As String)
+        Dim onDisk As Byte() = IO.File.ReadAllBytes(file)
+        Assert.Equal(_mp3, onDisk.Skip(onDisk.Length - 128 - _mp3.Length).Take(_mp3.Length).ToArray())
+        Assert.Equal("TAG", Text.Encoding.ASCII.GetString(onDisk, onDisk.Length - 128, 3))
+    End Sub
+
+    <Fact>
+    Public Sub DownloadedMp3_LandsInTheFeedFolderCompleteAndTagged()
+        Dim lf As ILocalFeed = Subscribe()
+        Dim lfi As ILocalFeedItem = ItemTitled(lf, "Episode 1")
+        Download(lf, lfi, ILocalFeedItem.EnclosureStates.Complete)
+
+        Assert.Equal(lf.LocalDirectory & "\ep1.mp3", lfi.EnclosureLocalPath)
+        AssertAudioIntact(lfi.EnclosureLocalPath)
+        Assert.Equal("Complete", Row("Episode 1"))
+        Using t As TagLib.File = TagLib.File.Create(lfi.EnclosureLocalPath)
+            Assert.Equal("Episode 1", t.Tag.Title)
+            Assert.Equal("Fish Talk", t.Tag.Album)
+            ' No item author: the feed's managing editor.
+            Assert.Equal("ed@example.org", t.Tag.FirstPerformer)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InterruptedDownload_ResumesToTheFullFile()
+        Dim lf As ILocalFeed = Subscribe()
+        Dim lfi As ILocalFeedItem = ItemTitled(lf, "Episode 1")
+        Directory.CreateDirectory(lf.LocalDirectory)
+        File.WriteAllBytes(lf.LocalDirectory & "\ep1.mp3", _mp3.Take(3000).ToArray())
+
+        Download(lf, lfi, ILocalFeedItem.EnclosureStates.Complete)
+
+        AssertAudioIntact(lfi.EnclosureLocalPath)
+    End Sub
+
+    <Fact>
+    Public Sub MissingEnclosure_IsMarkedMissing()
+        Dim lf As ILocalFeed = Subscribe()
+        Dim lfi As ILocalFeedItem = ItemTitled(lf, "Episode 2")
+        Download(lf, lfi, ILocalFeedItem.EnclosureStates.Missing)
+        Assert.Equal("Download Error: File not found.", lfi.HFComment)
+    End Sub
+
+    <Fact>
+    Public Sub CanceledDownload_StaysCanceled()
+        _slowServe = True
+        Dim lf As ILocalFeed = Subscribe()
+        Dim lfi As ILocalFeedItem = ItemTitled(lf, "Episode 1")
+        _main._persistentDownloadMonitorPanel.DownloadEnclosures(Nothing, lf.FeedID, lfi.ItemID)
+        WaitFor(Function() File.Exists(lf.LocalDirectory & "\ep1.mp3"))
+
+        GetType(DownloadMonitorPanel).GetMethod("btnCancelAll_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(_main._persistentDownloadMonitorPanel, New Object() {Nothing, EventArgs.Empty})
+        Dim settle As Date = Now.AddSeconds(1)
+        Do While Now < settle
+            Application.DoEvents()
+        Loop
+
+        Assert.Equal(ILocalFeedItem.EnclosureStates.Canceled, lfi.EnclosureState)
+        Assert.Equal("Download Canceled", lfi.HFComment)
+        Assert.Equal(0, Rows().Count)
+    End Sub
+
+    <Fact>
+    Public Sub Id3Step_KeepsAnArtistAndTakesTheFeedTitleAsGenre()
+        Dim lf As ILocalFeed = Subscribe()
+        Dim lfi As ILocalFeedItem = ItemTitled(lf, "Episode 1")
+        Dim mp3 As String = Path.Combine(_dir, "own.mp3")
+        File.WriteAllBytes(mp3, _mp3)
+        Using t As TagLib.File = TagLib.File.Create(mp3)
+            t.Tag.Performers = New String() {"Kept Artist"}
+            t.Save()
+        End Using
+        lfi.EnclosureLocalPath = mp3
+        lf.ChangeGenre = True
+        lf.Genre = "!matchfeedtitle!" ' as the feed preferences panel writes it
+
+        GetType(DownloadMonitorPanel).GetMethod("ReshapeID3TagAndFileName", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(_main._persistentDownloadMonitorPanel, New Object() {lf.FeedID, lfi.ItemID})
+
+        Using t As TagLib.File = TagLib.File.Create(mp3)
+            Assert.Equal("Kept Artist", t.Tag.FirstPerformer)
+            Assert.Equal("Fish Talk", t.Tag.FirstGenre)
+            Assert.Equal("Episode 1", t.Tag.Title)
+            Assert.True(t.TagTypesOnDisk.HasFlag(TagLib.TagTypes.Id3v1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PollForDevices_InterrogatesEachDriveFolder()
+        Dim oldDir As String = Environment.CurrentDirectory
+        Dim oldOut As TextWriter = Console.Out
+        Dim out As New StringWriter
+        Environment.CurrentDirectory = _dir
+        Try
+            Directory.CreateDirectory("E:")
+            Directory.CreateDirectory("F:")
+            ' The path the program reads the tag from ("E:\hf.dat": under Mono one name here).
+            File.WriteAllText("E" & ":\hf.dat", _main._appSettings.InstallationID & ";4" & vbCrLf)
+            Console.SetOut(out)
+            _main.PollForDevices()
+        Finally
+            Console.SetOut(oldOut)
+            Environment.CurrentDirectory = oldDir
+        End Try
+        ' Each drive is written out as it is interrogated.
+        Assert.Equal({"Polling...", "E", "F"}, out.ToString.Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries))
+    End Sub
+
+End Class

@@ -1,0 +1,247 @@
+Imports System.Linq
+Imports System.Net
+Imports System.Reflection
+Imports HappyFish
+Imports HappyFishDataSource
+Imports SearchWidget
+
+''' <summary>
+''' Feeds, items, searches and groups through the main window's panels, against an RSS file served
+''' on 127.0.0.1. Dialogs the program opens are answered by a timer, as a user would.
+''' </summary>
+<Collection("HappyFishDataSource settings")>
+Public Class FeedTests
+    Implements IDisposable
+
+    Private ReadOnly _listener As New HttpListener
+    Private _rss As String = Rss(Item("Banana bread", "b1", "yellow cake"), Item("Apple pie", "a1", "red fruit"))
+    Private ReadOnly _url As String
+    Private ReadOnly _file As String = Path.Combine(Path.GetTempPath(), "hf-" & Guid.NewGuid().ToString("N"), "hf.sdf")
+    Private ReadOnly _main As frmMain
+
+    Public Sub New()
+        Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        probe.Start()
+        _url = "http://127.0.0.1:" & CType(probe.LocalEndpoint, IPEndPoint).Port & "/"
+        probe.Stop()
+        _listener.Prefixes.Add(_url)
+        _listener.Start()
+        _listener.BeginGetContext(AddressOf Serve, Nothing)
+
+        ' The program's own default instance: AddFeedDialog works through it.
+        Dim forms As Object = GetType(frmMain).Assembly.GetType("HappyFish.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        _main = CType(forms.GetType().GetProperty("frmMain").GetValue(forms), frmMain)
+        Dim handle As IntPtr = _main.Handle
+        _main._dsConfig = New HFDataSetConfiguration(_file, False, True, False)
+        _main._dsHF = _main._dsConfig.HFDataSet
+        _main._appSettings = New ApplicationSettings(_main._dsHF, _main._dsConfig.taAppSettings)
+        _main._appSettings.SuppressFeedCheckResultNotification = True
+        _main.FillAllFeedsList()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _main.Dispose()
+        _listener.Close()
+        Try
+            Directory.Delete(Path.GetDirectoryName(_file), True)
+        Catch
+        End Try
+    End Sub
+
+    Private Sub Serve(ar As IAsyncResult)
+        Try
+            Dim ctx As HttpListenerContext = _listener.EndGetContext(ar)
+            _listener.BeginGetContext(AddressOf Serve, Nothing)
+            Dim body As Byte() = Text.Encoding.UTF8.GetBytes(If(ctx.Request.Url.AbsolutePath = "/feed.xml", _rss, "no such page"))
+            If ctx.Request.Url.AbsolutePath <> "/feed.xml" Then ctx.Response.StatusCode = 404
+            ctx.Response.OutputStream.Write(body, 0, body.Length)
+            ctx.Response.Close()
+        Catch
+        End Try
+    End Sub
+
+    Private Shared Function Item(title As String, guid As String, description As String) As String
+        Return "<item><title>" & title & "</title><guid>" & guid & "</guid><description>" & description & "</description></item>"
+    End Function
+
+    Private Shared Function Rss(ParamArray items As String()) As String
+        Return "<?xml version=""1.0""?><rss version=""2.0""><channel><title>Test Feed</title><link>http://127.0.0.1/</link><description>test</description>" & String.Concat(items) & "</channel></rss>"
+    End Function
+
+    Private Shared Function Rows(Of T)(table As DataTable) As IEnumerable(Of T)
+        Return table.Rows.Cast(Of T)()
+    End Function
+
+    Private Shared Function Friendly(Of T)(owner As Object, name As String) As T
+        Return CType(owner.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(owner), T)
+    End Function
+
+    Private Shared Sub Raise(owner As Object, handler As String, Optional e As EventArgs = Nothing)
+        owner.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(owner, New Object() {owner, If(e, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>
+    ''' Runs action while a timer answers what it opens: InputBoxes get answer, message boxes are
+    ''' closed, AddFeedDialog gets OK once (then Cancel if it stays open), other forms go to other.
+    ''' </summary>
+    Private Shared Sub Answering(answer As String, action As Action, Optional other As Action(Of Form) = Nothing)
+        Dim busy As New List(Of Form), okPressed As Boolean = False
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                   If busy.Contains(f) Then Continue For
+                                   busy.Add(f)
+                                   If TypeOf f Is AddFeedDialog Then
+                                       CType(f.Controls.Find(If(okPressed, "btnCancel", "btnOK"), True)(0), Button).PerformClick()
+                                       okPressed = True
+                                   ElseIf f.GetType().FullName.Contains("MessageBox") Then
+                                       f.Close()
+                                   ElseIf f.GetType() Is GetType(Form) Then
+                                       f.Controls.OfType(Of TextBox)().First().Text = answer
+                                       f.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                                   ElseIf other IsNot Nothing AndAlso Not TypeOf f Is frmMain Then
+                                       other(f)
+                                   End If
+                                   busy.Remove(f)
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Dispose()
+        End Try
+    End Sub
+
+    Private Function Subscribe() As Integer
+        Answering("", Sub() _main._persistentFeedPanel.AddNewFeed(_url & "feed.xml"))
+        Return Rows(Of dsHappyFish.feedsRow)(_main._dsHF.feeds).Single().feedid
+    End Function
+
+    Private ReadOnly Property Tree As TreeView
+        Get
+            Return Friendly(Of TreeView)(_main._persistentFeedPanel, "tvFeeds")
+        End Get
+    End Property
+
+    Private Function StoredItems() As dsHappyFish.itemsDataTable
+        Return New HFDataSetConfiguration(_file, False, False, False).HFDataSet.items
+    End Function
+
+    <Fact>
+    Public Sub Subscribe_PutsFeedAndItemsInDatasetAndTree()
+        Dim feedID As Integer = Subscribe()
+
+        Assert.Equal("Test Feed", Rows(Of dsHappyFish.feedsRow)(_main._dsHF.feeds).Single().title)
+        Assert.Equal({"Apple pie", "Banana bread"}, Rows(Of dsHappyFish.itemsRow)(StoredItems()).Select(Function(r) r.title).OrderBy(Function(s) s).ToArray())
+        Assert.Equal("Test Feed (2)", Tree.Nodes.Find("f" & feedID, True).Single().Text)
+    End Sub
+
+    <Fact>
+    Public Sub BadUrl_AddsNothing()
+        Answering("", Sub() _main._persistentFeedPanel.AddNewFeed(_url & "nofeed"))
+
+        Assert.Equal(FeedSubscriptionResult.SubscriptionResults.Canceled, _main._persistentFeedPanel._feedSubscriptionResult.Result)
+        Assert.Equal(0, _main._dsHF.feeds.Count)
+        Assert.Equal(0, Tree.Nodes.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Check_FindsItemAddedSince()
+        Dim feedID As Integer = Subscribe()
+        _rss = Rss(Item("Banana bread", "b1", "yellow cake"), Item("Apple pie", "a1", "red fruit"), Item("Cherry tart", "c1", "new"))
+
+        _main.ManageFeedCheck(New FeedCheckArguments(feedID, True))
+        Dim until As Date = Now.AddSeconds(30)
+        Do While _main._feedCheckOrSubscriptionInProgress AndAlso Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+
+        Assert.Contains("Cherry tart", Rows(Of dsHappyFish.itemsRow)(StoredItems()).Select(Function(r) r.title))
+        Assert.Equal(3, StoredItems().Count)
+        Assert.Equal("Test Feed (3)", Tree.Nodes.Find("f" & feedID, True).Single().Text)
+    End Sub
+
+    <Fact>
+    Public Sub ReadUnreadDelete_ChangeTheRows()
+        Dim feedID As Integer = Subscribe()
+        Dim fip As FeedItemsPanel = _main._persistentFeedItemsPanel
+        fip.ShowFeedItems(Tree.Nodes.Find("f" & feedID, True).Single(), False)
+        Dim lv As ListView = Friendly(Of ListView)(fip, "lvFeedItems")
+        Assert.Equal(2, lv.Items.Count)
+        Dim id As Integer = CInt(lv.Items(0).Tag)
+
+        lv.Items(0).Selected = True
+        Raise(fip, "lvFeedItems_SelectedIndexChanged")
+        Assert.Equal(1, Rows(Of dsHappyFish.itemsRow)(StoredItems()).Single(Function(r) r.itemid = id).isread)
+        Assert.Equal("Test Feed (1)", fip.Text)
+
+        Raise(fip, "tsmiMarkSelectedUnread_Click")
+        Assert.Equal(0, Rows(Of dsHappyFish.itemsRow)(StoredItems()).Single(Function(r) r.itemid = id).isread)
+        Assert.Equal("Test Feed (2)", Tree.Nodes.Find("f" & feedID, True).Single().Text)
+
+        Raise(fip, "tsmiSelectAll_Click")
+        Raise(fip, "tsmiDeleteCheckedItems_Click")
+        Assert.Equal(0, lv.Items.Count)
+        Assert.All(Rows(Of dsHappyFish.itemsRow)(StoredItems()), Sub(r) Assert.Equal(1, r.deleted))
+    End Sub
+
+    <Fact>
+    Public Sub ColumnClick_SortsByTitle()
+        Dim feedID As Integer = Subscribe()
+        Dim fip As FeedItemsPanel = _main._persistentFeedItemsPanel
+        fip.ShowFeedItems(Tree.Nodes.Find("f" & feedID, True).Single(), False)
+        Dim lv As ListView = Friendly(Of ListView)(fip, "lvFeedItems")
+        Dim col As Integer = lv.Columns.Cast(Of ColumnHeader)().Single(Function(c) c.Text = "Title").Index
+        Dim titles = Function() lv.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(col).Text).ToArray()
+
+        Raise(fip, "lvFeedItems_ColumnClick", New ColumnClickEventArgs(col))
+        Assert.Equal({"Apple pie", "Banana bread"}, titles())
+        Raise(fip, "lvFeedItems_ColumnClick", New ColumnClickEventArgs(col))
+        Assert.Equal({"Banana bread", "Apple pie"}, titles())
+    End Sub
+
+    <Fact>
+    Public Sub SearchWithTwoRules_FindsItems_AndSavedComesBackWithItsRules()
+        Subscribe()
+        Dim r1 As New SRule With {.FilterType = SRule.FilterTypes.Text, .FilterTypeText = "item title", .FilterOperator = "contains", .FilterCriterion = "a", .FilterLogicalOperator = "where", .FilterSequence = 1}
+        Dim r2 As New SRule With {.FilterType = SRule.FilterTypes.Text, .FilterTypeText = "item description", .FilterOperator = "contains", .FilterCriterion = "red", .FilterLogicalOperator = "and", .FilterSequence = 2}
+
+        Answering("Red things", Sub() _main.ShowAdvancedSearchDialog(Nothing, Nothing),
+                  Sub(f)
+                      Friendly(Of SearchRuleControl)(f, "srchRuleCtrl1").SrchRule = r1
+                      Friendly(Of Button)(f, "btnAnd").PerformClick()
+                      Dim ctrl2 = CType(f.GetType().GetField("srchRuleCtrl2", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), SearchRuleControl)
+                      ctrl2.SrchRule = r2
+                      Friendly(Of Button)(f, "btnFind").PerformClick()
+                      Friendly(Of Button)(f, "btnSaveSearch").PerformClick()
+                      f.Close()
+                  End Sub)
+
+        Dim lv As ListView = Friendly(Of ListView)(_main._persistentFeedItemsPanel, "lvFeedItems")
+        Assert.Equal("Apple pie", lv.Items.Cast(Of ListViewItem)().Single().SubItems(1).Text)
+        Dim search As dsHappyFish.searchesRow = Rows(Of dsHappyFish.searchesRow)(New HFDataSetConfiguration(_file, False, False, False).HFDataSet.searches).Single()
+        Assert.Equal("Red things", Tree.Nodes.Find("s" & search.searchID, True).Single().Text)
+        Dim rules As List(Of SRule) = _main._persistentFeedPanel.LoadSearchRules(search.searchID)
+        Assert.Equal({"item title|contains|a|where", "item description|contains|red|and"},
+                     rules.Select(Function(r) r.FilterTypeText & "|" & r.FilterOperator & "|" & r.FilterCriterion & "|" & r.FilterLogicalOperator).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub Group_HoldsItsFeed()
+        Dim feedID As Integer = Subscribe()
+        Answering("Cooking", Sub() _main._persistentFeedPanel.AddNewFeedGroup())
+        Dim groupID As Integer = Rows(Of dsHappyFish.feedGroupsRow)(_main._dsHF.feedGroups).Single().feedgroupid
+
+        _main._persistentFeedPanel.GetType().GetMethod("MoveToGroup", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(_main._persistentFeedPanel, New Object() {feedID, False, groupID})
+
+        Dim groupNode As TreeNode = Tree.Nodes.Cast(Of TreeNode)().Single()
+        Assert.Equal("Cooking", groupNode.Text)
+        Assert.Equal("f" & feedID, groupNode.Nodes.Cast(Of TreeNode)().Single().Name)
+        Dim member As dsHappyFish.feedGroupMembersRow = Rows(Of dsHappyFish.feedGroupMembersRow)(New HFDataSetConfiguration(_file, False, False, False).HFDataSet.feedGroupMembers).Single()
+        Assert.Equal(groupID, member.feedgroupid)
+        Assert.Equal(feedID, member.feedid)
+    End Sub
+
+End Class
