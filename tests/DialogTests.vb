@@ -112,4 +112,19 @@ Public Class DialogTests
         Assert.True(dlg.IsDisposed)
     End Sub
 
+    <Fact>
+    Public Sub RestoreTitle_PutsTheFeedsOwnTitleBack()
+        Dim f As New Feed(_main, AddressOf _main.DelegateUpdateTable, FeedFile("c.xml", "Chowder"), False, "", "")
+        Dim id As Integer = f.AddFeed(_main._appSettings, _main._dsHF, _main._dsConfig.taFeeds, _main._dsConfig.taFeedCats)
+        _main.FillAllFeedsList()
+        _main._allFeeds(0).Title = "My soups"
+
+        Using prefs As New FeedPreferencesPanel(_main, id, True)
+            Raise(prefs, "btnRestoreTitle_Click")
+        End Using
+
+        Assert.Equal("Chowder", _main._allFeeds(0).Title)
+        Assert.Equal("Chowder", New HFDataSetConfiguration(Path.Combine(_dir, "hf.sdf"), False, False, False).HFDataSet.feeds(0).title)
+    End Sub
+
 End Class

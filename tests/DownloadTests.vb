@@ -36,7 +36,7 @@ Public Class DownloadTests
         _main._dsConfig = New HFDataSetConfiguration(Path.Combine(_dir, "hf.sdf"), False, True, False)
         _main._dsHF = _main._dsConfig.HFDataSet
         _main._appSettings = New ApplicationSettings(_main._dsHF, _main._dsConfig.taAppSettings)
-        ' Downloads go to "<dir>/dl\<file>" (under Mono one name in <dir>).
+        ' Downloads go to the folder "<dir>/dl".
         _main._appSettings.DefaultSavePath = _dir & "/dl"
         _main._appSettings.MakeSubDirs = False
     End Sub
@@ -71,7 +71,11 @@ Public Class DownloadTests
                 Case "/feed.xml"
                     body = Text.Encoding.UTF8.GetBytes("<?xml version=""1.0""?><rss version=""2.0""><channel><title>Fish Talk</title><link>http://127.0.0.1/</link><description>d</description><managingEditor>ed@example.org</managingEditor>" &
                         "<item><title>Episode 1</title><guid>e1</guid><enclosure url=""" & _url & "ep1.mp3"" length=""8340"" type=""audio/mpeg""/></item>" &
-                        "<item><title>Episode 2</title><guid>e2</guid><enclosure url=""" & _url & "gone.mp3"" length=""10"" type=""audio/mpeg""/></item></channel></rss>")
+                        "<item><title>Episode 2</title><guid>e2</guid><enclosure url=""" & _url & "gone.mp3"" length=""10"" type=""audio/mpeg""/></item>" &
+                        "<item><title>Episode 3</title><guid>e3</guid><enclosure url=""" & _url & "chunked.mp3"" length=""0"" type=""audio/mpeg""/></item></channel></rss>")
+                Case "/chunked.mp3"
+                    body = _mp3
+                    ctx.Response.SendChunked = True
                 Case "/ep1.mp3"
                     body = _mp3
                     Dim range As String = ctx.Request.Headers("Range")
@@ -86,7 +90,7 @@ Public Class DownloadTests
                 ctx.Response.StatusCode = 404
                 body = Text.Encoding.UTF8.GetBytes("no such file")
             End If
-            ctx.Response.ContentLength64 = body.Length
+            If Not ctx.Response.SendChunked Then ctx.Response.ContentLength64 = body.Length
             For i As Integer = 0 To body.Length - 1 Step 1024
                 ctx.Response.OutputStream.Write(body, i, Math.Min(1024, body.Length - i))
                 If _slowServe Then Thread.Sleep(300)
@@ -154,7 +158,7 @@ Public Class DownloadTests
         Dim lfi As ILocalFeedItem = ItemTitled(lf, "Episode 1")
         Download(lf, lfi, ILocalFeedItem.EnclosureStates.Complete)
 
-        Assert.Equal(lf.LocalDirectory & "\ep1.mp3", lfi.EnclosureLocalPath)
+        Assert.Equal(New FileInfo(lf.LocalDirectory & "\ep1.mp3").FullName, lfi.EnclosureLocalPath)
         AssertAudioIntact(lfi.EnclosureLocalPath)
         Assert.Equal("Complete", Row("Episode 1"))
         Using t As TagLib.File = TagLib.File.Create(lfi.EnclosureLocalPath)
@@ -163,6 +167,16 @@ Public Class DownloadTests
             ' No item author: the feed's managing editor.
             Assert.Equal("ed@example.org", t.Tag.FirstPerformer)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub DownloadOfUnknownLength_Completes()
+        Dim lf As ILocalFeed = Subscribe()
+        Dim lfi As ILocalFeedItem = ItemTitled(lf, "Episode 3")
+        Download(lf, lfi, ILocalFeedItem.EnclosureStates.Complete, ILocalFeedItem.EnclosureStates.Partial)
+        Assert.Equal(ILocalFeedItem.EnclosureStates.Complete, lfi.EnclosureState)
+        Assert.Equal("Complete", Row("Episode 3"))
+        AssertAudioIntact(lfi.EnclosureLocalPath)
     End Sub
 
     <Fact>
@@ -237,7 +251,7 @@ Public Class DownloadTests
         Try
             Directory.CreateDirectory("E:")
             Directory.CreateDirectory("F:")
-            ' The path the program reads the tag from ("E:\hf.dat": under Mono one name here).
+            ' The path the program reads the tag from.
             File.WriteAllText("E" & ":\hf.dat", _main._appSettings.InstallationID & ";4" & vbCrLf)
             Console.SetOut(out)
             _main.PollForDevices()
@@ -247,6 +261,32 @@ Public Class DownloadTests
         End Try
         ' Each drive is written out as it is interrogated.
         Assert.Equal({"Polling...", "E", "F"}, out.ToString.Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries))
+    End Sub
+
+    <Fact>
+    Public Sub MtpScan_ReadsTheTagOfAPortableDevice()
+        Dim root As New PortableDeviceApiLib.PortableDeviceObject("DEVICE")
+        root.Values.SetStringValue(PortableDevicePKeys.WPD_DEVICE_PROTOCOL, "MTP: 1.00")
+        Dim storage As New PortableDeviceApiLib.PortableDeviceObject("s1")
+        storage.Values.SetGuidValue(PortableDevicePKeys.WPD_FUNCTIONAL_OBJECT_CATEGORY, PortableDeviceGuids.WPD_FUNCTIONAL_CATEGORY_STORAGE)
+        root.Children.Add(storage)
+        Dim tag As New PortableDeviceApiLib.PortableDeviceObject("o1")
+        tag.Values.SetStringValue(PortableDevicePKeys.WPD_OBJECT_ORIGINAL_FILE_NAME, "hf.dat")
+        tag.Contents = Text.Encoding.ASCII.GetBytes(_main._appSettings.InstallationID & ";7")
+        storage.Children.Add(tag)
+        PortableDeviceApiLib.PortableDeviceManagerClass.Devices.Add("usb#player", root)
+        Dim oldOut As TextWriter = Console.Out
+        Dim out As New StringWriter
+        Try
+            GetType(frmMain).GetField("_skipMTPDevicePoll", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(_main, False)
+            Console.SetOut(out)
+            GetType(frmMain).GetMethod("ScanForNewlyMountedMTPDevices", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(_main, Nothing)
+        Finally
+            Console.SetOut(oldOut)
+            PortableDeviceApiLib.PortableDeviceManagerClass.Devices.Remove("usb#player")
+        End Try
+        ' The scan writes the tag object's id and then the device tag it mounts.
+        Assert.Equal({"tag object id = o1", "7"}, out.ToString.Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(l) l.TrimEnd(ChrW(0))).ToArray())
     End Sub
 
 End Class

@@ -37,6 +37,8 @@ Public Class FeedTests
         _main._appSettings = New ApplicationSettings(_main._dsHF, _main._dsConfig.taAppSettings)
         _main._appSettings.SuppressFeedCheckResultNotification = True
         _main.FillAllFeedsList()
+        ' Shown as the window it docks into is: its list then has a handle to select and sort in.
+        _main._persistentFeedItemsPanel.Show()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -82,27 +84,37 @@ Public Class FeedTests
 
     ''' <summary>
     ''' Runs action while a timer answers what it opens: InputBoxes get answer, message boxes are
-    ''' closed, AddFeedDialog gets OK once (then Cancel if it stays open), other forms go to other.
+    ''' closed, AddFeedDialog gets OK once (then Cancel if it stays open), AdvancedSearch goes to
+    ''' search. Answers are posted, so the dialogs they open are answered in turn.
     ''' </summary>
-    Private Shared Sub Answering(answer As String, action As Action, Optional other As Action(Of Form) = Nothing)
+    Private Shared Sub Answering(answer As String, action As Action, Optional search As Action(Of Form) = Nothing)
         Dim busy As New List(Of Form), okPressed As Boolean = False
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                   If busy.Contains(f) Then Continue For
-                                   busy.Add(f)
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                   Dim answerIt As Action = Nothing
                                    If TypeOf f Is AddFeedDialog Then
-                                       CType(f.Controls.Find(If(okPressed, "btnCancel", "btnOK"), True)(0), Button).PerformClick()
-                                       okPressed = True
+                                       answerIt = Sub()
+                                                      Dim button As String = If(okPressed, "btnCancel", "btnOK")
+                                                      okPressed = True
+                                                      CType(f.Controls.Find(button, True)(0), Button).PerformClick()
+                                                  End Sub
                                    ElseIf f.GetType().FullName.Contains("MessageBox") Then
-                                       f.Close()
+                                       answerIt = AddressOf f.Close
                                    ElseIf f.GetType() Is GetType(Form) Then
-                                       f.Controls.OfType(Of TextBox)().First().Text = answer
-                                       f.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
-                                   ElseIf other IsNot Nothing AndAlso Not TypeOf f Is frmMain Then
-                                       other(f)
+                                       answerIt = Sub()
+                                                      f.Controls.OfType(Of TextBox)().First().Text = answer
+                                                      f.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                                                  End Sub
+                                   ElseIf TypeOf f Is AdvancedSearch AndAlso search IsNot Nothing Then
+                                       answerIt = Sub() search(f)
                                    End If
-                                   busy.Remove(f)
+                                   If answerIt Is Nothing OrElse busy.Contains(f) Then Continue For
+                                   busy.Add(f)
+                                   f.BeginInvoke(New MethodInvoker(Sub()
+                                                                       answerIt()
+                                                                       busy.Remove(f)
+                                                                   End Sub))
                                Next
                            End Sub
         t.Start()
@@ -205,8 +217,8 @@ Public Class FeedTests
     <Fact>
     Public Sub SearchWithTwoRules_FindsItems_AndSavedComesBackWithItsRules()
         Subscribe()
-        Dim r1 As New SRule With {.FilterType = SRule.FilterTypes.Text, .FilterTypeText = "item title", .FilterOperator = "contains", .FilterCriterion = "a", .FilterLogicalOperator = "where", .FilterSequence = 1}
-        Dim r2 As New SRule With {.FilterType = SRule.FilterTypes.Text, .FilterTypeText = "item description", .FilterOperator = "contains", .FilterCriterion = "red", .FilterLogicalOperator = "and", .FilterSequence = 2}
+        Dim r1 As New SRule With {.FilterType = SRule.FilterTypes.Text, .FilterTypeText = "Item title", .FilterOperator = "contains", .FilterCriterion = "a", .FilterLogicalOperator = "where", .FilterSequence = 1}
+        Dim r2 As New SRule With {.FilterType = SRule.FilterTypes.Text, .FilterTypeText = "Item description", .FilterOperator = "contains", .FilterCriterion = "red", .FilterLogicalOperator = "and", .FilterSequence = 2}
 
         Answering("Red things", Sub() _main.ShowAdvancedSearchDialog(Nothing, Nothing),
                   Sub(f)
@@ -224,7 +236,16 @@ Public Class FeedTests
         Dim search As dsHappyFish.searchesRow = Rows(Of dsHappyFish.searchesRow)(New HFDataSetConfiguration(_file, False, False, False).HFDataSet.searches).Single()
         Assert.Equal("Red things", Tree.Nodes.Find("s" & search.searchID, True).Single().Text)
         Dim rules As List(Of SRule) = _main._persistentFeedPanel.LoadSearchRules(search.searchID)
-        Assert.Equal({"item title|contains|a|where", "item description|contains|red|and"},
+
+        ' The same title again is refused; the stored search stays the only one.
+        Answering("Red things", Sub() _main.ShowAdvancedSearchDialog(Nothing, Nothing),
+                  Sub(f)
+                      Friendly(Of Button)(f, "btnSaveSearch").PerformClick()
+                      f.Close()
+                  End Sub)
+        Assert.Equal(1, New HFDataSetConfiguration(_file, False, False, False).HFDataSet.searches.Count)
+        Assert.Equal(1, _main._dsHF.searches.Count)
+        Assert.Equal({"Item title|contains|a|where", "Item description|contains|red|and"},
                      rules.Select(Function(r) r.FilterTypeText & "|" & r.FilterOperator & "|" & r.FilterCriterion & "|" & r.FilterLogicalOperator).ToArray())
     End Sub
 
@@ -242,6 +263,29 @@ Public Class FeedTests
         Dim member As dsHappyFish.feedGroupMembersRow = Rows(Of dsHappyFish.feedGroupMembersRow)(New HFDataSetConfiguration(_file, False, False, False).HFDataSet.feedGroupMembers).Single()
         Assert.Equal(groupID, member.feedgroupid)
         Assert.Equal(feedID, member.feedid)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteFeed_RemovesItsRowsAndNode()
+        Dim feedID As Integer = Subscribe()
+
+        _main._persistentFeedPanel.GetType().GetMethod("DeleteFeed", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(_main._persistentFeedPanel, New Object() {feedID})
+
+        Dim stored As dsHappyFish = New HFDataSetConfiguration(_file, False, False, False).HFDataSet
+        Assert.Equal(0, stored.feeds.Count)
+        Assert.Equal(0, stored.items.Count)
+        Assert.Equal(0, Tree.Nodes.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ShowSpecificItem_SelectsAndReadsIt()
+        Subscribe()
+
+        _main._persistentFeedPanel.ShowSpecificItem("Apple pie")
+
+        Dim lv As ListView = Friendly(Of ListView)(_main._persistentFeedItemsPanel, "lvFeedItems")
+        Assert.Equal("Apple pie", lv.SelectedItems(0).SubItems(1).Text)
+        Assert.Equal(1, Rows(Of dsHappyFish.itemsRow)(StoredItems()).Single(Function(r) r.title = "Apple pie").isread)
     End Sub
 
 End Class

@@ -181,7 +181,7 @@ CREATE TABLE [itemTags] (
 
 CREATE TABLE [searches] (
     [searchID] integer primary key autoincrement,
-    [searchTitle] nvarchar(100) not null
+    [searchTitle] nvarchar(100) not null unique
 );
 
 CREATE TABLE [searchRules] (

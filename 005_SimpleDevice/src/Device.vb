@@ -85,7 +85,7 @@ Public Class Device
     ''' </summary>
     Public ReadOnly Property IsAvailable() As Boolean Implements IDevice.IsAvailable
         Get
-            Return _driveLetter <> Nothing AndAlso New DirectoryInfo(_driveLetter & ":\").Exists
+            Return _driveLetter <> Nothing AndAlso New DirectoryInfo(Path.GetFullPath(_driveLetter & ":\")).Exists
         End Get
     End Property
 
@@ -473,7 +473,7 @@ Public Class Device
             'This is the first time the device is being associtated with the system 
             _deviceTagState = DeviceTagStates.CreatedNewTag
             Dim sw As New System.IO.StreamWriter(fi.OpenWrite())
-            fi.Attributes = IO.FileAttributes.Hidden
+            IO.File.SetAttributes(fi.FullName, IO.FileAttributes.Hidden)
             sw.Write(_installationID & ";" & DeviceTag)
             sw.Close()
 
@@ -555,7 +555,9 @@ Public Class Device
     ''' </summary>
     Private Function ConstructDirectoryPath(ByVal FeedTitle As String, ByVal lfi As ILocalFeedItem) As String
         Dim dPath As String
-        dPath = _driveLetter & ":" & "\"
+        ' A full path: on Windows "E:\" stays as it is; under Mono with MONO_IOMAP=all it is then the
+        ' folder E: in the working folder (a relative "E:\..." is not found there).
+        dPath = Path.GetFullPath(_driveLetter & ":" & "\")
         Dim delimiter As String
         ' ":\" is the stored marker for the drive root, so nothing is appended and no
         ' separator is needed yet.
@@ -598,7 +600,7 @@ Public Class Device
             Console.WriteLine(ex.ToString)
         End Try
 
-        Dim di As New DirectoryInfo(CStr(cdArgs.DriveLetter) & ":\")
+        Dim di As New DirectoryInfo(Path.GetFullPath(CStr(cdArgs.DriveLetter) & ":\"))
         If di.Exists Then
             For index As Integer = 0 To _allFeeds.Count - 1
                 Select Case _allFeeds(index).SyncProfileType(_deviceID)
@@ -865,7 +867,7 @@ Public Class Device
                 Try
                     ' This repeats ConstructDirectoryPath. Both must build the same path, or
                     ' files copied there will look missing and be deleted from the library.
-                    Dim dPath As String = CStr(_driveLetter) & ":" & "\"
+                    Dim dPath As String = Path.GetFullPath(CStr(_driveLetter) & ":" & "\")
                     Dim delimiter As String
                     If _syncDir = ":\" Then
                         delimiter = ""

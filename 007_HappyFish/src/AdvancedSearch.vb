@@ -155,15 +155,17 @@ Public Class AdvancedSearch
                 ' the database stored for the new row.
                 _caller._dsConfig.taSearches.Fill(_caller._dsHF.searches)
             Catch ex As Exception
-                ' A duplicate title is recognised only by this message text. Any other failure is
+                ' A duplicate title is recognised only by the engine's message text. Any other failure is
                 ' written to the console, and the save is abandoned with _newSearchSaved left
                 ' False.
-                If ex.ToString.Contains("duplicate value cannot be inserted into a unique index") Then
+                If ex.ToString.Contains("duplicate value cannot be inserted into a unique index") OrElse ex.ToString.Contains("UNIQUE constraint failed") Then
                     MsgBox("A search has already been saved using this title.  " & vbCrLf & _
                             "Please choose another name under which to save this search.")
                 Else
                     Console.WriteLine(ex.ToString)
                 End If
+                ' The refused row is taken out again, so it is not sent with the next save.
+                searchRow.RejectChanges()
                 _caller._newSearchSaved = False
                 Return
             End Try

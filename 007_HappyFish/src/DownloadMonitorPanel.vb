@@ -117,7 +117,7 @@ Public Class DownloadMonitorPanel
                                 glvDownloads.Refresh()
 
                                 ' The new row still reads "Queued" and so is not counted here.
-                                ' Setting "In progress" before BeginInvoke makes the next check
+                                ' Setting "In progress" before the thread starts makes the next check
                                 ' count it.
                                 If ActiveDownloadCount() < _caller._appSettings.MaxSimultaneousDownloads Then
                                     item.SubItems(3).Text = "In progress"

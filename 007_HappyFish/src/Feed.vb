@@ -664,6 +664,7 @@ Public Class Feed
                 .retainenclosures = BooleanToBit(False)
                 .lastpruned = Now()
                 .changeid3genre = BooleanToBit(False)
+                .renamefilestomatchitemtitle = BooleanToBit(False)
                 .id3genre = "!matchFeedTitle!"
                 .checklast = Now()
                 .checknext = AppSettings.BootstrapNewGlobalCheckTime()

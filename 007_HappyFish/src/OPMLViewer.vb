@@ -63,9 +63,9 @@ Public Class OPMLViewer
                 End Try
 
             End If
-            ' Bare ampersands, common in feed query strings, would make LoadXml throw. Every one
-            ' is escaped, so "a=1&b=2" becomes "a=1&amp;b=2".
-            opmlFileMaterial = Replace(opmlFileMaterial, "&", "&amp;")
+            ' Bare ampersands, common in feed query strings, would make LoadXml throw. Each one
+            ' that starts no entity is escaped, so "a=1&b=2" becomes "a=1&amp;b=2".
+            opmlFileMaterial = System.Text.RegularExpressions.Regex.Replace(opmlFileMaterial, "&(?!(amp|lt|gt|quot|apos|#[0-9]+|#x[0-9a-fA-F]+);)", "&amp;")
 
             _opmlXMLDoc.LoadXml(opmlFileMaterial)
             GetOPMLContent()
@@ -203,6 +203,7 @@ Public Class OPMLViewer
         Else
             _newFeedsAdded = True
             If _configureFeedOnAdd Then
+                _caller.Invoke(New MethodInvoker(AddressOf _caller.FillAllFeedsList))
                 Me.Invoke(New ShowFeedConfigDialogDelegate(AddressOf ShowFeedConfigDialog), New Object() {newFeedID})
             End If
         End If
@@ -214,6 +215,7 @@ Public Class OPMLViewer
         lblWorkingGIF.Visible = False
         WriteToStatusBar(Threading.Thread.CurrentThread, "Ready")
         tvOPML.Enabled = True
+        txtFilePath.Enabled = True
 
         'Enable buttons
         For Each c As Control In Me.Controls

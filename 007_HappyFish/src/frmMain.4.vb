@@ -121,7 +121,7 @@ Partial Public Class frmMain
     Private Sub InterogateDevice(ByVal DriveLetter As Char)
         ' A player is recognised by the file hf.dat in the root of its drive. Drives without it
         ' are skipped silently.
-        Dim tag As New IO.FileInfo(DriveLetter & ":\hf.dat")
+        Dim tag As New IO.FileInfo(IO.Path.GetFullPath(DriveLetter & ":\hf.dat"))
         Dim tagContents() As String
         Dim line As String
         If tag.Exists Then

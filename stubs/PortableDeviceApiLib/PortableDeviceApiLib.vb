@@ -40,7 +40,6 @@ Namespace PortableDeviceApiLib
     Public Interface IStream
         ''' <summary>Reads up to cb bytes into pv; pcbRead is 0 at the end of the stream.</summary>
         Sub RemoteRead(ByVal pv() As Byte, ByVal cb As UInteger, ByRef pcbRead As UInteger)
-        Sub Commit(ByVal grfCommitFlags As UInteger)
     End Interface
 
     Public Interface IPortableDeviceResources
@@ -232,9 +231,6 @@ Namespace PortableDeviceApiLib
 
         Public Sub RemoteRead(ByVal pv() As Byte, ByVal cb As UInteger, ByRef pcbRead As UInteger) Implements IStream.RemoteRead
             pcbRead = CUInt(_data.Read(pv, 0, CInt(Math.Min(cb, CUInt(pv.Length)))))
-        End Sub
-
-        Public Sub Commit(ByVal grfCommitFlags As UInteger) Implements IStream.Commit
         End Sub
 
     End Class

@@ -485,10 +485,19 @@ Friend Class TrackItem
         Get
             Return Data.Comment
         End Get
+        ''' <summary>Kept with the track and written into the file's tag, as the program does.</summary>
         Set(ByVal value As String)
             SyncLock Store.Lock
                 Data.Comment = value
                 Store.Save()
+                Try
+                    Using f As TagLib.File = TagLib.File.Create(Data.Location)
+                        f.Tag.Comment = value
+                        f.Save()
+                    End Using
+                Catch ex As TagLib.UnsupportedFormatException
+                Catch ex As TagLib.CorruptFileException
+                End Try
             End SyncLock
         End Set
     End Property
