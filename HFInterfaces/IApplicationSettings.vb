@@ -19,14 +19,16 @@ Public Interface IApplicationSettings
         ARCHIVER = 1
     End Enum
 
-    ''' <summary>Which items the item list shows; the View menu and the list name them differently.</summary>
+    ''' <summary>Which items the item list shows; the View menu and the list name them differently. The list
+    ''' shows items without an enclosure under DownloadedEnclosures and items with one under
+    ''' Items_NoEnclosure_Or_NotYetDownloaded, so each equals the menu's name for what it shows.</summary>
     Enum ItemTypes
         All = 0
         AllItems = 0
         DownloadedEnclosures = 1
-        ItemsWithEnclosures = 1
+        ItemsWithoutEnclosures = 1
         Items_NoEnclosure_Or_NotYetDownloaded = 2
-        ItemsWithoutEnclosures = 2
+        ItemsWithEnclosures = 2
     End Enum
 
     ''' <summary>feeds.autodeletetype; a new feed gets 0 (never).</summary>
