@@ -1,12 +1,11 @@
-Imports System.Linq
 Imports System.Reflection
 Imports System.Threading
 Imports HappyFish
 Imports HappyFishDataSource
 
 ''' <summary>
-''' The OPML viewer's import and the feed check result window, on a main window over a fresh data
-''' file. Message boxes are answered by a timer, as a user would.
+''' The feed check result window and the feed preferences panel, on a main window over a fresh data
+''' file.
 ''' </summary>
 <Collection("HappyFishDataSource settings")>
 Public Class DialogTests
@@ -49,41 +48,6 @@ Public Class DialogTests
         IO.File.WriteAllText(file, "<?xml version=""1.0""?><rss version=""2.0""><channel><title>" & title & "</title><link>http://127.0.0.1/</link><description>d</description></channel></rss>")
         Return New Uri(file).AbsoluteUri
     End Function
-
-    <Fact>
-    Public Sub OpmlImport_SubscribesTheCheckedFeeds_AndListsTheOnesThatFail()
-        Dim opml As String = Path.Combine(_dir, "mine.opml")
-        File.WriteAllText(opml, "<opml version=""1.1""><head><title>Mine</title></head><body><outline text=""Food"">" &
-            "<outline text=""Soups"" xmlUrl=""" & FeedFile("a.xml", "Soups") & """/><outline text=""Stews"" xmlUrl=""" & FeedFile("b.xml", "Stews") & """/></outline>" &
-            "<outline text=""Gone"" xmlUrl=""" & New Uri(Path.Combine(_dir, "none.xml")).AbsoluteUri & """/></body></opml>")
-        Dim viewer As New OPMLViewer(_main)
-        Dim h As IntPtr = viewer.Handle
-        viewer.LoadOPMLDocFromOneClick(opml)
-        Raise(viewer, "cmSelectAll_Click")
-
-        ' "Configure each feed as it is added?" is answered No; the closing report is kept.
-        Dim messages As New List(Of String)
-        Dim t As New Windows.Forms.Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().FullName.Contains("MessageBox")).ToArray()
-                                   messages.Add(f.Text)
-                                   Dim no As Button = f.Controls.OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "No")
-                                   If no IsNot Nothing Then no.PerformClick() Else f.Close()
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            Raise(viewer, "btnAddFeeds_Click")
-            WaitFor(Function() messages.Contains("Some feeds could not be added..."))
-        Finally
-            t.Dispose()
-        End Try
-
-        Assert.Equal({"Soups", "Stews"}, _main._dsHF.feeds.Rows.Cast(Of dsHappyFish.feedsRow)().Select(Function(r) r.title).OrderBy(Function(s) s).ToArray())
-        Dim failed = CType(GetType(OPMLViewer).GetField("_failedRegistrations", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(viewer), List(Of String))
-        Assert.StartsWith("Gone (file:", failed.Single())
-        viewer.Dispose()
-    End Sub
 
     <Fact>
     Public Sub ResultWindow_SlidesInAndOut_AndClosesAtOnceWhenDragged()

@@ -46,13 +46,13 @@ Public Class OpmlTests
         End Try
     End Sub
 
-    ''' <summary>Serves feed "One" at /one.xml and "Two" at /two.xml?a=1&amp;b=2 only.</summary>
+    ''' <summary>Serves feed "One" at /one.xml, "Two" at /two.xml?a=1&amp;b=2 and a list of One at /list.opml.</summary>
     Private Sub Serve(ar As IAsyncResult)
         Try
             Dim ctx As HttpListenerContext = _listener.EndGetContext(ar)
             _listener.BeginGetContext(AddressOf Serve, Nothing)
             Dim name As String = If(ctx.Request.RawUrl = "/one.xml", "One", If(ctx.Request.RawUrl = "/two.xml?a=1&b=2", "Two", Nothing))
-            If name Is Nothing Then ctx.Response.StatusCode = 404
+            If name Is Nothing AndAlso ctx.Request.RawUrl <> "/list.opml" Then ctx.Response.StatusCode = 404
             Dim body As Byte() = Text.Encoding.UTF8.GetBytes(If(ctx.Request.RawUrl = "/list.opml", "<opml version=""1.1""><head/><body><outline text=""One"" xmlUrl=""" & _url & "one.xml""/></body></opml>",
                 "<?xml version=""1.0""?><rss version=""2.0""><channel><title>" & name & "</title><link>http://127.0.0.1/</link><description>d</description></channel></rss>"))
             ctx.Response.OutputStream.Write(body, 0, body.Length)
@@ -115,12 +115,12 @@ Public Class OpmlTests
         Dim viewer As OPMLViewer = _main._dockPanel.Contents.OfType(Of OPMLViewer)().Single()
         Dim viewerHandle As IntPtr = viewer.Handle
         Friendly(Of TextBox)(viewer, "txtFilePath").Text = file
-        Raise(viewer, "btnView_Click")
         Dim tree As TreeView = Friendly(Of TreeView)(viewer, "tvOPML")
-        Assert.Equal(3, tree.Nodes(0).Nodes.Count)
-        Raise(viewer, "cmSelectAll_Click")
 
         Answering(Nothing, Sub()
+                               Raise(viewer, "btnView_Click")
+                               Assert.Equal(3, tree.Nodes(0).Nodes.Count)
+                               Raise(viewer, "cmSelectAll_Click")
                                Raise(viewer, "btnAddFeeds_Click")
                                Dim until As Date = Now.AddSeconds(30)
                                Do While Not tree.Enabled AndAlso Now < until
@@ -142,7 +142,7 @@ Public Class OpmlTests
         Dim file As String = Path.Combine(_dir, "oneclick.txt")
         IO.File.WriteAllText(file, _url & "list.opml" & vbNewLine)
 
-        _main.OneClickSubscribe(file)
+        Answering(Nothing, Sub() _main.OneClickSubscribe(file))
 
         Dim viewer As OPMLViewer = _main._dockPanel.Contents.OfType(Of OPMLViewer)().Single()
         Assert.Equal("One (" & _url & "one.xml)", Friendly(Of TreeView)(viewer, "tvOPML").Nodes.Cast(Of TreeNode)().Single().Text)
