@@ -213,6 +213,16 @@ Public Class DeviceTests
         Sync(device, ILocalFeed.SyncProfileTypes.NoSync)
         Assert.Null(library.Search("Episode", iTunesLib.ITPlaylistSearchField.ITPlaylistSearchFieldAll))
         Assert.False(_feeds(0).Items(0).SyncDone(device.DeviceID))
+
+        ' Re-encoded, the converted track stays in the library and goes into its feed's playlist.
+        device.Encoding = "MP3 Encoder"
+        device.CreatePlaylists = iTunesDevice.Device.PlaylistOptions.Feed
+        Sync(device, ILocalFeed.SyncProfileTypes.SyncNewest)
+        track = New iTunesLib.iTunesApp().LibrarySource.Playlists.ItemByName("Test Feed").Tracks.ItemByName("Episode one")
+        Assert.Equal("#hfsync#", track.Comment)
+        Assert.NotEqual(_feeds(0).Items(0).EnclosureLocalPath, track.Location)
+        Sync(device, ILocalFeed.SyncProfileTypes.NoSync)
+        Assert.Null(library.Search("Episode", iTunesLib.ITPlaylistSearchField.ITPlaylistSearchFieldAll))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

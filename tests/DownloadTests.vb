@@ -72,7 +72,14 @@ Public Class DownloadTests
                     body = Text.Encoding.UTF8.GetBytes("<?xml version=""1.0""?><rss version=""2.0""><channel><title>Fish Talk</title><link>http://127.0.0.1/</link><description>d</description><managingEditor>ed@example.org</managingEditor>" &
                         "<item><title>Episode 1</title><guid>e1</guid><enclosure url=""" & _url & "ep1.mp3"" length=""8340"" type=""audio/mpeg""/></item>" &
                         "<item><title>Episode 2</title><guid>e2</guid><enclosure url=""" & _url & "gone.mp3"" length=""10"" type=""audio/mpeg""/></item>" &
-                        "<item><title>Episode 3</title><guid>e3</guid><enclosure url=""" & _url & "chunked.mp3"" length=""0"" type=""audio/mpeg""/></item></channel></rss>")
+                        "<item><title>Episode 3</title><guid>e3</guid><enclosure url=""" & _url & "chunked.mp3"" length=""0"" type=""audio/mpeg""/></item>" &
+                        "<item><title>Episode 4</title><guid>e4</guid><enclosure url=""" & _url & "cut.mp3"" length=""8340"" type=""audio/mpeg""/></item></channel></rss>")
+                Case "/cut.mp3"
+                    ' Announces the whole file, sends half, then drops the connection.
+                    ctx.Response.ContentLength64 = _mp3.Length
+                    ctx.Response.OutputStream.Write(_mp3, 0, _mp3.Length \ 2)
+                    ctx.Response.Abort()
+                    Return
                 Case "/chunked.mp3"
                     body = _mp3
                     ctx.Response.SendChunked = True
@@ -189,6 +196,15 @@ Public Class DownloadTests
         Download(lf, lfi, ILocalFeedItem.EnclosureStates.Complete)
 
         AssertAudioIntact(lfi.EnclosureLocalPath)
+    End Sub
+
+    <Fact>
+    Public Sub DroppedConnection_LeavesThePartialDownloadToResume()
+        Dim lf As ILocalFeed = Subscribe()
+        Dim lfi As ILocalFeedItem = ItemTitled(lf, "Episode 4")
+        Download(lf, lfi, ILocalFeedItem.EnclosureStates.Complete, ILocalFeedItem.EnclosureStates.Partial)
+        Assert.Equal(ILocalFeedItem.EnclosureStates.Partial, lfi.EnclosureState)
+        Assert.Equal("Download interrupted. ", lfi.HFComment)
     End Sub
 
     <Fact>

@@ -849,8 +849,8 @@ Public Class Device
             blnFileAlreadyInLibrary = False
             Dim itTrack As iTunesLib.IITTrack
             Dim comTag As ID3COM.ID3ComTag
-            ' Only tracks in the playlist named after the device are checked for an existing copy.
-            Dim itt As iTunesLib.IITTrackCollection = Me._itApp.LibraryPlaylist.ItemByName(Me._deviceName).Search(GetID3Title(lfi.EnclosureLocalPath), ITPlaylistSearchField.ITPlaylistSearchFieldSongNames)
+            ' Only tracks in the library playlist are checked for an existing copy.
+            Dim itt As iTunesLib.IITTrackCollection = Me._itApp.LibraryPlaylist.Search(GetID3Title(lfi.EnclosureLocalPath), ITPlaylistSearchField.ITPlaylistSearchFieldSongNames)
 
             If Not itt Is Nothing Then
                 comTag = New ID3COM.ID3ComTag
@@ -884,7 +884,6 @@ Public Class Device
 
                 'add comment to track for identification of this app's tracks in the library
                 'This may cause excecptions of it's un-saveable
-                'but since this get's deleted anyway, I'm not to worried about
                 Dim itc As iTunesLib.IITTrackCollection
                 itc = iros.Tracks
 
@@ -914,7 +913,7 @@ Public Class Device
                                 Me.CreateDevicePlaylist(lf.Title)
                             End If
 
-                            Dim iot As iTunesLib.IITOperationStatus = Me._itApp.LibraryPlaylist.AddFile(itc.Item(1).location)
+                            Dim iot As iTunesLib.IITOperationStatus = Me._itApp.LibrarySource.Playlists.ItemByName(lf.Title).AddFile(itc.Item(1).location)
                             Do
                             Loop While iot.InProgress
 
@@ -933,7 +932,7 @@ Public Class Device
                                 Me.CreateDevicePlaylist(genre)
                             End If
 
-                            Dim iot As iTunesLib.IITOperationStatus = Me._itApp.LibraryPlaylist.AddFile(itc.Item(1).location)
+                            Dim iot As iTunesLib.IITOperationStatus = Me._itApp.LibrarySource.Playlists.ItemByName(genre).AddFile(itc.Item(1).location)
                             Do
                             Loop While iot.InProgress
 
@@ -947,7 +946,6 @@ Public Class Device
                     blnWasIOComplete = False
                 End Try
 
-                itc.Item(1).Delete()
             End If
             If Not currentEncoder Is Nothing Then
                 Me._itApp.CurrentEncoder = currentEncoder

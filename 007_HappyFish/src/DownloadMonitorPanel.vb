@@ -447,6 +447,8 @@ Public Class DownloadMonitorPanel
                                     dpa.BytesReadSoFar += numBytesRead
                                     ShowDownloadProgress(myThreadID, dpa)
                                 Loop While Not (numBytesRead = 0)
+                                ' A connection closed before the announced length is an interruption, not the end.
+                                If res.ContentLength > 0 AndAlso dpa.BytesReadSoFar < dpa.TotalBytesToGet Then Throw New IOException("Connection closed early.")
                                 out.Flush()
                                 If Not out Is Nothing Then out.Close() 'end downloading the current one...close the output.
                                 If Not inp Is Nothing Then inp.Close() 'end downloading the current one...close the input.

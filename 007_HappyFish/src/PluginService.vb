@@ -22,8 +22,6 @@ Public Class PluginService
     ''' </summary>
     Public Shared Function FindPlugins(ByVal Folder As String, ByVal InterfaceName As String) As AvailablePlugin()
         Dim plugins As New List(Of AvailablePlugin)
-        ' The caller builds the folder with "\"; where that is no separator (Mono), it is made one.
-        Folder = Folder.Replace("\"c, Path.DirectorySeparatorChar)
         If Not Directory.Exists(Folder) Then Return plugins.ToArray()
 
         For Each dllFile As String In Directory.GetFiles(Folder, "*.dll")
