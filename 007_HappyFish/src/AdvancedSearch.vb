@@ -137,11 +137,9 @@ Public Class AdvancedSearch
             ' one abandons the save.
             If searchTitle = "" Then
                 MsgBox("Your search was not saved.")
-                _caller._newSearchSaved = False
                 Return
             ElseIf searchTitle.Length > 100 Then
                 MsgBox("Your search title is too long.  Please provide a title of 100 characters or less.")
-                _caller._newSearchSaved = False
                 Return
             End If
 
@@ -157,7 +155,7 @@ Public Class AdvancedSearch
             Catch ex As Exception
                 ' A duplicate title is recognised only by the engine's message text. Any other failure is
                 ' written to the console, and the save is abandoned with _newSearchSaved left
-                ' False.
+                ' as it was.
                 If ex.ToString.Contains("duplicate value cannot be inserted into a unique index") OrElse ex.ToString.Contains("UNIQUE constraint failed") Then
                     MsgBox("A search has already been saved using this title.  " & vbCrLf & _
                             "Please choose another name under which to save this search.")
@@ -166,7 +164,6 @@ Public Class AdvancedSearch
                 End If
                 ' The refused row is taken out again, so it is not sent with the next save.
                 searchRow.RejectChanges()
-                _caller._newSearchSaved = False
                 Return
             End Try
             ' The title lookup is enough to find the new row because the database rejects
@@ -217,8 +214,8 @@ Public Class AdvancedSearch
         ' Update ungroupedFeeds table to include searchID in ungroupedFeeds
         _caller._dsConfig.taUngroupedFeeds.Fill(_caller._dsHF.ungroupedFeeds)
         _caller._dsConfig.taUngroupedSearches.Fill(_caller._dsHF.ungroupedSearches)
-        ' The caller reads this flag to learn whether the save succeeded; every early return sets
-        ' it False.
+        ' The caller reads this flag to learn whether a save succeeded while the dialog was open;
+        ' an early return leaves it as it was.
         _caller._newSearchSaved = True
     End Sub
 

@@ -164,6 +164,7 @@ Partial Public Class frmMain
                     End If
                     'hide update tray if its visible
                     If Not niUpdate.Icon Is Nothing Then
+                        niUpdate.Dispose()
                         niUpdate = Nothing
                     End If
                 End If
@@ -641,6 +642,7 @@ Partial Public Class frmMain
             niUpdate.Icon = Nothing
         End If
         If Not niUpdate Is Nothing Then
+            niUpdate.Dispose()
             niUpdate = Nothing
         End If
     End Sub
@@ -663,6 +665,7 @@ Partial Public Class frmMain
             niUpdate.Icon = Nothing
         End If
         If Not niUpdate Is Nothing Then
+            niUpdate.Dispose()
             niUpdate = Nothing
         End If
     End Sub
