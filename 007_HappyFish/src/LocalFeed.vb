@@ -78,21 +78,28 @@ Public Class LocalFeed
     End Sub
 
     Private Sub FillCategories()
-        Dim categoryRows() As dsHappyFish.feedCategoriesRow = CType(_dsHF.feedCategories.Select("feedid = '" & _feedID & "'"), dsHappyFish.feedCategoriesRow())
+        _categories = ReadCategories(_dsHF.feedCategories.Select("feedid = '" & _feedID & "'"), _categoryDomains)
+    End Sub
+
+    ''' <summary>
+    ''' The categories of feedCategories or itemCategories rows in row order; Domains gets each
+    ''' category's domain ("" when it has none; a repeated category keeps its last domain).
+    ''' </summary>
+    Friend Shared Function ReadCategories(ByVal categoryRows() As DataRow, ByRef Domains As Dictionary(Of String, String)) As String()
         Dim categories As New List(Of String)
-        _categoryDomains = New Dictionary(Of String, String)
-        For Each categoryRow As dsHappyFish.feedCategoriesRow In categoryRows
-            If Not categoryRow.IscategoryNull Then
-                categories.Add(categoryRow.category)
-                If categoryRow.IsdomainNull Then
-                    _categoryDomains(categoryRow.category) = ""
+        Domains = New Dictionary(Of String, String)
+        For Each categoryRow As DataRow In categoryRows
+            If Not categoryRow.IsNull("category") Then
+                categories.Add(CStr(categoryRow("category")))
+                If categoryRow.IsNull("domain") Then
+                    Domains(CStr(categoryRow("category"))) = ""
                 Else
-                    _categoryDomains(categoryRow.category) = categoryRow.domain
+                    Domains(CStr(categoryRow("category"))) = CStr(categoryRow("domain"))
                 End If
             End If
         Next
-        _categories = categories.ToArray
-    End Sub
+        Return categories.ToArray
+    End Function
 
     ReadOnly Property Categories() As String() Implements ILocalFeed.Categories
         Get

@@ -39,20 +39,7 @@ Partial Public Class LocalFeedItem
             If Not .IsenclosurestateNull Then _enclosureState = CType(.enclosurestate, ILocalFeedItem.EnclosureStates)
         End With
 
-        Dim categoryRows() As dsHappyFish.itemCategoriesRow = CType(_dsHF.itemCategories.Select("itemid = '" & _itemID & "'"), dsHappyFish.itemCategoriesRow())
-        Dim categories As New List(Of String)
-        _categoryDomains = New Dictionary(Of String, String)
-        For Each categoryRow As dsHappyFish.itemCategoriesRow In categoryRows
-            If Not categoryRow.IscategoryNull Then
-                categories.Add(categoryRow.category)
-                If categoryRow.IsdomainNull Then
-                    _categoryDomains(categoryRow.category) = ""
-                Else
-                    _categoryDomains(categoryRow.category) = categoryRow.domain
-                End If
-            End If
-        Next
-        _categories = categories.ToArray
+        _categories = LocalFeed.ReadCategories(_dsHF.itemCategories.Select("itemid = '" & _itemID & "'"), _categoryDomains)
     End Sub
 
 End Class
