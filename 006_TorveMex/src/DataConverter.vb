@@ -90,9 +90,13 @@ Public Class DataConverter
 
     ''' <summary>
     ''' The previous version kept some dates and numbers as text (pubdate, lastbuilddate, ttl) and the
-    ''' enclosure length as a real; a value that does not convert is left empty.
+    ''' enclosure length as a real; a value that does not convert is left empty. A NULL text becomes
+    ''' '', as HappyFish writes it for a feed it makes itself.
     ''' </summary>
     Private Shared Function CurrentValue(ByVal value As Object, ByVal currentType As Type) As Object
+        If value Is DBNull.Value AndAlso currentType Is GetType(String) Then
+            Return ""
+        End If
         If value Is DBNull.Value OrElse value.GetType() Is currentType Then
             Return value
         End If

@@ -39,7 +39,7 @@ Public Class frmConverter
         ' file is the one HappyFish uses by default.
         Dim converter As New DataConverter()
         AddHandler converter.ShowProgress, Sub(p As ShowProgressArguments) bgwConvert.ReportProgress(0, p)
-        converter.Convert(Application.StartupPath & "\data\hf.db", _
+        converter.Convert(System.IO.Path.Combine(Application.StartupPath, "data", "hf.db"), _
             Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\HappyFish Data\hf.sdf")
     End Sub
 

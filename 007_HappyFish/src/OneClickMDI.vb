@@ -33,7 +33,7 @@ Public Class OneClickMDI
     ''' </remarks>
     Public Shared ReadOnly Property ChannelName() As String
         Get
-            Dim moduleName As String = Process.GetCurrentProcess().MainModule.ModuleName
+            Dim moduleName As String = Application.ExecutablePath
             Return Path.GetFullPath(moduleName).ToLower().Replace("\", "_").Replace("/", "_")
         End Get
     End Property
@@ -94,7 +94,7 @@ Public Class OneClickMDI
         Dim exeName As String = Process.GetCurrentProcess().MainModule.ModuleName
         Dim procs As Process() = Process.GetProcessesByName(IO.Path.GetFileNameWithoutExtension(exeName))
         Dim remote As MainFormActivator
-        ' Under Mono every program runs as the process mono, so the first instance is also known by its port.
+        ' Under Mono every program runs as mono, so GetProcessesByName does not list the other instance: it is known by its port.
         Dim other As Boolean = procs.Length > 1 OrElse PortInUse()
         If other Then
             ' activate the first instance

@@ -69,13 +69,13 @@ Partial Public Class frmMain
                             ' converter is launched. The third argument is the same create flag
                             ' that NormalStartUp passes when the file is missing.
                             _dsConfig = New HFDataSetConfiguration(My.Settings.localDataDirectory, False, True, False)
-                            System.Diagnostics.Process.Start(System.Windows.Forms.Application.StartupPath & "\HappyFish Data Converter SE.exe", "install")
+                            System.Diagnostics.Process.Start(System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "HappyFish Data Converter SE.exe"), "install")
                             ' The form closes after the converter is launched in both the Yes and
                             ' No branches, so the app does not keep running while the import takes
                             ' place.
                             Me.Close()
                         Case Windows.Forms.DialogResult.No
-                            System.Diagnostics.Process.Start(System.Windows.Forms.Application.StartupPath & "\HappyFish Data Converter SE.exe", "install")
+                            System.Diagnostics.Process.Start(System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "HappyFish Data Converter SE.exe"), "install")
                             Me.Close()
                         Case Windows.Forms.DialogResult.Cancel
                             NormalStartUp(False)
@@ -83,7 +83,7 @@ Partial Public Class frmMain
                 Else
                     ' No data file yet: the converter needs one to import into, as in "Yes" above.
                     _dsConfig = New HFDataSetConfiguration(My.Settings.localDataDirectory, False, True, False)
-                    System.Diagnostics.Process.Start(System.Windows.Forms.Application.StartupPath & "\HappyFish Data Converter SE.exe", "install")
+                    System.Diagnostics.Process.Start(System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "HappyFish Data Converter SE.exe"), "install")
                     Me.Close()
                 End If
             Else
@@ -103,6 +103,7 @@ Partial Public Class frmMain
         If My.Application.CommandLineArgs.Count > 0 Then
             MsgBox("Please start HappyFish, then try your one-click subscription again.")
             Me.Close()
+            Exit Sub
         End If
         ' Make a new error-handling object.
         Dim newEh As New CleanUpOnIsle7()

@@ -69,7 +69,7 @@ Partial Public Class frmMain
 
         ' The converter is started from the application folder with the argument "about", and this
         ' form then closes.
-        Process.Start(Application.StartupPath & "\HappyFish Data Converter SE.exe", "about")
+        Process.Start(System.IO.Path.Combine(Application.StartupPath, "HappyFish Data Converter SE.exe"), "about")
         Me.Close()
     End Sub
 
