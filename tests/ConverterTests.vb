@@ -1,4 +1,5 @@
 Imports System.Data
+Imports System.Diagnostics
 Imports System.Data.SqlServerCe
 Imports System.Data.SQLite
 Imports HappyFishDataSource
@@ -40,31 +41,35 @@ Public Class ConverterTests
 
     ''' <summary>
     ''' A previous version's database (004's lower-case tables, genre and text dates) with two feeds
-    ''' and their items, copied into a data file that HFDataSetConfiguration has just created.
+    ''' and their items; the second feed's texts (genre, link, image ...) are NULL.
     ''' </summary>
+    Friend Shared Sub MakePreviousDatabase(ByVal file As String)
+        Using connection As New SQLiteConnection("data source=""" & file & """")
+            connection.Open()
+            Using cmd As New SQLiteCommand( _
+                "CREATE TABLE feeds(feedid integer primary key, feedURL varchar(2048), dateAdded datetime, localDirectory varchar(520), title varchar(255), link varchar(2048), description varchar(1024), managingEditor varchar(128), webMaster varchar(128), genre varchar(50), changegenre integer, pubdate varchar(50), ttl varchar(10), imageurl varchar(2048)); " & _
+                "CREATE TABLE items(itemid integer primary key, feedid integer, title varchar(255), pubdate varchar(50), enclosurelength double); " & _
+                "CREATE TABLE feedcategories(categoryid integer primary key, feedid integer, category varchar(255), domain varchar(255)); " & _
+                "CREATE TABLE itemcategories(categoryid integer primary key, itemid integer, category varchar(255), domain varchar(255)); " & _
+                "CREATE TABLE devices(deviceid integer primary key, devicetype integer, name varchar(50)); " & _
+                "CREATE TABLE feedsynchronizations(feedsyncid integer primary key, feedid integer, deviceid integer); " & _
+                "CREATE TABLE itemsynchronizations(itemsyncid integer primary key, itemid integer, deviceid integer); " & _
+                "INSERT INTO feeds VALUES (11, 'http://127.0.0.1/a.xml', '2007-05-01 10:00:00', NULL, 'Feed A', 'http://127.0.0.1/a', 'First', 'me', 'me', 'Podcast', 1, 'Tue, 10 Jun 2003 04:00:00 GMT', '60', 'http://127.0.0.1/a.png'); " & _
+                "INSERT INTO feeds VALUES (12, 'http://127.0.0.1/b.xml', '2007-05-01 10:00:00', NULL, 'Feed B', NULL, NULL, NULL, NULL, NULL, 0, 'Tue, 10 Jun 2003 04:00:00 GMT', '', NULL); " & _
+                "INSERT INTO items VALUES (101, 11, 'A one', 'Tue, 10 Jun 2003 04:00:00 GMT', 1234.0); " & _
+                "INSERT INTO items VALUES (102, 11, 'A two', NULL, NULL); " & _
+                "INSERT INTO items VALUES (103, 12, 'B one', NULL, NULL);", connection)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Convert_CopiesFeedsAndItemsIntoTheCurrentDataFile()
         Dim previousFile As String = TempFile(".db")
         Dim currentFile As String = TempFile(".sdf")
         Try
-            Using connection As New SQLiteConnection("data source=""" & previousFile & """")
-                connection.Open()
-                Using cmd As New SQLiteCommand( _
-                    "CREATE TABLE feeds(feedid integer primary key, feedURL varchar(2048), title varchar(255), genre varchar(50), changegenre integer, pubdate varchar(50), ttl varchar(10)); " & _
-                    "CREATE TABLE items(itemid integer primary key, feedid integer, title varchar(255), pubdate varchar(50), enclosurelength double); " & _
-                    "CREATE TABLE feedcategories(categoryid integer primary key, feedid integer, category varchar(255), domain varchar(255)); " & _
-                    "CREATE TABLE itemcategories(categoryid integer primary key, itemid integer, category varchar(255), domain varchar(255)); " & _
-                    "CREATE TABLE devices(deviceid integer primary key, devicetype integer, name varchar(50)); " & _
-                    "CREATE TABLE feedsynchronizations(feedsyncid integer primary key, feedid integer, deviceid integer); " & _
-                    "CREATE TABLE itemsynchronizations(itemsyncid integer primary key, itemid integer, deviceid integer); " & _
-                    "INSERT INTO feeds VALUES (11, 'http://127.0.0.1/a.xml', 'Feed A', 'Podcast', 1, 'Tue, 10 Jun 2003 04:00:00 GMT', '60'); " & _
-                    "INSERT INTO feeds VALUES (12, 'http://127.0.0.1/b.xml', 'Feed B', NULL, 0, NULL, ''); " & _
-                    "INSERT INTO items VALUES (101, 11, 'A one', 'Tue, 10 Jun 2003 04:00:00 GMT', 1234.0); " & _
-                    "INSERT INTO items VALUES (102, 11, 'A two', NULL, NULL); " & _
-                    "INSERT INTO items VALUES (103, 12, 'B one', NULL, NULL);", connection)
-                    cmd.ExecuteNonQuery()
-                End Using
-            End Using
+            MakePreviousDatabase(previousFile)
             Dim created As New HFDataSetConfiguration(currentFile, False, True, False)
 
             Dim messages As New List(Of ShowProgressArguments)
@@ -86,6 +91,38 @@ Public Class ConverterTests
             SQLiteConnection.ClearAllPools()
             IO.File.Delete(previousFile)
             IO.File.Delete(currentFile)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The converter started as frmMain starts it, by the path the program builds beside itself, from
+    ''' another working folder: it reads data\hf.db beside itself and fills hf.sdf in its HOME.
+    ''' </summary>
+    <Fact>
+    Public Sub Converter_StartedAsHappyFishStartsIt_CopiesTheFeeds()
+        Dim folder As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim home As String = TempFile("")
+        Dim currentFile As String = Path.Combine(home, "HappyFish Data", "hf.sdf")
+        Directory.CreateDirectory(Path.Combine(folder, "data"))
+        MakePreviousDatabase(Path.Combine(folder, "data", "hf.db"))
+        Dim created As New HFDataSetConfiguration(currentFile, False, True, False)
+        Dim start As New ProcessStartInfo(Path.Combine(folder, "HappyFish Data Converter SE.exe"), "install") With {.UseShellExecute = False, .WorkingDirectory = home}
+        start.EnvironmentVariables("HOME") = home
+        Dim converter As Process = Process.Start(start)
+        Try
+            Dim feeds As New DataTable
+            Dim until As Date = Now.AddSeconds(30)
+            Do While feeds.Rows.Count < 2 AndAlso Now < until
+                Threading.Thread.Sleep(200)
+                feeds = New SqlCeDataPipe("data source=""" & currentFile & """").GetDataSet("SELECT * FROM feeds", "feeds").Tables("feeds")
+            Loop
+            Assert.Equal({"Feed A", "Feed B"}, feeds.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("title"))).OrderBy(Function(t) t).ToArray())
+        Finally
+            converter.Kill()
+            converter.WaitForExit()
+            SQLiteConnection.ClearAllPools()
+            Directory.Delete(Path.Combine(folder, "data"), True)
+            Directory.Delete(home, True)
         End Try
     End Sub
 

@@ -50,13 +50,35 @@ Public Class StartTests
         Assert.Equal(1, rows.Count)
         Assert.Equal(installationID, rows(0).installationID)
 
+        ' A previous version's data imported in between: the second start shows its feeds, the one
+        ' with a NULL image too.
+        Dim previousFile As String = Path.Combine(Path.GetDirectoryName(dataFile), "hf.db")
+        ConverterTests.MakePreviousDatabase(previousFile)
+        Call New TorveMex.DataConverter().Convert(previousFile, dataFile)
+
         Assert.False(CBool(s("firstRun1405")))
         Dim second As New frmMain
         second.Show()
         Try
             Assert.Equal(installationID, second._appSettings.InstallationID)
+            Dim feedB As TreeNode = CType(second._persistentFeedPanel.Controls.Find("tvFeeds", True)(0), TreeView).Nodes.Find("f12", True).Single()
+            second._persistentFeedItemsPanel.ShowFeedItems(feedB, True)
+            Assert.Single(CType(second._persistentFeedItemsPanel.Controls.Find("lvFeedItems", True)(0), ListView).Items)
         Finally
             second.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OneClickChannel_IsTheSameFromTwoWorkingFolders()
+        Dim before As String = Environment.CurrentDirectory
+        Try
+            Environment.CurrentDirectory = Path.GetTempPath()
+            Dim fromTemp As String = OneClickMDI.ChannelName
+            Environment.CurrentDirectory = Path.GetPathRoot(before)
+            Assert.Equal(fromTemp, OneClickMDI.ChannelName)
+        Finally
+            Environment.CurrentDirectory = before
         End Try
     End Sub
 
