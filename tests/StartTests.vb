@@ -55,6 +55,13 @@ Public Class StartTests
         second.Show()
         Try
             Assert.Equal(installationID, second._appSettings.InstallationID)
+            ' Hiding one toolbar leaves the others showing above the panels.
+            Dim view As ToolStripMenuItem = CType(CType(second.Controls.Find("mnuMain", True)(0), MenuStrip).Items("mnuView"), ToolStripMenuItem)
+            Dim panelsToolbar As ToolStripItem = view.DropDownItems("mnuView_ShowPanelToolbar")
+            panelsToolbar.PerformClick()
+            Application.DoEvents()
+            Assert.True(CType(second.Controls.Find("tsContainer", True)(0), ToolStripContainer).ContentPanel.Top >= second.Controls.Find("tbSearchStrip", True)(0).Bottom)
+            panelsToolbar.PerformClick()
         Finally
             second.Close()
         End Try

@@ -244,6 +244,7 @@ Partial Class frmMain
         '
         'mnuMain
         '
+        Me.mnuMain.AutoSize = False
         Me.mnuMain.Dock = System.Windows.Forms.DockStyle.None
         Me.mnuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFile, Me.mnuEdit, Me.mnuView, Me.mnuOptions, Me.mnuHelp})
         Me.mnuMain.Location = New System.Drawing.Point(0, 0)
