@@ -64,6 +64,13 @@ Public Class StartTests
             Dim feedB As TreeNode = CType(second._persistentFeedPanel.Controls.Find("tvFeeds", True)(0), TreeView).Nodes.Find("f12", True).Single()
             second._persistentFeedItemsPanel.ShowFeedItems(feedB, True)
             Assert.Single(CType(second._persistentFeedItemsPanel.Controls.Find("lvFeedItems", True)(0), ListView).Items)
+            ' Hiding one toolbar leaves the others showing above the panels.
+            Dim view As ToolStripMenuItem = CType(CType(second.Controls.Find("mnuMain", True)(0), MenuStrip).Items("mnuView"), ToolStripMenuItem)
+            Dim panelsToolbar As ToolStripItem = view.DropDownItems("mnuView_ShowPanelToolbar")
+            panelsToolbar.PerformClick()
+            Application.DoEvents()
+            Assert.True(CType(second.Controls.Find("tsContainer", True)(0), ToolStripContainer).ContentPanel.Top >= second.Controls.Find("tbSearchStrip", True)(0).Bottom)
+            panelsToolbar.PerformClick()
         Finally
             second.Close()
         End Try
