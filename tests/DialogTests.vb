@@ -30,9 +30,9 @@ Public Class DialogTests
         End Try
     End Sub
 
-    Private Shared Sub Raise(owner As Object, handler As String)
-        owner.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(owner, New Object() {owner, EventArgs.Empty})
-    End Sub
+    Private Shared Function Friendly(Of T)(owner As Object, name As String) As T
+        Return CType(owner.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner), T)
+    End Function
 
     Private Shared Sub WaitFor(done As Func(Of Boolean))
         Dim stopAt As Date = Now.AddSeconds(20)
@@ -56,7 +56,7 @@ Public Class DialogTests
         dlg.Show()
         dlg.SetDesktopLocation(wa.Width - 352, wa.Height)
         WaitFor(Function() dlg.Top = wa.Bottom - dlg.Height)
-        Raise(dlg, "btnClose_Click")
+        Friendly(Of Button)(dlg, "btnClose").PerformClick()
         Dim slid As Boolean = False
         WaitFor(Function()
                     slid = slid OrElse (Not dlg.IsDisposed AndAlso dlg.Top > wa.Bottom - dlg.Height)
@@ -69,7 +69,7 @@ Public Class DialogTests
         dlg.SetDesktopLocation(wa.Width - 352, wa.Height)
         WaitFor(Function() dlg.Top = wa.Bottom - dlg.Height)
         dlg.Top -= 100
-        Raise(dlg, "btnClose_Click")
+        Friendly(Of Button)(dlg, "btnClose").PerformClick()
         Application.DoEvents()
         Thread.Sleep(50)
         Application.DoEvents()
@@ -84,7 +84,8 @@ Public Class DialogTests
         _main._allFeeds(0).Title = "My soups"
 
         Using prefs As New FeedPreferencesPanel(_main, id, True)
-            Raise(prefs, "btnRestoreTitle_Click")
+            prefs.Show()
+            Friendly(Of Button)(prefs, "btnRestoreTitle").PerformClick()
         End Using
 
         Assert.Equal("Chowder", _main._allFeeds(0).Title)

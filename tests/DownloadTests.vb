@@ -223,7 +223,7 @@ Public Class DownloadTests
         _main._persistentDownloadMonitorPanel.DownloadEnclosures(Nothing, lf.FeedID, lfi.ItemID)
         WaitFor(Function() File.Exists(lf.LocalDirectory & "\ep1.mp3"))
 
-        GetType(DownloadMonitorPanel).GetMethod("btnCancelAll_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(_main._persistentDownloadMonitorPanel, New Object() {Nothing, EventArgs.Empty})
+        CType(GetType(DownloadMonitorPanel).GetProperty("btnCancelAll", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(_main._persistentDownloadMonitorPanel), ToolStripButton).PerformClick()
         Dim settle As Date = Now.AddSeconds(1)
         Do While Now < settle
             Application.DoEvents()

@@ -78,8 +78,9 @@ Public Class FeedTests
         Return CType(owner.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(owner), T)
     End Function
 
-    Private Shared Sub Raise(owner As Object, handler As String, Optional e As EventArgs = Nothing)
-        owner.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(owner, New Object() {owner, If(e, EventArgs.Empty)})
+    ''' <summary>A click on the list's column header: the ListView raises ColumnClick to the handlers joined to it.</summary>
+    Private Shared Sub ColumnClick(lv As ListView, col As Integer)
+        GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lv, New Object() {New ColumnClickEventArgs(col)})
     End Sub
 
     ''' <summary>
@@ -185,16 +186,15 @@ Public Class FeedTests
         Dim id As Integer = CInt(lv.Items(0).Tag)
 
         lv.Items(0).Selected = True
-        Raise(fip, "lvFeedItems_SelectedIndexChanged")
         Assert.Equal(1, Rows(Of dsHappyFish.itemsRow)(StoredItems()).Single(Function(r) r.itemid = id).isread)
         Assert.Equal("Test Feed (1)", fip.Text)
 
-        Raise(fip, "tsmiMarkSelectedUnread_Click")
+        Friendly(Of ToolStripMenuItem)(fip, "tsmiMarkSelectedUnread").PerformClick()
         Assert.Equal(0, Rows(Of dsHappyFish.itemsRow)(StoredItems()).Single(Function(r) r.itemid = id).isread)
         Assert.Equal("Test Feed (2)", Tree.Nodes.Find("f" & feedID, True).Single().Text)
 
-        Raise(fip, "tsmiSelectAll_Click")
-        Raise(fip, "tsmiDeleteCheckedItems_Click")
+        Friendly(Of ToolStripMenuItem)(fip, "tsmiSelectAll").PerformClick()
+        Friendly(Of ToolStripMenuItem)(fip, "tsmiDeleteCheckedItems").PerformClick()
         Assert.Equal(0, lv.Items.Count)
         Assert.All(Rows(Of dsHappyFish.itemsRow)(StoredItems()), Sub(r) Assert.Equal(1, r.deleted))
     End Sub
@@ -208,9 +208,9 @@ Public Class FeedTests
         Dim col As Integer = lv.Columns.Cast(Of ColumnHeader)().Single(Function(c) c.Text = "Title").Index
         Dim titles = Function() lv.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(col).Text).ToArray()
 
-        Raise(fip, "lvFeedItems_ColumnClick", New ColumnClickEventArgs(col))
+        ColumnClick(lv, col)
         Assert.Equal({"Apple pie", "Banana bread"}, titles())
-        Raise(fip, "lvFeedItems_ColumnClick", New ColumnClickEventArgs(col))
+        ColumnClick(lv, col)
         Assert.Equal({"Banana bread", "Apple pie"}, titles())
     End Sub
 

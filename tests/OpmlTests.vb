@@ -65,9 +65,9 @@ Public Class OpmlTests
         Return CType(owner.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(owner), T)
     End Function
 
-    ''' <summary>A click on the control that handler answers (the viewer is not on screen).</summary>
-    Private Shared Sub Raise(owner As Object, handler As String)
-        owner.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(owner, New Object() {owner, EventArgs.Empty})
+    ''' <summary>A click on the button: it raises Click to the handlers joined to it (PerformClick does nothing while the viewer is not on screen).</summary>
+    Private Shared Sub Click(owner As Object, button As String)
+        GetType(Button).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Friendly(Of Button)(owner, button), New Object() {EventArgs.Empty})
     End Sub
 
     ''' <summary>
@@ -118,10 +118,10 @@ Public Class OpmlTests
         Dim tree As TreeView = Friendly(Of TreeView)(viewer, "tvOPML")
 
         Answering(Nothing, Sub()
-                               Raise(viewer, "btnView_Click")
+                               Click(viewer, "btnView")
                                Assert.Equal(3, tree.Nodes(0).Nodes.Count)
-                               Raise(viewer, "cmSelectAll_Click")
-                               Raise(viewer, "btnAddFeeds_Click")
+                               Friendly(Of ToolStripMenuItem)(viewer, "cmSelectAll").PerformClick()
+                               Click(viewer, "btnAddFeeds")
                                Dim until As Date = Now.AddSeconds(30)
                                Do While Not tree.Enabled AndAlso Now < until
                                    Application.DoEvents()
