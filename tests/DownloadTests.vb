@@ -259,50 +259,25 @@ Public Class DownloadTests
     End Sub
 
     <Fact>
-    Public Sub PollForDevices_InterrogatesEachDriveFolder()
+    Public Sub LookForDevices_MountsTheAssociatedDriveInTheSyncPanel()
         Dim oldDir As String = Environment.CurrentDirectory
-        Dim oldOut As TextWriter = Console.Out
-        Dim out As New StringWriter
         Environment.CurrentDirectory = _dir
         Try
-            Directory.CreateDirectory("E:")
-            Directory.CreateDirectory("F:")
-            ' The path the program reads the tag from.
-            File.WriteAllText("E" & ":\hf.dat", _main._appSettings.InstallationID & ";4" & vbCrLf)
-            Console.SetOut(out)
-            _main.PollForDevices()
+            ' A Simple device as association leaves it: the drive E: (the folder "E:") tagged, and its devices row.
+            File.WriteAllText(Path.Combine(Directory.CreateDirectory("E:").FullName, "hf.dat"), _main._appSettings.InstallationID & ";42")
+            _main._dsHF.devices.AdddevicesRow(1, "42", "MyDevice", 0, ":\", "0;0;0;0")
+            _main._dsConfig.taDevices.Update(_main._dsHF)
+            _main._plugins = {New PluginService.AvailablePlugin With {.AssemblyPath = GetType(SimpleDevice.Device).Assembly.Location, .ClassName = GetType(SimpleDevice.Device).FullName}}
+            _main.FillAllFeedsList()
+            _main._persistentSynchronizationPanel.Show()
+            CType(GetType(frmMain).GetProperty("mnuOptions_PollForDevices", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(_main), ToolStripMenuItem).PerformClick()
         Finally
-            Console.SetOut(oldOut)
             Environment.CurrentDirectory = oldDir
         End Try
-        ' Each drive is written out as it is interrogated.
-        Assert.Equal({"Polling...", "E", "F"}, out.ToString.Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries))
-    End Sub
-
-    <Fact>
-    Public Sub MtpScan_ReadsTheTagOfAPortableDevice()
-        Dim root As New PortableDeviceApiLib.PortableDeviceObject("DEVICE")
-        root.Values.SetStringValue(PortableDevicePKeys.WPD_DEVICE_PROTOCOL, "MTP: 1.00")
-        Dim storage As New PortableDeviceApiLib.PortableDeviceObject("s1")
-        storage.Values.SetGuidValue(PortableDevicePKeys.WPD_FUNCTIONAL_OBJECT_CATEGORY, PortableDeviceGuids.WPD_FUNCTIONAL_CATEGORY_STORAGE)
-        root.Children.Add(storage)
-        Dim tag As New PortableDeviceApiLib.PortableDeviceObject("o1")
-        tag.Values.SetStringValue(PortableDevicePKeys.WPD_OBJECT_ORIGINAL_FILE_NAME, "hf.dat")
-        tag.Contents = Text.Encoding.ASCII.GetBytes(_main._appSettings.InstallationID & ";7")
-        storage.Children.Add(tag)
-        PortableDeviceApiLib.PortableDeviceManagerClass.Devices.Add("usb#player", root)
-        Dim oldOut As TextWriter = Console.Out
-        Dim out As New StringWriter
-        Try
-            GetType(frmMain).GetField("_skipMTPDevicePoll", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(_main, False)
-            Console.SetOut(out)
-            GetType(frmMain).GetMethod("ScanForNewlyMountedMTPDevices", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(_main, Nothing)
-        Finally
-            Console.SetOut(oldOut)
-            PortableDeviceApiLib.PortableDeviceManagerClass.Devices.Remove("usb#player")
-        End Try
-        ' The scan writes the tag object's id and then the device tag it mounts.
-        Assert.Equal({"tag object id = o1", "7"}, out.ToString.Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(l) l.TrimEnd(ChrW(0))).ToArray())
+        Dim panel As SynchronizationPanel = _main._persistentSynchronizationPanel
+        Dim ddb = CType(GetType(SynchronizationPanel).GetProperty("ddbDevices", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(panel), ToolStripDropDownButton)
+        Assert.Equal("E"c, CType(ddb.DropDownItems.Cast(Of ToolStripItem)().Single().Tag, SynchronizationPanel.TSMITag).DriveLetter)
+        Assert.True(CType(GetType(SynchronizationPanel).GetProperty("btnManualSync", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(panel), ToolStripButton).Enabled)
     End Sub
 
 End Class

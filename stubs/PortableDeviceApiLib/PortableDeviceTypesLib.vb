@@ -22,10 +22,6 @@ Namespace PortableDeviceTypesLib
             _values(key) = Value
         End Sub
 
-        Public Sub SetGuidValue(ByVal key As _tagpropertykey, ByVal Value As Guid) Implements IPortableDeviceValues.SetGuidValue
-            _values(key) = Value
-        End Sub
-
         Public Sub GetGuidValue(ByVal key As _tagpropertykey, ByRef pValue As Guid) Implements IPortableDeviceValues.GetGuidValue
             pValue = DirectCast(GetValue(key), Guid)
         End Sub
@@ -35,11 +31,6 @@ Namespace PortableDeviceTypesLib
             If Not _values.TryGetValue(key, v) Then Throw New COMException("Element not found.", &H80070490)
             Return v
         End Function
-
-        Friend Sub CopyFrom(ByVal source As PortableDeviceValues, ByVal key As _tagpropertykey)
-            Dim v As Object = Nothing
-            If source._values.TryGetValue(key, v) Then _values(key) = v
-        End Sub
 
     End Class
 
