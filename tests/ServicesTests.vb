@@ -25,12 +25,13 @@ Public Class ServicesTests
         settings("HappyFish_net_meldavo_hferrorreport") = "http://127.0.0.1:" & port & "/webservices/hferrorreport.asmx"
     End Sub
 
-    ''' <summary>Closes the modal message boxes that the code under test shows.</summary>
-    Private Shared Function StartClosingMessageBoxes() As Timer
+    ''' <summary>Closes the modal message boxes that the code under test shows, adding their captions to shown.</summary>
+    Private Shared Function StartClosingMessageBoxes(Optional ByVal shown As List(Of String) = Nothing) As Timer
         Dim closer As New Timer()
         closer.Interval = 100
         AddHandler closer.Tick, Sub()
                                     For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
+                                        If shown IsNot Nothing Then shown.Add(f.Text)
                                         f.Close()
                                     Next
                                 End Sub
@@ -50,7 +51,12 @@ Public Class ServicesTests
         Try
             UseServer(port)
             Using main As New HappyFish.frmMain()
-                GetType(HappyFish.frmMain).GetMethod("CheckForApplicationUpdate", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(main, New Object() {True})
+                Dim shown As New List(Of String)
+                Dim closer As Timer = StartClosingMessageBoxes(shown)
+                CType(GetType(HappyFish.frmMain).GetProperty("mnuHelp_Updates", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(main), ToolStripMenuItem).PerformClick()
+                closer.Stop()
+                ' A server not reached shows no box.
+                Assert.Equal({If(serverHasNewer, "Newer version available...", "You are up to date...")}, shown.ToArray())
                 Dim niUpdate As NotifyIcon = GetType(HappyFish.frmMain).GetField("_niUpdate", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(main)
                 Assert.Equal(serverHasNewer, niUpdate.Icon IsNot Nothing)
                 niUpdate.Visible = False
