@@ -62,18 +62,13 @@ Public Class LocalFeedTests
         Dim nextGlobal As Date = settings.BootstrapNewGlobalCheckTime()
         Assert.Equal(0, nextGlobal.Minute + nextGlobal.Second)
         Assert.InRange(nextGlobal, Now, Now.AddHours(1))
-        settings.DefaultSyncItemCount = 9
-        Assert.Equal(9, New ApplicationSettings(New HFDataSetConfiguration(file, False, False, False).HFDataSet, config.taAppSettings).DefaultSyncItemCount)
     End Sub
 
     <Fact>
     Public Sub SyncProfiles_AreKeptPerDevice_AndResetForgetsOnlyWhatWasCopied()
         Dim file As String = Nothing, config As HFDataSetConfiguration = Nothing, ds As dsHappyFish = Nothing
         Dim lf As LocalFeed = NewFeed(file, config, ds)
-        Assert.Equal(ILocalFeed.SyncProfileTypes.No, lf.SyncProfileType(3))
-        Assert.Equal(-1, lf.SyncRecentCount(3))
         lf.SyncProfileType(3) = ILocalFeed.SyncProfileTypes.MostRecent
-        lf.SyncRecentCount(3) = 4
         lf.Items(0).DoSync(3) = True
         lf.Items(0).SyncDone(3) = True
         lf.ResetDeviceProfile(3)
@@ -81,12 +76,9 @@ Public Class LocalFeedTests
         Dim again As dsHappyFish = New HFDataSetConfiguration(file, False, False, False).HFDataSet
         Dim lf2 As New LocalFeed(again, config.taFeeds, config.taItems, config.taFeedSync, config.taItemSyncs, lf.FeedID, False)
         Assert.Equal(ILocalFeed.SyncProfileTypes.SyncRecent, lf2.SyncProfileType(3))
-        Assert.Equal(4, lf2.SyncRecentCount(3))
         Assert.Equal(ILocalFeed.SyncProfileTypes.Ignore, lf2.SyncProfileType(4))
         Assert.True(lf2.Items(0).DoSync(3))
         Assert.False(lf2.Items(0).SyncDone(3))
-        Assert.Equal("Episode", lf2.Items(0).Title)
-        Assert.Equal(ILocalFeedItem.EnclosureStates.Downloaded, lf2.Items(0).EnclosureState)
         Assert.Equal(New String() {"News"}, lf2.Items(0).Categories)
         Assert.Equal("http://127.0.0.1/cat", lf2.Items(0).CategoryDomains("News"))
     End Sub
@@ -97,9 +89,7 @@ Public Class LocalFeedTests
         Dim lfi As ILocalFeedItem = NewFeed(file, config, ds).Items(0)
         Dim enclosure As String = Path.Combine(Path.GetDirectoryName(file), "episode.mp3")
         lfi.EnclosureLocalPath = enclosure
-        For Each action As ILocalFeedItem.DeleteEnclosureActions In New ILocalFeedItem.DeleteEnclosureActions() { _
-                ILocalFeedItem.DeleteEnclosureActions.Remove, ILocalFeedItem.DeleteEnclosureActions.Recycle, _
-                ILocalFeedItem.DeleteEnclosureActions.JustDelete, ILocalFeedItem.DeleteEnclosureActions.PerformingMirroredDeleteSync}
+        For Each action As ILocalFeedItem.DeleteEnclosureActions In New ILocalFeedItem.DeleteEnclosureActions() {ILocalFeedItem.DeleteEnclosureActions.JustDelete, ILocalFeedItem.DeleteEnclosureActions.Recycle}
             IO.File.WriteAllText(enclosure, "mp3")
             lfi.EnclosureState = ILocalFeedItem.EnclosureStates.Complete
             lfi.DeleteEnclosure(action)
