@@ -280,7 +280,7 @@ Public Class Device
                     If dra.Length = 0 Then
                         Dim osear As New ManagementObjectSearcher("SELECT * FROM Win32_LogicalDisk")
                         For Each o As ManagementObject In osear.Get
-                            Dim d As New DriveInfo(CStr(o("DeviceID")) & "\")
+                            Dim d As ManagementObject = o
                             Dim s As String = d.GetVolumeName
                             Dim n As String = potentialConnectedDevices(i).ToString
                             If n.Length > 11 Then n = n.Substring(0, 11)
@@ -301,7 +301,7 @@ Public Class Device
                     If dra.Length = 0 Then
                         Dim osear As New ManagementObjectSearcher("SELECT * FROM Win32_LogicalDisk")
                         For Each o As ManagementObject In osear.Get
-                            Dim d As New DriveInfo(CStr(o("DeviceID")) & "\")
+                            Dim d As ManagementObject = o
                             Dim s As String = d.GetVolumeName
                             Dim n As String = potentialConnectedDevices(i).ToString
                             If n.Length > 11 Then n = n.Substring(0, 11)
@@ -385,7 +385,7 @@ Public Class Device
                 'just overwrite existing tag
                 _deviceTagState = DeviceTagStates.CreatedNewTag
                 Dim sw As New StreamWriter(tagFile.OpenWrite)
-                tagFile.Attributes = FileAttributes.Hidden
+                File.SetAttributes(tagFile.FullName, FileAttributes.Hidden)
                 ' The installation ID prefix lets another installation recognise the device as
                 ' already claimed; the tag part links the drive to one devices row.
                 sw.Write(_installationID & ";" + DeviceTag)
@@ -432,7 +432,7 @@ Public Class Device
             'I'm clean!
             _deviceTagState = DeviceTagStates.CreatedNewTag
             Dim sw As New StreamWriter(tagFile.OpenWrite)
-            tagFile.Attributes = FileAttributes.Hidden
+            File.SetAttributes(tagFile.FullName, FileAttributes.Hidden)
             sw.Write(_installationID & ";" + DeviceTag)
             sw.Close()
             Return DeviceTag

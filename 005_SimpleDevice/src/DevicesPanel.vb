@@ -97,7 +97,7 @@ Public Class DevicesPanel
     Private Sub rbSyncToRoot_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         txtDeviceSubDir.Enabled = False
     End Sub
-    Private Sub txtDeviceSubDir_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtDeviceSubDir_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtDeviceSubDir.KeyPress
 
         If CType(e.KeyChar, String) = "\" Then
             If txtDeviceSubDir.Text.Trim = "" Then

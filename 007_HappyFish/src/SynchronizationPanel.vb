@@ -420,6 +420,11 @@ Public Class SynchronizationPanel
                 CType(tsmi.Tag, TSMITag).DriveLetter = "0"
                 tsmi.Image = ilIcon.Images(0)
                 System.Console.WriteLine(tmpDevice.Name & " mounted")
+                ' _selectedDevice is a copy made by SelectDevice before this mark: it takes the mark too.
+                If (Not _selectedDevice Is Nothing) AndAlso (tmpDevice Is _selectedDevice.Device) Then
+                    _selectedDevice.DriveLetter = "0"
+                    btnManualSync.Enabled = True
+                End If
                 'If the device is set to autosync then start the process.
                 If tmpDevice.AutoSync Then
                     ManageDeviceSynchronization(CType(tsmi.Tag, TSMITag), False)

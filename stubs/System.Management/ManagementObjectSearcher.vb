@@ -1,7 +1,8 @@
 ' Stand-in for System.Management (WMI, Windows Management Instrumentation). Only the query the
 ' program and its plug-ins make is answered: "SELECT * FROM Win32_LogicalDisk", listing the drives.
 ' A drive is a folder named like "E:" in the working folder, which is where a path such as
-' "E:\hf.dat" is found when the program runs off Windows.
+' "E:\hf.dat" is found when the program runs off Windows. Its volume label (VolumeName) is the
+' text of the file label.txt in that folder; a drive without that file has no label ("").
 Imports System.IO
 Imports System.Text.RegularExpressions
 
@@ -30,6 +31,8 @@ Namespace System.Management
                 If Regex.IsMatch(name, "^[A-Za-z]:$") Then
                     Dim o As New ManagementObject()
                     o.Properties("DeviceID") = name.ToUpperInvariant()
+                    Dim label As String = Path.Combine(d, "label.txt")
+                    o.Properties("VolumeName") = If(File.Exists(label), File.ReadAllText(label).Trim(), "")
                     disks.Add(o)
                 End If
             Next

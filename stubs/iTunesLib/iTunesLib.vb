@@ -2,8 +2,9 @@
 ' the iPod and iTunes device plug-ins call. It is plain .NET: one library (the "Library" source),
 ' an iPod source for each iPod configured in its state file, their playlists and tracks, and one
 ' encoder (MP3). Its state is shared by every instance in the process and kept in iTunesLib.xml in
-' the working folder, so the library outlives a run as the real one does. An attached iPod is
-' configured by adding <source kind="IPod" name="(its name)" /> to that file.
+' the working folder (read again when the working folder changes), so the library outlives a run as
+' the real one does. An attached iPod is configured by adding <source kind="IPod" name="(its name)" />
+' to that file.
 Imports System.IO
 Imports System.Runtime.InteropServices
 
@@ -208,8 +209,8 @@ Friend Class PlaylistData
 End Class
 
 ''' <summary>
-''' The one state of the process: read from iTunesLib.xml in the working folder on first use and
-''' written back after each change.
+''' The one state of the process: read from iTunesLib.xml in the working folder on first use (and
+''' again when the working folder has changed) and written back after each change.
 ''' </summary>
 Friend NotInheritable Class Store
     Public Shared ReadOnly Lock As New Object
@@ -249,8 +250,9 @@ Friend NotInheritable Class Store
 
     Private Shared Sub Load()
         SyncLock Lock
-            If _sources IsNot Nothing Then Return
-            _filePath = Path.Combine(Environment.CurrentDirectory, "iTunesLib.xml")
+            Dim filePath As String = Path.Combine(Environment.CurrentDirectory, "iTunesLib.xml")
+            If _sources IsNot Nothing AndAlso filePath = _filePath Then Return
+            _filePath = filePath
             _sources = New List(Of SourceData)
             Dim doc As New Xml.XmlDocument
             If File.Exists(_filePath) Then doc.Load(_filePath)
