@@ -131,11 +131,7 @@ Public Class DeviceTests
         Dim device As New SimpleDevice.Device
         device.Initialize(_parent, _feeds, _ds, _config.taDevices, InstallationID)
         ' The folder dialog, then the new device's settings dialog, are answered as a user would.
-        Dim answer As New Timer With {.Interval = 300}
-        AddHandler answer.Tick, Sub() AnswerDialogs(Path.Combine(_dir, "E:"))
-        answer.Start()
-        device.AssociateDevice()
-        answer.Stop()
+        Answering(Path.Combine(_dir, "E:"), AddressOf device.AssociateDevice)
 
         Dim tag() As String = IO.File.ReadAllText(Path.Combine(_dir, "E:", "hf.dat")).Split(";"c)
         Assert.Equal(InstallationID, tag(0))
@@ -145,10 +141,22 @@ Public Class DeviceTests
         Assert.Equal(New Integer() {_ds.devices(0).deviceid}, _parent.Finished.ToArray)
     End Sub
 
+    ''' <summary>Runs the job while a timer answers its dialogs.</summary>
+    Private Shared Sub Answering(ByVal folder As String, ByVal job As Action)
+        Dim answer As New Timer With {.Interval = 300}
+        AddHandler answer.Tick, Sub() AnswerDialogs(folder)
+        answer.Start()
+        job()
+        answer.Stop()
+    End Sub
+
     Private Shared Sub AnswerDialogs(ByVal folder As String)
         For Each f As Form In Application.OpenForms
-            If TypeOf f Is SimpleDevice.DevicesPanel Then
+            If f.GetType.Name = "DevicesPanel" Then
                 CType(f.Controls.Find("btnOK", True)(0), Button).PerformClick()
+                Return
+            ElseIf f.GetType.FullName.Contains("MessageBox") Then
+                f.Close()
                 Return
             End If
             For Each fi As Reflection.FieldInfo In f.GetType.GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
@@ -223,6 +231,47 @@ Public Class DeviceTests
         Assert.NotEqual(_feeds(0).Items(0).EnclosureLocalPath, track.Location)
         Sync(device, ILocalFeed.SyncProfileTypes.NoSync)
         Assert.Null(library.Search("Episode", iTunesLib.ITPlaylistSearchField.ITPlaylistSearchFieldAll))
+    End Sub
+
+    <Fact>
+    Public Sub IPodDevice_Associate_TagsTheDriveLabelledWithItsNameAndSyncPutsTheDownloadsOnIt()
+        IO.File.WriteAllText(Path.Combine(Directory.CreateDirectory("F:").FullName, "label.txt"), "FISHPOD")
+        IO.File.WriteAllText("iTunesLib.xml", "<iTunesLib><source kind=""IPod"" name=""FISHPOD""/></iTunesLib>")
+        Dim device As New iPodDevice.Device
+        device.Initialize(_parent, _feeds, _ds, _config.taDevices, InstallationID)
+        Answering(Nothing, AddressOf device.AssociateDevice)
+
+        Assert.Equal(InstallationID & ";" & _ds.devices(0).devicetag, IO.File.ReadAllText(Path.Combine(_dir, "F:", "hf.dat")))
+        Assert.Equal("FISHPOD", _ds.devices(0).name)
+        Assert.Equal(New Integer() {_ds.devices(0).deviceid}, _parent.Finished.ToArray)
+        Sync(device, ILocalFeed.SyncProfileTypes.All)
+        Dim onIPod As iTunesLib.IITPlaylist = New iTunesLib.iTunesApp().Sources.ItemByName("FISHPOD").Playlists.ItemByName("FISHPOD")
+        Assert.Equal(2, onIPod.Search("Episode", iTunesLib.ITPlaylistSearchField.ITPlaylistSearchFieldSongNames).Count)
+    End Sub
+
+    <Fact>
+    Public Sub ITunesDevice_CanBeSynchronizedRightAfterItIsAdded()
+        Dim main As New HappyFish.frmMain
+        main._dsConfig = _config
+        main._dsHF = _ds
+        main._appSettings = New HappyFish.ApplicationSettings(_ds, _config.taAppSettings)
+        main._allFeeds = _feeds
+        main._plugins = {New HappyFish.PluginService.AvailablePlugin With {.AssemblyPath = GetType(iTunesDevice.Device).Assembly.Location, .ClassName = "iTunesDevice.Device"}}
+        main._persistentSynchronizationPanel.Show()
+        Dim bar As ToolStrip = CType(main._persistentSynchronizationPanel.Controls.Find("tsSynchronization", True)(0), ToolStrip)
+        Answering(Nothing, AddressOf CType(bar.Items("ddbAddDevice"), ToolStripDropDownButton).DropDownItems(0).PerformClick)
+
+        Dim synchronize As ToolStripItem = bar.Items("btnManualSync")
+        Assert.True(synchronize.Enabled)
+        _feeds(0).SyncProfileType(_ds.devices(0).deviceid) = ILocalFeed.SyncProfileTypes.SyncNewest
+        synchronize.PerformClick()
+        Dim library As iTunesLib.IITPlaylist = New iTunesLib.iTunesApp().LibraryPlaylist
+        Dim until As Date = Now.AddSeconds(10)
+        Do While library.Search("Episode", iTunesLib.ITPlaylistSearchField.ITPlaylistSearchFieldAll) Is Nothing AndAlso Now < until
+            Application.DoEvents()
+        Loop
+        Assert.NotNull(library.Search("Episode one", iTunesLib.ITPlaylistSearchField.ITPlaylistSearchFieldSongNames))
+        main.Dispose()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
