@@ -255,7 +255,12 @@ Public Class FeedTests
         Answering("Cooking", Sub() _main._persistentFeedPanel.AddNewFeedGroup())
         Dim groupID As Integer = Rows(Of dsHappyFish.feedGroupsRow)(_main._dsHF.feedGroups).Single().feedgroupid
 
-        _main._persistentFeedPanel.GetType().GetMethod("MoveToGroup", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(_main._persistentFeedPanel, New Object() {feedID, False, groupID})
+        ' The menu is the feed's, opened over its node while the group is selected.
+        Tree.SelectedNode = Tree.Nodes.Find("g" & groupID, True).Single()
+        Dim at As Drawing.Point = Tree.Nodes.Find("f" & feedID, True).Single().Bounds.Location + New Drawing.Size(2, 2)
+        Cursor.Position = Tree.PointToScreen(at)
+        Friendly(Of ContextMenuStrip)(_main._persistentFeedPanel, "cmFeed").Show(Tree, at)
+        Friendly(Of ToolStripMenuItem)(_main._persistentFeedPanel, "tsmiMoveToGroup").DropDownItems.Cast(Of ToolStripItem)().Single(Function(i) i.Text = "Cooking").PerformClick()
 
         Dim groupNode As TreeNode = Tree.Nodes.Cast(Of TreeNode)().Single()
         Assert.Equal("Cooking", groupNode.Text)

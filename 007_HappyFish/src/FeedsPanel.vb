@@ -256,14 +256,16 @@ Public Class FeedsPanel
     End Function
 
     ''' <summary>
+    ''' The menu is for the node under the mouse (else the selected one), which it selects.
     ''' Feed entries show for a feed node; Move To Group also for a saved search; nothing for a group.
     ''' </summary>
     Private Sub cmFeed_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cmFeed.Opening
-        Dim tn As TreeNode = tvFeeds.SelectedNode
+        Dim tn As TreeNode = If(tvFeeds.GetNodeAt(tvFeeds.PointToClient(Control.MousePosition)), tvFeeds.SelectedNode)
         If tn Is Nothing OrElse tn.Name.StartsWith("g") Then
             e.Cancel = True
             Return
         End If
+        tvFeeds.SelectedNode = tn
         Dim isFeed As Boolean = tn.Name.StartsWith("f")
         tsmiCheckFeed.Visible = isFeed
         tsmiRefreshFeed.Visible = isFeed
