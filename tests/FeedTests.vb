@@ -162,6 +162,9 @@ Public Class FeedTests
     Public Sub Check_FindsItemAddedSince()
         Dim feedID As Integer = Subscribe()
         _rss = Rss(Item("Banana bread", "b1", "yellow cake"), Item("Apple pie", "a1", "red fruit"), Item("Cherry tart", "c1", "new"))
+        ' Keep the last 2 items: the check that brings the third deletes the first.
+        _main._allFeeds(0).AutoDeleteType = HFInterfaces.IApplicationSettings.AutoDeleteTypes.HISTORY_SIZE
+        _main._allFeeds(0).KeepCount = 2
 
         _main.ManageFeedCheck(New FeedCheckArguments(feedID, True))
         Dim until As Date = Now.AddSeconds(30)
@@ -172,7 +175,8 @@ Public Class FeedTests
 
         Assert.Contains("Cherry tart", Rows(Of dsHappyFish.itemsRow)(StoredItems()).Select(Function(r) r.title))
         Assert.Equal(3, StoredItems().Count)
-        Assert.Equal("Test Feed (3)", Tree.Nodes.Find("f" & feedID, True).Single().Text)
+        Assert.Equal(1, Rows(Of dsHappyFish.itemsRow)(StoredItems()).Count(Function(r) r.deleted = 1))
+        Assert.Equal("Test Feed (2)", Tree.Nodes.Find("f" & feedID, True).Single().Text)
     End Sub
 
     <Fact>

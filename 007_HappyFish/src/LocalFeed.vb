@@ -50,7 +50,8 @@ Public Class LocalFeed
 
     ''' <summary>
     ''' Re-reads the feed after a check: items that are still in the table keep their objects,
-    ''' new rows get new LocalFeedItems and removed ones are dropped; the categories are read again.
+    ''' bound again to the table's current rows; new rows get new LocalFeedItems and removed ones
+    ''' are dropped; the categories are read again.
     ''' </summary>
     Public Sub Refresh() Implements ILocalFeed.Refresh
         _drwFeed = CType(_dsHF.feeds.Select("feedid = '" & _feedID & "'"), dsHappyFish.feedsRow())(0)
@@ -69,6 +70,7 @@ Public Class LocalFeed
         Dim items As New List(Of ILocalFeedItem)
         For Each itemRow As dsHappyFish.itemsRow In itemRows
             If known.ContainsKey(itemRow.itemid) Then
+                known(itemRow.itemid).Initialize(_dsHF, _taItems, _taItemSyncs, itemRow.itemid)
                 items.Add(known(itemRow.itemid))
             Else
                 items.Add(New LocalFeedItem(_dsHF, _taItems, _taItemSyncs, itemRow.itemid))
