@@ -106,6 +106,12 @@ Public Class OpmlTests
 
     <Fact>
     Public Sub Import_SubscribesTheCheckedFeeds()
+        ' A feed already subscribed, whose row each add refills.
+        Dim subscribed As dsHappyFish.feedsRow = _main._dsHF.feeds.NewfeedsRow()
+        subscribed.feedURL = _url & "old.xml" : subscribed.title = "Old"
+        _main._dsHF.feeds.AddfeedsRow(subscribed)
+        _main.UpdateAndFillFeeds()
+        _main.FillAllFeedsList()
         Dim file As String = Path.Combine(_dir, "list.opml")
         IO.File.WriteAllText(file, "<?xml version=""1.0""?><opml version=""1.1""><head><title>Mine</title></head><body><outline text=""Folder"">" &
                              "<outline text=""One"" xmlUrl=""" & _url & "one.xml""/><outline text=""Two"" xmlUrl=""" & _url & "two.xml?a=1&amp;b=2""/>" &
@@ -130,9 +136,11 @@ Public Class OpmlTests
                            End Sub)
 
         Dim feeds = _main._dsHF.feeds.Rows.Cast(Of dsHappyFish.feedsRow)()
-        Assert.Equal({"One|" & _url & "one.xml", "Two|" & _url & "two.xml?a=1&b=2"}, feeds.Select(Function(r) r.title & "|" & r.feedURL).OrderBy(Function(s) s).ToArray())
+        Assert.Equal({"Old|" & _url & "old.xml", "One|" & _url & "one.xml", "Two|" & _url & "two.xml?a=1&b=2"}, feeds.Select(Function(r) r.title & "|" & r.feedURL).OrderBy(Function(s) s).ToArray())
         Dim feedTree As TreeView = Friendly(Of TreeView)(_main._persistentFeedPanel, "tvFeeds")
-        Assert.Equal(2, feeds.Count(Function(r) feedTree.Nodes.Find("f" & r.feedid, True).Length = 1))
+        Assert.Equal(3, feeds.Count(Function(r) feedTree.Nodes.Find("f" & r.feedid, True).Length = 1))
+        ' The tree is laid out again: each node has a row of its own.
+        Assert.Equal(3, feedTree.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Bounds.Y).Distinct().Count())
         Dim failed = CType(GetType(OPMLViewer).GetField("_failedRegistrations", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(viewer), List(Of String))
         Assert.Equal({"Gone (" & _url & "gone.xml)"}, failed.ToArray())
     End Sub

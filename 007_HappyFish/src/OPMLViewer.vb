@@ -202,8 +202,8 @@ Public Class OPMLViewer
             _failedRegistrations.Add(checkedNode.Text)
         Else
             _newFeedsAdded = True
+            _caller.Invoke(New MethodInvoker(AddressOf _caller.FillAllFeedsList))
             If _configureFeedOnAdd Then
-                _caller.Invoke(New MethodInvoker(AddressOf _caller.FillAllFeedsList))
                 Me.Invoke(New ShowFeedConfigDialogDelegate(AddressOf ShowFeedConfigDialog), New Object() {newFeedID})
             End If
         End If
