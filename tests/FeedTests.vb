@@ -288,6 +288,7 @@ Public Class FeedTests
 
     <Fact>
     Public Sub ShowSpecificItem_SelectsAndReadsIt()
+        _rss = Rss(Item("Apple pie", "a1", "red fruit").Replace("</item>", "<author>a5@x.org</author><pubDate>Mon, 01 Jan 2024 10:00:00 GMT</pubDate></item>"))
         Subscribe()
 
         _main._persistentFeedPanel.ShowSpecificItem("Apple pie")
@@ -295,6 +296,67 @@ Public Class FeedTests
         Dim lv As ListView = Friendly(Of ListView)(_main._persistentFeedItemsPanel, "lvFeedItems")
         Assert.Equal("Apple pie", lv.SelectedItems(0).SubItems(1).Text)
         Assert.Equal(1, Rows(Of dsHappyFish.itemsRow)(StoredItems()).Single(Function(r) r.title = "Apple pie").isread)
+        ' The item page names the author and the date.
+        Dim page As String = CStr(GetType(FeedItemsPanel).GetField("_tempHTMLFilePath", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(_main._persistentFeedItemsPanel))
+        Assert.Contains("posted by: a5@x.org on " & New Date(2024, 1, 1, 10, 0, 0, DateTimeKind.Utc).ToLocalTime().ToString(), File.ReadAllText(page))
+    End Sub
+
+    <Fact>
+    Public Sub QuickSearch_OnItemCategoryAlone_ListsTheItemsInIt()
+        _rss = Rss(Item("Banana bread", "b1", "yellow cake").Replace("</item>", "<category>Baking</category></item>"), Item("Apple pie", "a1", "red fruit"))
+        Subscribe()
+        For Each name As String In {"tsmiQuickSearchTitle", "tsmiQuickSearchDescription", "tsmiQuickSearchAuthor", "tsmiQuickSearchItemCategory"}
+            Friendly(Of ToolStripMenuItem)(_main, name).Checked = name.EndsWith("Category")
+        Next
+        Friendly(Of ToolStripComboBox)(_main, "cboQuickSearchString").Text = "Baking"
+
+        Friendly(Of ToolStripButton)(_main, "tsbQuickSearch").PerformClick()
+
+        Dim lv As ListView = Friendly(Of ListView)(_main._persistentFeedItemsPanel, "lvFeedItems")
+        Assert.Equal("Banana bread", lv.Items.Cast(Of ListViewItem)().Single().SubItems(1).Text)
+    End Sub
+
+    <Fact>
+    Public Sub DownloadedItem_OpensOnDoubleClick_AndIsNotFetchedAgain()
+        Dim feedID As Integer = Subscribe()
+        Dim lfi As HFInterfaces.ILocalFeedItem = _main._allFeeds(0).Items.Single(Function(i) i.Title = "Apple pie")
+        lfi.EnclosureURL = _url & "pie.mp3"
+        lfi.EnclosureLocalPath = Path.Combine(Path.GetDirectoryName(_file), "pie.mp3")
+        File.WriteAllText(lfi.EnclosureLocalPath, "mp3")
+        lfi.EnclosureState = HFInterfaces.ILocalFeedItem.EnclosureStates.Downloaded
+        Dim fip As FeedItemsPanel = _main._persistentFeedItemsPanel
+        fip.ShowFeedItems(Tree.Nodes.Find("f" & feedID, True).Single(), False)
+        Dim lv As ListView = Friendly(Of ListView)(fip, "lvFeedItems")
+        lv.Items.Cast(Of ListViewItem)().Single(Function(i) i.SubItems(1).Text = "Apple pie").Selected = True
+
+        Friendly(Of ToolStripMenuItem)(fip, "tsmiGetCheckedEnclosures").PerformClick()
+        Assert.Equal(0, Friendly(Of GlacialComponents.Controls.GlacialList)(_main._persistentDownloadMonitorPanel, "glvDownloads").Items.Count)
+
+        ' A double-click opens the file; Mono has none to open it with, and the program says so.
+        Dim boxes As New List(Of String)
+        Using t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Modal AndAlso Not boxes.Contains(o.Text)).ToArray()
+                                       boxes.Add(f.Text)
+                                       f.BeginInvoke(New MethodInvoker(AddressOf f.Close))
+                                   Next
+                               End Sub
+            t.Start()
+            lv.GetType().GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lv, New Object() {EventArgs.Empty})
+        End Using
+        Assert.Equal({"Error opening file..."}, boxes.ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub HideReadItems_NewTabTellsTheSetting()
+        _main._appSettings.ShowUnreadOnly = True
+        _main._dockPanel.CreateControl() ' made as on the shown main window
+
+        Friendly(Of ToolStripMenuItem)(_main, "mnuFile_NewBrowsingTab").PerformClick()
+
+        Dim tab As FeedItemsPanel = _main._dockPanel.Contents.OfType(Of FeedItemsPanel)().Last()
+        Assert.NotSame(_main._persistentFeedItemsPanel, tab)
+        Assert.Equal("Show Read Items", Friendly(Of ToolStripButton)(tab, "btnHideReadItems").Text)
     End Sub
 
 End Class

@@ -111,9 +111,9 @@ Partial Public Class FeedItemsPanel
                         If Not pubdate = "" Then
                             If author = "" Then
                                 itemdates = "posted: " & pubdate
+                            Else
+                                itemdates = itemdates & " on " & pubdate
                             End If
-                        Else
-                            itemdates = itemdates & " on " & pubdate
                         End If
                         Dim oFile As FileStream = New FileStream(_tempHTMLFilePath, FileMode.Create)
                         Dim oWriter As StreamWriter = New StreamWriter(oFile)

@@ -285,20 +285,17 @@ Partial Public Class FeedItemsPanel
                     For iSecondLoop = 0 To Me._caller._allFeeds(iFirstLoop).Items.Length - 1
                         If Me._caller._allFeeds(iFirstLoop).Items(iSecondLoop).ItemID = CInt(iItem.Tag) Then
 
-                            ' Pre-1.2.x only supported download of one enclosure.  iImageIndex of 2 is the
-                            ' default for an item that has no enclosure.
+                            ' Pre-1.2.x only supported download of one enclosure.  iImageIndex of 1 is the
+                            ' default for an item whose enclosure is not downloaded.
                             ' What we do to check here is see if there missing any enclosure.  If there
                             ' are just download them all.
 
                             Dim IsEnclosureMissing As Boolean
 
-                            ' The file's own comment says image index 2 marks an item with no
-                            ' downloaded enclosure. A download is requested when the index is
-                            ' 2, or when the state is neither OnDisk nor
-                            ' OnDiskMarkForDownload. Example: an item showing another icon but
-                            ' with a missing state is downloaded. An item with index 2 is
-                            ' downloaded whatever its state.
-                            If iItem.ImageIndex <> 2 AndAlso
+                            ' A download is requested when the index is 1, or when the state
+                            ' is neither OnDisk nor OnDiskMarkForDownload. Example: an item
+                            ' showing another icon but with a missing state is downloaded.
+                            If iItem.ImageIndex <> 1 AndAlso
                                 (Me._caller._allFeeds(iFirstLoop).Items(iSecondLoop).EnclosureState = HFInterfaces.ILocalFeedItem.EnclosureStates.OnDisk OrElse Me._caller._allFeeds(iFirstLoop).Items(iSecondLoop).EnclosureState = HFInterfaces.ILocalFeedItem.EnclosureStates.OnDiskMarkForDownload) Then
                                 IsEnclosureMissing = False
                             Else
@@ -413,7 +410,7 @@ Partial Public Class FeedItemsPanel
     ''' <summary>
     ''' A double-click acts only on the first selected row. The item is looked up by the ID in
     ''' its Tag, within the feed of interest only, and items flagged Deleted are skipped. Index
-    ''' 2 offers a download. OnDiskMarkForDownload opens the local file if it exists. Any state
+    ''' 1 offers a download. OnDiskMarkForDownload opens the local file if it exists. Any state
     ''' other than OnDisk offers a download, and OnDisk items are left untouched.
     ''' </summary>
     Private Sub lvFeedItems_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvFeedItems.DoubleClick
@@ -446,7 +443,7 @@ Partial Public Class FeedItemsPanel
 
                                 '*** See if the item does not have an enclosure.  If not,
                                 '*** then download it
-                                If liCurrent.ImageIndex = 2 Then
+                                If liCurrent.ImageIndex = 1 Then
 
                                     Dim dr As CustomDialog.CustomDialogResults
 

@@ -139,6 +139,14 @@ Partial Public Class FeedItemsPanel
         End If
     End Sub
 
+    ''' <summary>
+    ''' Loaded when first shown, after the settings are read: the Hide Read Items button tells
+    ''' whether read items are hidden.
+    ''' </summary>
+    Private Sub FeedItemsPanel_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        If _caller._appSettings.ShowUnreadOnly Then btnHideReadItems.Text = "Show Read Items"
+    End Sub
+
 #End Region
 
     ''' <summary>

@@ -300,7 +300,7 @@ Partial Public Class frmMain
         Console.WriteLine(searchCriteria.ToString)
         ' The matching rows are kept for the category pass below, which uses them to avoid adding
         ' an item twice.
-        Dim rows() As itemsRow = DirectCast(_dsHF.items.Select(searchCriteria.ToString), itemsRow())
+        Dim rows() As itemsRow = If(searchCriteria.Length = 0, New itemsRow() {}, DirectCast(_dsHF.items.Select(searchCriteria.ToString), itemsRow()))
 
         'check items from search result against all feeds.  add feed & item if a match is found
         For j = 0 To _allFeeds.Count - 1
