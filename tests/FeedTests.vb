@@ -334,14 +334,7 @@ Public Class FeedTests
 
         ' A double-click opens the file; Mono has none to open it with, and the program says so.
         Dim boxes As New List(Of String)
-        Using t As New Timer With {.Interval = 50}
-            AddHandler t.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Modal AndAlso Not boxes.Contains(o.Text)).ToArray()
-                                       boxes.Add(f.Text)
-                                       f.BeginInvoke(New MethodInvoker(AddressOf f.Close))
-                                   Next
-                               End Sub
-            t.Start()
+        Using ServicesTests.StartClosingMessageBoxes(boxes)
             lv.GetType().GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lv, New Object() {EventArgs.Empty})
         End Using
         Assert.Equal({"Error opening file..."}, boxes.ToArray())

@@ -26,7 +26,7 @@ Public Class ServicesTests
     End Sub
 
     ''' <summary>Closes the modal message boxes that the code under test shows, adding their captions to shown.</summary>
-    Private Shared Function StartClosingMessageBoxes(Optional ByVal shown As List(Of String) = Nothing) As Timer
+    Friend Shared Function StartClosingMessageBoxes(Optional ByVal shown As List(Of String) = Nothing) As Timer
         Dim closer As New Timer()
         closer.Interval = 100
         AddHandler closer.Tick, Sub()
