@@ -288,7 +288,7 @@ Public Class Device
                             ' to case; the drive whose label matches is taken to be the iPod's
                             ' disk.
                             If Not d.GetVolumeName Is Nothing AndAlso s.ToUpperInvariant = n.ToUpperInvariant Then
-                                iPodSyncDone = AssociateDeviceSecondPhase(potentialConnectedDevices(i).ToString, CChar(o("DeviceID")))
+                                iPodSyncDone = AssociateDeviceSecondPhase(potentialConnectedDevices(i).ToString, CChar(o("DeviceID"))) OrElse iPodSyncDone
                             End If
                         Next
                     End If
@@ -306,7 +306,7 @@ Public Class Device
                             Dim n As String = potentialConnectedDevices(i).ToString
                             If n.Length > 11 Then n = n.Substring(0, 11)
                             If Not d.GetVolumeName Is Nothing AndAlso s.ToUpperInvariant = n.ToUpperInvariant Then
-                                iPodSyncDone = AssociateDeviceSecondPhase(potentialConnectedDevices(i).ToString, CChar(o("DeviceID")))
+                                iPodSyncDone = AssociateDeviceSecondPhase(potentialConnectedDevices(i).ToString, CChar(o("DeviceID"))) OrElse iPodSyncDone
                             End If
                         Next
                     Else
@@ -340,6 +340,9 @@ Public Class Device
                     MessageBox.Show("An error occured while associating the device.  Please try again.", "Device Association Error...", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             Case DeviceTagStates.CurrentlyAssociated
+                Dim drs() As HappyFishDataSource.dsHappyFish.devicesRow = _
+                    _dsHF.devices.Select("devicetag = '" & tagName.Replace("'", "''") & "'")
+                FillDeviceInfo(drs(0))
                 MessageBox.Show("This device is already associated with HappyFishDataSource.  Use the Synchronization tab to set up a profile.", "You look familar...", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 FinishDeviceAssociation()
             Case DeviceTagStates.AssociatedElsewhere
@@ -735,6 +738,7 @@ Public Class Device
                 If IsAvailable Then
                     _isSecondAttemptToSync = True
                     Synchronize(cdArgs, DefaultSyncItemCount)
+                    _isSecondAttemptToSync = False
                     Exit Sub
                 End If
             Next
@@ -921,8 +925,8 @@ Public Class Device
                     For i As Integer = 1 To itc.Count
                         Try
                             If itc.Item(i).Rating = 20 Then
-                                countDeleted += 1
                                 itc.Item(i).Delete()
+                                countDeleted += 1
                             End If
                         Catch ex As Exception
 
@@ -1002,12 +1006,13 @@ Public Class Device
 
         If IsAvailable Then
             Dim reencodeSuccessful As Boolean = True
-            Dim requestedEncoder As IITEncoder
+            Dim requestedEncoder As IITEncoder = Nothing
             ' When several encoders share the name, the last match wins; the name must match
             ' one of the iTunes encoders exactly.
             For Each encoder As IITEncoder In _itApp.Encoders
                 If encoder.Name = _encoding Then requestedEncoder = encoder
             Next
+            If requestedEncoder Is Nothing Then Return False
             Dim oldEncoder As IITEncoder = Nothing
             ' The iTunes current encoder is switched only for this conversion and put back
             ' afterwards, so the user's own import setting is left as it was.
