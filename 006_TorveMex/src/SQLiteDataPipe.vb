@@ -89,13 +89,16 @@ Public Class SQLiteDataPipe
     Public Function ExecuteScalar(ByVal SQL_String As String) As Object
         Dim Connection As SQLiteConnection = GetSQLiteConnection()
         Connection.Open()
-        Dim Command As SQLiteCommand = _
-          New SQLiteCommand(SQL_String, Connection)
-        ' A query with no rows gives Nothing and a NULL value gives DBNull, so callers should test
-        ' for both.
-        Dim Result As Object = Command.ExecuteScalar
-        Connection.Close()
-        Return Result
+        Try
+            Dim Command As SQLiteCommand = _
+              New SQLiteCommand(SQL_String, Connection)
+            ' A query with no rows gives Nothing and a NULL value gives DBNull, so callers should test
+            ' for both.
+            Dim Result As Object = Command.ExecuteScalar
+            Return Result
+        Finally
+            Connection.Close()
+        End Try
     End Function
 
     Public Function ExecuteScalar(ByVal SQL_String As String, _
@@ -108,10 +111,13 @@ Public Class SQLiteDataPipe
             Command.Parameters.Add(iParameter)
         Next
         Connection.Open()
-        ' The same rule applies: no rows gives Nothing, and NULL gives DBNull.
-        Dim Result As Object = Command.ExecuteScalar
-        Connection.Close()
-        Return Result
+        Try
+            ' The same rule applies: no rows gives Nothing, and NULL gives DBNull.
+            Dim Result As Object = Command.ExecuteScalar
+            Return Result
+        Finally
+            Connection.Close()
+        End Try
     End Function
 
     Public Function GetRecordForThisID(ByVal ID_Number As String, _
@@ -158,10 +164,13 @@ Public Class SQLiteDataPipe
     Public Sub ExecuteNonQuery(ByVal SQL_String As String)
         Dim Connection As SQLiteConnection = GetSQLiteConnection()
         Connection.Open()
-        Dim Command As SQLiteCommand = _
-          New SQLiteCommand(SQL_String, Connection)
-        Command.ExecuteNonQuery()
-        Connection.Close()
+        Try
+            Dim Command As SQLiteCommand = _
+              New SQLiteCommand(SQL_String, Connection)
+            Command.ExecuteNonQuery()
+        Finally
+            Connection.Close()
+        End Try
     End Sub
 
     Public Sub ExecuteNonQuery(ByVal SQL_String As String, _
@@ -173,8 +182,11 @@ Public Class SQLiteDataPipe
             Command.Parameters.Add(iParameter)
         Next
         Connection.Open()
-        Command.ExecuteNonQuery()
-        Connection.Close()
+        Try
+            Command.ExecuteNonQuery()
+        Finally
+            Connection.Close()
+        End Try
     End Sub
 
 #End Region
