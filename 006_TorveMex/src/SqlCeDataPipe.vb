@@ -90,13 +90,17 @@ Public Class SqlCeDataPipe
     Public Function ExecuteScalar(ByVal SQL_String As String) As String
         Dim Connection As SqlCeConnection = GetSqlCeConnection()
         Connection.Open()
-        Dim Command As SqlCeCommand = _
-          New SqlCeCommand(SQL_String, Connection)
-        ' A query with no rows gives Nothing. A DBNull value cannot be converted to String and
-        ' throws here.
-        Dim Result As String = Command.ExecuteScalar
-        Connection.Close()
-        Return Result
+        Try
+            Dim Command As SqlCeCommand = _
+              New SqlCeCommand(SQL_String, Connection)
+            ' A query with no rows gives Nothing, and a DBNull value also gives Nothing.
+            Dim Value As Object = Command.ExecuteScalar
+            Dim Result As String = Nothing
+            If Not TypeOf Value Is DBNull Then Result = CStr(Value)
+            Return Result
+        Finally
+            Connection.Close()
+        End Try
     End Function
 
     Public Function GetRecordForThisID( _
@@ -123,8 +127,13 @@ Public Class SqlCeDataPipe
         Dim Connection As SqlCeConnection = GetSqlCeConnection()
         Connection.Open()
         Dim Command As New SqlCeCommand(SQL_String, Connection)
-        Dim Reader As SqlCeDataReader = Command.ExecuteReader(CommandBehavior.CloseConnection)
-        Return Reader
+        Try
+            Dim Reader As SqlCeDataReader = Command.ExecuteReader(CommandBehavior.CloseConnection)
+            Return Reader
+        Catch
+            Connection.Close()
+            Throw
+        End Try
     End Function
 
     Public Sub UpdateDataBaseFromDataSet(ByVal Altered_DataSet As DataSet, _
@@ -143,10 +152,13 @@ Public Class SqlCeDataPipe
     Public Sub ExecuteNonQuery(ByVal SQL_String As String)
         Dim Connection As SqlCeConnection = GetSqlCeConnection()
         Connection.Open()
-        Dim Command As SqlCeCommand = _
-          New SqlCeCommand(SQL_String, Connection)
-        Command.ExecuteNonQuery()
-        Connection.Close()
+        Try
+            Dim Command As SqlCeCommand = _
+              New SqlCeCommand(SQL_String, Connection)
+            Command.ExecuteNonQuery()
+        Finally
+            Connection.Close()
+        End Try
     End Sub
 
     Public Sub ExecuteNonQuery(ByVal SQL_String As String, _
@@ -158,8 +170,11 @@ Public Class SqlCeDataPipe
             Command.Parameters.Add(iParameter)
         Next
         Connection.Open()
-        Command.ExecuteNonQuery()
-        Connection.Close()
+        Try
+            Command.ExecuteNonQuery()
+        Finally
+            Connection.Close()
+        End Try
     End Sub
 
 #End Region
