@@ -76,12 +76,14 @@ Public Class ServicesTests
             UseServer(port)
             Using sender As New HappyFish.ErrorReportSender(New InvalidOperationException("The fish tank is empty").ToString())
                 sender.Show()
+                sender.Controls.Find("txtErrorReport", True)(0).Text = "The fish tank is empty"
                 Dim closer As Timer = StartClosingMessageBoxes()
                 CType(sender.Controls.Find("btnSend", True)(0), Button).PerformClick()
                 closer.Stop()
             End Using
             Dim report As String = Directory.GetFiles(folder).Single()
             Assert.Contains("The fish tank is empty", File.ReadAllText(report))
+            Assert.DoesNotContain("InvalidOperationException", File.ReadAllText(report))
         Finally
             server.Stop()
             Directory.Delete(folder, True)

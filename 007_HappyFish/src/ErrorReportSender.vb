@@ -17,9 +17,9 @@ Public Class ErrorReportSender
 
     Private Sub btnSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSend.Click
 
-        ' Posts the text given to the constructor, not edits made in the report box.
+        ' Posts the text shown in the report box, including any edits made there.
         Dim erp As New hferror.hferrorreport
-        erp.PostError(_report)
+        erp.PostError(txtErrorReport.Text)
         Me.Hide()
         MsgBox("Thank you.")
         Me.Close()
