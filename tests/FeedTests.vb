@@ -302,6 +302,25 @@ Public Class FeedTests
     End Sub
 
     <Fact>
+    Public Sub ItemDateInUsZone_IsStoredAsItsInstant()
+        _rss = Rss(Item("Apple pie", "a1", "red fruit").Replace("</item>", "<pubDate>Tue, 10 Jun 2003 04:00:00 EST</pubDate></item>"))
+        Subscribe()
+
+        Assert.Equal(New Date(2003, 6, 10, 9, 0, 0, DateTimeKind.Utc), Rows(Of dsHappyFish.itemsRow)(StoredItems()).Single().pubdate.ToUniversalTime())
+    End Sub
+
+    <Fact>
+    Public Sub CategoryWithoutDomain_IsStoredWithEmptyDomain()
+        Dim cats As String = "<category domain=""x"">Food</category><category>Cakes</category>"
+        _rss = Rss(Item("Apple pie", "a1", "red fruit").Replace("</item>", cats & "</item>")).Replace("<description>test</description>", "<description>test</description>" & cats)
+        Subscribe()
+
+        Dim stored As dsHappyFish = New HFDataSetConfiguration(_file, False, False, False).HFDataSet
+        Assert.Equal({"Cakes|", "Food|x"}, Rows(Of dsHappyFish.feedCategoriesRow)(stored.feedCategories).Select(Function(r) r.category & "|" & r.domain).OrderBy(Function(s) s).ToArray())
+        Assert.Equal({"Cakes|", "Food|x"}, Rows(Of dsHappyFish.itemCategoriesRow)(stored.itemCategories).Select(Function(r) r.category & "|" & r.domain).OrderBy(Function(s) s).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub QuickSearch_OnItemCategoryAlone_ListsTheItemsInIt()
         _rss = Rss(Item("Banana bread", "b1", "yellow cake").Replace("</item>", "<category>Baking</category></item>"), Item("Apple pie", "a1", "red fruit"))
         Subscribe()

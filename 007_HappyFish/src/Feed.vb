@@ -226,7 +226,13 @@ Public Class Feed
                     xtr.XmlResolver = Nothing
 
                     _FeedXMLDoc = New XmlDocument()
-                    _FeedXMLDoc.Load(xtr)
+                    Try
+                        _FeedXMLDoc.Load(xtr)
+                    Finally
+                        xtr.Close()
+                        str.Close()
+                        resp.Close()
+                    End Try
 
                     FillChannelInfo()
                     FillItems()
@@ -245,7 +251,13 @@ Public Class Feed
                     xtr.XmlResolver = Nothing
 
                     _FeedXMLDoc = New XmlDocument()
-                    _FeedXMLDoc.Load(xtr)
+                    Try
+                        _FeedXMLDoc.Load(xtr)
+                    Finally
+                        xtr.Close()
+                        str.Close()
+                        resp.Close()
+                    End Try
 
                     FillChannelInfo()
                     FillItems()
@@ -274,23 +286,30 @@ Public Class Feed
                 Dim request As System.Net.HttpWebRequest = WebRequest.Create(_FeedURL)
                 request.UserAgent = "Mozilla/4.0 (compatible; MSIE 6.0; Windows NT 5.0; SV1)"
                 Dim response As System.Net.HttpWebResponse = request.GetResponse()
-                Dim stream2 As System.IO.Stream = request.GetResponse().GetResponseStream()
+                Dim fileStream As System.IO.FileStream = Nothing
+                Try
+                    Dim stream2 As System.IO.Stream = request.GetResponse().GetResponseStream()
 
-                Dim fileStream As New System.IO.FileStream(TempFileStr, System.IO.FileMode.Create)
-                Dim byteArray As Byte() = New Byte(25000) {}
-                Dim bytesRead As Integer = 0
+                    fileStream = New System.IO.FileStream(TempFileStr, System.IO.FileMode.Create)
+                    Dim byteArray As Byte() = New Byte(25000) {}
+                    Dim bytesRead As Integer = 0
 
-                Do
-                    bytesRead = stream2.Read(byteArray, 0, 25000)
-                    fileStream.Write(byteArray, 0, bytesRead)
-                Loop While bytesRead <> 0
-                fileStream.Flush()
-                If Not fileStream Is Nothing Then fileStream.Close()
-                If Not stream2 Is Nothing Then stream2.Close()
+                    Do
+                        bytesRead = stream2.Read(byteArray, 0, 25000)
+                        fileStream.Write(byteArray, 0, bytesRead)
+                    Loop While bytesRead <> 0
+                    fileStream.Flush()
+                    If Not fileStream Is Nothing Then fileStream.Close()
+                    If Not stream2 Is Nothing Then stream2.Close()
 
-                _FeedXMLDoc = New XmlDocument()
-                _FeedXMLDoc.XmlResolver = Nothing
-                _FeedXMLDoc.Load(TempFileStr)
+                    _FeedXMLDoc = New XmlDocument()
+                    _FeedXMLDoc.XmlResolver = Nothing
+                    _FeedXMLDoc.Load(TempFileStr)
+                Finally
+                    If Not fileStream Is Nothing Then fileStream.Close()
+                    response.Close()
+                    System.IO.File.Delete(TempFileStr)
+                End Try
 
                 FillChannelInfo()
                 FillItems()
@@ -306,29 +325,36 @@ Public Class Feed
                     Dim request As System.Net.HttpWebRequest = WebRequest.Create(_FeedURL)
                     request.UserAgent = "Mozilla/4.0 (compatible; MSIE 6.0; Windows NT 5.0; SV1)"
                     Dim response As System.Net.HttpWebResponse = request.GetResponse()
-                    Dim stream2 As System.IO.Stream = request.GetResponse().GetResponseStream()
+                    Dim fileStream As System.IO.FileStream = Nothing
+                    Try
+                        Dim stream2 As System.IO.Stream = request.GetResponse().GetResponseStream()
 
-                    Dim fileStream As New System.IO.FileStream(TempFileStr, System.IO.FileMode.Create)
-                    Dim byteArray As Byte() = New Byte(25000) {}
-                    Dim bytesRead As Integer = 0
+                        fileStream = New System.IO.FileStream(TempFileStr, System.IO.FileMode.Create)
+                        Dim byteArray As Byte() = New Byte(25000) {}
+                        Dim bytesRead As Integer = 0
 
-                    Dim OriginalEncoding As Text.Encoding = Text.Encoding.ASCII
-                    Dim NewEncoding As Text.Encoding = Text.Encoding.UTF8
+                        Dim OriginalEncoding As Text.Encoding = Text.Encoding.ASCII
+                        Dim NewEncoding As Text.Encoding = Text.Encoding.UTF8
 
-                    Do
-                        bytesRead = stream2.Read(byteArray, 0, 25000)
+                        Do
+                            bytesRead = stream2.Read(byteArray, 0, 25000)
 
-                        Dim convertedArray As Byte() = Text.Encoding.Convert(OriginalEncoding, NewEncoding, byteArray)
+                            Dim convertedArray As Byte() = Text.Encoding.Convert(OriginalEncoding, NewEncoding, byteArray)
 
-                        fileStream.Write(convertedArray, 0, bytesRead)
-                    Loop While bytesRead <> 0
-                    fileStream.Flush()
-                    If Not fileStream Is Nothing Then fileStream.Close()
-                    If Not stream2 Is Nothing Then stream2.Close()
+                            fileStream.Write(convertedArray, 0, bytesRead)
+                        Loop While bytesRead <> 0
+                        fileStream.Flush()
+                        If Not fileStream Is Nothing Then fileStream.Close()
+                        If Not stream2 Is Nothing Then stream2.Close()
 
-                    _FeedXMLDoc = New XmlDocument()
-                    _FeedXMLDoc.XmlResolver = Nothing
-                    _FeedXMLDoc.Load(TempFileStr)
+                        _FeedXMLDoc = New XmlDocument()
+                        _FeedXMLDoc.XmlResolver = Nothing
+                        _FeedXMLDoc.Load(TempFileStr)
+                    Finally
+                        If Not fileStream Is Nothing Then fileStream.Close()
+                        response.Close()
+                        System.IO.File.Delete(TempFileStr)
+                    End Try
 
                     FillChannelInfo()
                     FillItems()
@@ -336,7 +362,9 @@ Public Class Feed
                     _feedLoadSucceeded = True
 
                 Catch ex3 As Exception
-                    Console.WriteLine(ex.ToString)
+                    Console.WriteLine(ex3.ToString)
+                    _ErrorMessage = ex3.Message
+                    _ErrorToString = ex3.ToString
 
                     If WarnIfUnreachable = True Then
                         Cursor.Current = Cursors.Default
@@ -603,6 +631,7 @@ Public Class Feed
             For Each CategoryNode As XmlNode In _Category
 
                 strCategory = CategoryNode.InnerText
+                strDomain = ""
                 For Each att As XmlAttribute In CategoryNode.Attributes
                     If att.Name = "domain" Then
                         strDomain = att.InnerText
@@ -694,6 +723,7 @@ Public Class Feed
                 For Each CategoryNode As XmlNode In _Category
 
                     strCategory = CategoryNode.InnerText
+                    strDomain = ""
                     For Each att As XmlAttribute In CategoryNode.Attributes
                         If att.Name = "domain" Then
                             strDomain = att.InnerText
@@ -832,6 +862,7 @@ Public Class Feed
                 For Each CategoryNode As XmlNode In fi.Categories
 
                     strCategory = CategoryNode.InnerText
+                    strDomain = ""
                     For Each att As XmlAttribute In CategoryNode.Attributes
                         If att.Name = "domain" Then
                             strDomain = att.InnerText
@@ -866,7 +897,7 @@ Public Class Feed
             Dim FeedItemRows() As HappyFishDataSource.dsHappyFish.itemsRow = _dsHF.items.Select("deleted = '" & BooleanToBit(True) & "' AND feedID = '" & FeedID & "'")
             For Each ItemRow As HappyFishDataSource.dsHappyFish.itemsRow In FeedItemRows
                 Dim Remove As Boolean = True
-                Dim RemoveItemID As Integer = 0
+                Dim RemoveItemID As Integer = ItemRow.Item("itemid")
                 For Each fi As FeedItem In FeedItems
                     RemoveItemID = ItemRow.Item("itemid")
                     If fi.GUID = CStr(ItemRow.Item("guid")) Then
@@ -945,100 +976,100 @@ Public Class Feed
                     Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("gmt", ""))
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("est") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("est", " +5"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("est", " -5"))
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("edt") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("edt", " +4"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("edt", " -4"))
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("cst") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("cst", " +6"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("cst", " -6"))
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("cdt") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("cdt", " +5"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("cdt", " -5"))
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("mst") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("mst", " +7"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("mst", " -7"))
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("mdt") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("mdt", " +6"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("mdt", " -6"))
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("pst") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("pst", " +8"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("pst", " -8"))
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("pdt") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("pdt", " +7"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("pdt", " -7"))
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("a") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("a", " +1"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " +1")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("b") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("b", " +2"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " +2")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("c") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("c", " +3"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " +3")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("d") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("d ", "+4"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " +4")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("e") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("e", " +5"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " +5")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("f") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("f", " +6"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " +6")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("g") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("g", " +7"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " +7")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("h") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("h", " +8"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " +8")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("i") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("i", " +9"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " +9")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("k") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("k", " +10"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " +10")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("l") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("l", " +11"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " +11")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("m") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("m", " +12"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " +12")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("n") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("n", " -1"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " -1")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("o") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("o", " -2"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " -2")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("p") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("p", " -3"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " -3")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("q") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("q", " -4"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " -4")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("r") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("r", " -5"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " -5")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("s") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("s", " -6"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " -6")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("t") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("t", " -7"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " -7")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("u") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("u", " -8"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " -8")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("v") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("v", " -9"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " -9")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("w") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("w", " -10"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " -10")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("x") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("x", " -11"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " -11")
                 End If
                 If RawPubDateFromFeed.ToLower.EndsWith("y") Then
-                    Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("y", " -12"))
+                    Return Date.Parse(RawPubDateFromFeed.ToLower.Remove(RawPubDateFromFeed.Length - 1) & " -12")
                 End If
 
                 'well, none of that worked...
