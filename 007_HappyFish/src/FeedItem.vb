@@ -85,7 +85,7 @@ Public Class FeedItem
     Public ReadOnly Property SourceURL() As String
         Get
             ' Nothing when the item has no source element, "" when the source has no url
-            ' child.
+            ' attribute.
             Return _Source_URL
         End Get
     End Property
@@ -169,10 +169,10 @@ Public Class FeedItem
             _Source = _FeedItem.SelectSingleNode("source")
             If Not _Source Is Nothing Then
                 _Source_Text = _Source.InnerText
-                If _Source.SelectSingleNode("url") Is Nothing Then
+                If _Source.Attributes("url") Is Nothing Then
                     _Source_URL = ""
                 Else
-                    _Source_URL = _Source.SelectSingleNode("url").InnerText
+                    _Source_URL = _Source.Attributes("url").InnerText
                 End If
             End If
 
@@ -224,16 +224,17 @@ Public Class FeedItem
             _GUIDNode = _FeedItem.SelectSingleNode("guid")
             If Not _GUIDNode Is Nothing Then
                 _GUID_Text = _GUIDNode.InnerText
+                _GUIDisPermalink = True
                 Dim xn As XmlNode
                 For Each xn In _GUIDNode.Attributes
                     ' The attribute name is matched case-sensitively. With no attributes, or
-                    ' no isPermaLink, the value stays False.
+                    ' no isPermaLink, the value stays True.
                     If xn.Name = "isPermaLink" Then
                         _GUIDisPermalink = SafelyInterpretPermalinkValue(xn.InnerText)
                         'No need to check other attributes for GUID
                         Exit For
                     Else
-                        _GUIDisPermalink = False
+                        _GUIDisPermalink = True
                     End If
                 Next
             End If
@@ -336,39 +337,39 @@ Public Class FeedItem
                 If RawPubDateFromFeed.ToLower.EndsWith("ut") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("ut", ""))
                 If RawPubDateFromFeed.ToLower.EndsWith("gmt") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("gmt", ""))
                 'CONTINENTAL US TIMEZONES
-                If RawPubDateFromFeed.ToLower.EndsWith("est") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("est", " +5"))
-                If RawPubDateFromFeed.ToLower.EndsWith("edt") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("edt", " +4"))
-                If RawPubDateFromFeed.ToLower.EndsWith("cst") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("cst", " +6"))
-                If RawPubDateFromFeed.ToLower.EndsWith("cdt") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("cdt", " +5"))
-                If RawPubDateFromFeed.ToLower.EndsWith("mst") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("mst", " +7"))
-                If RawPubDateFromFeed.ToLower.EndsWith("mdt") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("mdt", " +6"))
-                If RawPubDateFromFeed.ToLower.EndsWith("pst") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("pst", " +8"))
-                If RawPubDateFromFeed.ToLower.EndsWith("pdt") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("pdt", " +7"))
+                If RawPubDateFromFeed.ToLower.EndsWith("est") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("est", " -5"))
+                If RawPubDateFromFeed.ToLower.EndsWith("edt") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("edt", " -4"))
+                If RawPubDateFromFeed.ToLower.EndsWith("cst") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("cst", " -6"))
+                If RawPubDateFromFeed.ToLower.EndsWith("cdt") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("cdt", " -5"))
+                If RawPubDateFromFeed.ToLower.EndsWith("mst") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("mst", " -7"))
+                If RawPubDateFromFeed.ToLower.EndsWith("mdt") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("mdt", " -6"))
+                If RawPubDateFromFeed.ToLower.EndsWith("pst") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("pst", " -8"))
+                If RawPubDateFromFeed.ToLower.EndsWith("pdt") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("pdt", " -7"))
                 'OTHER US TIMEZONES
-                If RawPubDateFromFeed.ToLower.EndsWith("a") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("a", " +1"))
-                If RawPubDateFromFeed.ToLower.EndsWith("b") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("b", " +2"))
-                If RawPubDateFromFeed.ToLower.EndsWith("c") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("c", " +3"))
-                If RawPubDateFromFeed.ToLower.EndsWith("d") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("d ", "+4"))
-                If RawPubDateFromFeed.ToLower.EndsWith("e") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("e", " +5"))
-                If RawPubDateFromFeed.ToLower.EndsWith("f") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("f", " +6"))
-                If RawPubDateFromFeed.ToLower.EndsWith("g") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("g", " +7"))
-                If RawPubDateFromFeed.ToLower.EndsWith("h") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("h", " +8"))
-                If RawPubDateFromFeed.ToLower.EndsWith("i") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("i", " +9"))
-                If RawPubDateFromFeed.ToLower.EndsWith("k") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("k", " +10"))
-                If RawPubDateFromFeed.ToLower.EndsWith("l") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("l", " +11"))
-                If RawPubDateFromFeed.ToLower.EndsWith("m") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("m", " +12"))
-                If RawPubDateFromFeed.ToLower.EndsWith("n") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("n", " -1"))
-                If RawPubDateFromFeed.ToLower.EndsWith("o") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("o", " -2"))
-                If RawPubDateFromFeed.ToLower.EndsWith("p") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("p", " -3"))
-                If RawPubDateFromFeed.ToLower.EndsWith("q") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("q", " -4"))
-                If RawPubDateFromFeed.ToLower.EndsWith("r") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("r", " -5"))
-                If RawPubDateFromFeed.ToLower.EndsWith("s") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("s", " -6"))
-                If RawPubDateFromFeed.ToLower.EndsWith("t") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("t", " -7"))
-                If RawPubDateFromFeed.ToLower.EndsWith("u") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("u", " -8"))
-                If RawPubDateFromFeed.ToLower.EndsWith("v") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("v", " -9"))
-                If RawPubDateFromFeed.ToLower.EndsWith("w") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("w", " -10"))
-                If RawPubDateFromFeed.ToLower.EndsWith("x") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("x", " -11"))
-                If RawPubDateFromFeed.ToLower.EndsWith("y") Then Return Date.Parse(RawPubDateFromFeed.ToLower.Replace("y", " -12"))
+                If RawPubDateFromFeed.ToLower.EndsWith("a") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " +1")
+                If RawPubDateFromFeed.ToLower.EndsWith("b") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " +2")
+                If RawPubDateFromFeed.ToLower.EndsWith("c") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " +3")
+                If RawPubDateFromFeed.ToLower.EndsWith("d") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " +4")
+                If RawPubDateFromFeed.ToLower.EndsWith("e") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " +5")
+                If RawPubDateFromFeed.ToLower.EndsWith("f") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " +6")
+                If RawPubDateFromFeed.ToLower.EndsWith("g") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " +7")
+                If RawPubDateFromFeed.ToLower.EndsWith("h") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " +8")
+                If RawPubDateFromFeed.ToLower.EndsWith("i") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " +9")
+                If RawPubDateFromFeed.ToLower.EndsWith("k") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " +10")
+                If RawPubDateFromFeed.ToLower.EndsWith("l") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " +11")
+                If RawPubDateFromFeed.ToLower.EndsWith("m") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " +12")
+                If RawPubDateFromFeed.ToLower.EndsWith("n") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " -1")
+                If RawPubDateFromFeed.ToLower.EndsWith("o") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " -2")
+                If RawPubDateFromFeed.ToLower.EndsWith("p") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " -3")
+                If RawPubDateFromFeed.ToLower.EndsWith("q") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " -4")
+                If RawPubDateFromFeed.ToLower.EndsWith("r") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " -5")
+                If RawPubDateFromFeed.ToLower.EndsWith("s") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " -6")
+                If RawPubDateFromFeed.ToLower.EndsWith("t") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " -7")
+                If RawPubDateFromFeed.ToLower.EndsWith("u") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " -8")
+                If RawPubDateFromFeed.ToLower.EndsWith("v") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " -9")
+                If RawPubDateFromFeed.ToLower.EndsWith("w") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " -10")
+                If RawPubDateFromFeed.ToLower.EndsWith("x") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " -11")
+                If RawPubDateFromFeed.ToLower.EndsWith("y") Then Return Date.Parse(RawPubDateFromFeed.Substring(0, RawPubDateFromFeed.Length - 1) & " -12")
                 ' The value ends in none of the handled zone letters, so the read time is
                 ' used.
                 Return Now
