@@ -83,10 +83,15 @@ Public Class NetworkMonitor
             Try
                 Dim strHostName As String = Dns.GetHostName()
                 Dim IPHost As IPHostEntry = Dns.GetHostEntry(strHostName)
-                Dim sIPAddress As String = IPHost.AddressList(0).ToString()
-                _ipAddress = IPAddress.Parse(sIPAddress)
+                For Each addr As IPAddress In IPHost.AddressList
+                    If Not IPAddress.IsLoopback(addr) AndAlso Not addr.IsIPv6LinkLocal Then
+                        _ipAddress = addr
+                        Return True
+                    End If
+                Next
+                _ipAddress = IPHost.AddressList(0)
 
-                Return Not (sIPAddress = IPAddress.Parse("127.0.0.1").ToString())
+                Return False
 
             Catch ex As Exception
                 Return False
@@ -166,6 +171,7 @@ Public Class NetworkMonitor
     ''' </summary>
     Private Sub SpawnMonitoringThread()
         If Not _isMonitoring Then
+            _isMonitoring = True
             _monitoringThread = New Thread(AddressOf BeginMonitoring)
             _monitoringThread.Start()
         End If
