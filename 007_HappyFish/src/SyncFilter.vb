@@ -68,12 +68,15 @@ Public Class SyncFilter
     Private Sub btnRemoveRule_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRemoveRule.Click
         If Me.Controls.Contains(srchRule4) Then
             Me.Controls.Remove(srchRule4)
+            srchRule4.Dispose()
             Me.Size = New Size(Me.Size.Width, Me.Size.Height - 60)
         ElseIf Me.Controls.Contains(srchRule3) Then
             Me.Controls.Remove(srchRule3)
+            srchRule3.Dispose()
             Me.Size = New Size(Me.Size.Width, Me.Size.Height - 60)
         ElseIf Me.Controls.Contains(srchRule2) Then
             Me.Controls.Remove(srchRule2)
+            srchRule2.Dispose()
             Me.Size = New Size(Me.Size.Width, Me.Size.Height - 60)
         End If
     End Sub
@@ -180,8 +183,8 @@ Public Class SyncFilter
 
     ''' <summary>
     ''' Returns the items that rule Rule selects. Neither argument is reassigned. Feed title and
-    ''' feed category read from all feeds rather than from lfis, so their result is not limited to
-    ''' the items passed in.
+    ''' feed category read from all feeds, and the final pass limits their result to the items
+    ''' passed in.
     ''' </summary>
     Private Function SelectedItems(ByRef lfis As List(Of LocalFeedItem), ByRef Rule As SearchWidget.SearchRuleControl) As List(Of LocalFeedItem)
         Dim selectedLFIs As New List(Of LocalFeedItem)
@@ -225,38 +228,32 @@ Public Class SyncFilter
                         Next
                     Case "feed category"
                         For Each lf As LocalFeed In _caller._caller._allFeeds
-                            ' An item is added once for each of its feed's categories that
-                            ' matches, so one item can appear several times. For example, with
-                            ' categories "a" and "b" and the operator "is not", every item of that
-                            ' feed is added twice.
+                            ' The feed's categories are checked first, so each item is added at
+                            ' most once; "does not contain" and "is not" hold only when no
+                            ' category matches.
+                            Dim bFound As Boolean = False
                             For Each fc As String In lf.Categories
                                 Select Case LCase(Rule.SrchRule.FilterOperator)
-                                    Case "contains"
-                                        If LCase(fc) Like "*" & LCase(Rule.SrchRule.FilterOperator) & "*" Then
-                                            For Each lfi As LocalFeedItem In lf.Items
-                                                selectedLFIs.Add(lfi)
-                                            Next
-                                        End If
-                                    Case "does not contain"
-                                        If Not (LCase(fc) Like "*" & LCase(Rule.SrchRule.FilterOperator) & "*") Then
-                                            For Each lfi As LocalFeedItem In lf.Items
-                                                selectedLFIs.Add(lfi)
-                                            Next
-                                        End If
-                                    Case "is"
-                                        If LCase(fc) = LCase(Rule.SrchRule.FilterOperator) Then
-                                            For Each lfi As LocalFeedItem In lf.Items
-                                                selectedLFIs.Add(lfi)
-                                            Next
-                                        End If
-                                    Case "is not"
-                                        If Not (LCase(fc) = LCase(Rule.SrchRule.FilterOperator)) Then
-                                            For Each lfi As LocalFeedItem In lf.Items
-                                                selectedLFIs.Add(lfi)
-                                            Next
-                                        End If
+                                    Case "contains", "does not contain"
+                                        If LCase(fc) Like "*" & LCase(Rule.SrchRule.FilterOperator) & "*" Then bFound = True
+                                    Case "is", "is not"
+                                        If LCase(fc) = LCase(Rule.SrchRule.FilterOperator) Then bFound = True
                                 End Select
                             Next
+                            Select Case LCase(Rule.SrchRule.FilterOperator)
+                                Case "contains", "is"
+                                    If bFound Then
+                                        For Each lfi As LocalFeedItem In lf.Items
+                                            selectedLFIs.Add(lfi)
+                                        Next
+                                    End If
+                                Case "does not contain", "is not"
+                                    If Not bFound Then
+                                        For Each lfi As LocalFeedItem In lf.Items
+                                            selectedLFIs.Add(lfi)
+                                        Next
+                                    End If
+                            End Select
                         Next
                     Case "item title"
                         For Each lfi As LocalFeedItem In lfis
@@ -273,20 +270,22 @@ Public Class SyncFilter
                         Next
                     Case "item category"
                         For Each lfi As LocalFeedItem In lfis
-                            ' As with feed categories, an item is added once per matching
-                            ' category.
+                            ' As with feed categories, an item is added at most once.
+                            Dim bFound As Boolean = False
                             For Each fc As String In lfi.Categories
                                 Select Case LCase(Rule.SrchRule.FilterOperator)
-                                    Case "contains"
-                                        If LCase(fc) Like "*" & LCase(Rule.SrchRule.FilterOperator) & "*" Then selectedLFIs.Add(lfi)
-                                    Case "does not contain"
-                                        If Not (LCase(fc) Like "*" & LCase(Rule.SrchRule.FilterOperator) & "*") Then selectedLFIs.Add(lfi)
-                                    Case "is"
-                                        If LCase(fc) = LCase(Rule.SrchRule.FilterOperator) Then selectedLFIs.Add(lfi)
-                                    Case "is not"
-                                        If Not (LCase(fc) = LCase(Rule.SrchRule.FilterOperator)) Then selectedLFIs.Add(lfi)
+                                    Case "contains", "does not contain"
+                                        If LCase(fc) Like "*" & LCase(Rule.SrchRule.FilterOperator) & "*" Then bFound = True
+                                    Case "is", "is not"
+                                        If LCase(fc) = LCase(Rule.SrchRule.FilterOperator) Then bFound = True
                                 End Select
                             Next
+                            Select Case LCase(Rule.SrchRule.FilterOperator)
+                                Case "contains", "is"
+                                    If bFound Then selectedLFIs.Add(lfi)
+                                Case "does not contain", "is not"
+                                    If Not bFound Then selectedLFIs.Add(lfi)
+                            End Select
                         Next
                     Case "posted by"
                         For Each lfi As LocalFeedItem In lfis
@@ -354,10 +353,10 @@ Public Class SyncFilter
         End Select
 
         ' Every rule's result passes through this pass, which keeps only items whose enclosure
-        ' state is none.
+        ' state is none and that are among the items passed in.
         Dim outLfis As New List(Of LocalFeedItem)
         For Each lfi In selectedLFIs
-            If lfi.EnclosureState = HFInterfaces.ILocalFeedItem.EnclosureStates.none Then outLfis.Add(lfi)
+            If lfi.EnclosureState = HFInterfaces.ILocalFeedItem.EnclosureStates.none AndAlso lfis.Contains(lfi) Then outLfis.Add(lfi)
         Next
         Return outLfis
     End Function
