@@ -99,7 +99,7 @@ Partial Public Class frmMain
                         ' The tag file is read on a thread-pool thread through BeginInvoke so
                         ' drive I/O does not block the message loop. InterogateDevice marshals the
                         ' mount back with Invoke.
-                        asyncDeviceInterogator.BeginInvoke(CChar(GetDriveLetter(v.dbcv_unitmask)), Nothing, Nothing)
+                        asyncDeviceInterogator.BeginInvoke(CChar(GetDriveLetter(v.dbcv_unitmask)), AddressOf InterogateDeviceCompleted, asyncDeviceInterogator)
                     End If
                 Case DBT_DEVICEREMOVECOMPLETE
                     If Marshal.ReadInt32(m.LParam, 4) = 2 Then
@@ -118,6 +118,14 @@ Partial Public Class frmMain
 
     End Sub
 
+    Private Sub InterogateDeviceCompleted(ByVal ar As IAsyncResult)
+        Try
+            CType(ar.AsyncState, InterogateDeviceDelegate).EndInvoke(ar)
+        Catch ex As Exception
+            Console.WriteLine(ex.ToString)
+        End Try
+    End Sub
+
     Private Sub InterogateDevice(ByVal DriveLetter As Char)
         ' A player is recognised by the file hf.dat in the root of its drive. Drives without it
         ' are skipped silently.
@@ -132,6 +140,7 @@ Partial Public Class frmMain
             ' The first line must hold at least "installationID;deviceTag". Field 0 decides
             ' ownership, field 1 is passed to the panel as the device tag, and any further fields
             ' are ignored.
+            If line Is Nothing OrElse Not line.Contains(";") Then Return
             tagContents = line.Split(New Char() {";"c})
 
             If tagContents(0) = _appSettings.InstallationID Then
@@ -180,7 +189,7 @@ Partial Public Class frmMain
         Dim lcv As Integer = unitmask
         Dim c As Integer = 0
         Do Until lcv = 1
-            lcv /= 2
+            lcv \= 2
             c += 1
         Loop
 
@@ -223,6 +232,7 @@ Partial Public Class frmMain
                     While DeviceIndex < DeviceCount
                         ' Each device is tried on its own. Any failure, including an unreadable
                         ' protocol property, skips that device and the scan moves on to the next.
+                        Dim PortableDevice As PortableDeviceApiLib.PortableDeviceClass = Nothing
                         Try
 
                             Dim DeviceClient As IPortableDeviceValues = New PortableDeviceTypesLib.PortableDeviceValues
@@ -231,7 +241,7 @@ Partial Public Class frmMain
                             DeviceClient.SetUnsignedIntegerValue(PortableDevicePKeys.WPD_CLIENT_MINOR_VERSION, 0)
                             DeviceClient.SetUnsignedIntegerValue(PortableDevicePKeys.WPD_CLIENT_REVISION, 2)
 
-                            Dim PortableDevice As New PortableDeviceApiLib.PortableDeviceClass
+                            PortableDevice = New PortableDeviceApiLib.PortableDeviceClass
                             PortableDevice.Open(DeviceIDList(DeviceIndex), DeviceClient)
 
                             Dim DeviceContent As PortableDeviceApiLib.IPortableDeviceContent
@@ -269,6 +279,14 @@ Partial Public Class frmMain
 
                         Catch ex As Exception
 
+                        Finally
+                            If Not PortableDevice Is Nothing Then
+                                Try
+                                    PortableDevice.Close()
+                                Catch
+                                End Try
+                                PortableDevice = Nothing
+                            End If
                         End Try
                         Interlocked.Increment(DeviceIndex)
                     End While
@@ -355,6 +373,7 @@ Partial Public Class frmMain
 
             ' Fills _storageIDList by walking the whole object tree from the root; only
             ' storage-category objects are added.
+            _storageIDList.Clear()
             GetMTPStorageObjectIDList("DEVICE", DeviceResources, DeviceProperties, PropKeys)
 
             If _storageIDList.Count > 0 Then
@@ -508,8 +527,8 @@ Partial Public Class frmMain
             bytesRead = 0
 
             Do
-                bytesRead = fileStream.Read(Buffer, bytesRead, Buffer.Length - 1)
-                RetVal &= System.Text.Encoding.ASCII.GetString(Buffer)
+                bytesRead = fileStream.Read(Buffer, 0, Buffer.Length - 1)
+                RetVal &= System.Text.Encoding.ASCII.GetString(Buffer, 0, bytesRead)
                 If bytesRead < Buffer.Length - 1 Then
                     bytesRead = 0
                 End If
