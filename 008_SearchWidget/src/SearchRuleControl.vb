@@ -328,12 +328,12 @@ Public Class SearchRuleControl
         Dim Loc As New Point(268, 18)
 
         ' remove any added controls
-        If gbFilter.Controls.Contains(txtCriteria) Then gbFilter.Controls.Remove(txtCriteria)
-        If gbFilter.Controls.Contains(cboMonth) Then gbFilter.Controls.Remove(cboMonth)
-        If gbFilter.Controls.Contains(cboDay) Then gbFilter.Controls.Remove(cboDay)
-        If gbFilter.Controls.Contains(cboYear) Then gbFilter.Controls.Remove(cboYear)
-        If gbFilter.Controls.Contains(nudSize) Then gbFilter.Controls.Remove(nudSize)
-        If gbFilter.Controls.Contains(lblUnit) Then gbFilter.Controls.Remove(lblUnit)
+        If gbFilter.Controls.Contains(txtCriteria) Then gbFilter.Controls.Remove(txtCriteria) : txtCriteria.Dispose() : txtCriteria = Nothing
+        If gbFilter.Controls.Contains(cboMonth) Then gbFilter.Controls.Remove(cboMonth) : cboMonth.Dispose() : cboMonth = Nothing
+        If gbFilter.Controls.Contains(cboDay) Then gbFilter.Controls.Remove(cboDay) : cboDay.Dispose() : cboDay = Nothing
+        If gbFilter.Controls.Contains(cboYear) Then gbFilter.Controls.Remove(cboYear) : cboYear.Dispose() : cboYear = Nothing
+        If gbFilter.Controls.Contains(nudSize) Then gbFilter.Controls.Remove(nudSize) : nudSize.Dispose() : nudSize = Nothing
+        If gbFilter.Controls.Contains(lblUnit) Then gbFilter.Controls.Remove(lblUnit) : lblUnit.Dispose() : lblUnit = Nothing
 
         ' different internal settings based on what style of searchrule is created
         Select Case DressStyle
@@ -374,8 +374,8 @@ Public Class SearchRuleControl
                     .Location = Loc
                 End With
                 ' Selecting the month below fires cboMonth_SelectedIndexChanged before the new day
-                ' and year combos exist. FillDaysCombo then works on the previous ones, or fails
-                ' quietly when there are none, and _month becomes the current month.
+                ' and year combos exist. FillDaysCombo then fails quietly, as the previous ones
+                ' are gone, and _month becomes the current month.
                 gbFilter.Controls.Add(cboMonth)
 
                 ' set month list
