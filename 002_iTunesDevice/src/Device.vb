@@ -740,8 +740,8 @@ Public Class Device
                             ' Ratings in the iTunes SDK run 0 to 100 in steps of 20, so 20 is
                             ' exactly one star. Unrated (0) and two-star (40) tracks stay.
                             If trackCollection.Item(kk).Rating = 20 Then
-                                ii += 1
                                 trackCollection.Item(kk).Delete()
+                                ii += 1
                             End If
                         Catch ex As Exception
                         End Try
@@ -827,6 +827,7 @@ Public Class Device
                     desiredEncoder = foundEncoder
                 End If
             Next
+            If desiredEncoder Is Nothing Then Return False
 
             currentEncoder = Nothing
 
