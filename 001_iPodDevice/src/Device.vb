@@ -384,7 +384,7 @@ Public Class Device
         _deviceTagState = DeviceTagStates.CleanDevice
         Dim tagFile As New FileInfo(DriveLetter & ":\hf.dat")
         If tagFile.Exists Then
-            If ForceNewTag Then
+            If ForceNewTag OrElse Not File.ReadAllText(tagFile.FullName).Contains(";") Then
                 'just overwrite existing tag
                 _deviceTagState = DeviceTagStates.CreatedNewTag
                 Dim sw As New StreamWriter(tagFile.OpenWrite)
@@ -398,8 +398,8 @@ Public Class Device
             Dim sr As StreamReader = tagFile.OpenText
             Dim t As String = sr.ReadLine
             sr.Close()
-            ' The file must hold both fields separated by ";"; a file without the separator
-            ' fails on s(1).
+            ' The file holds both fields separated by ";"; a file without the separator was
+            ' overwritten above.
             Dim s() As String = t.Split(";")
             Dim installationID As String = s(0)
             Dim dta As String = s(1)

@@ -298,6 +298,7 @@ Public Class Device
                         MessageBox.Show("An error occured while associating the device.  Please try again.", "Device Association Error...", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
                 Case DeviceTagStates.CurrentlyAssociated
+                    FillDeviceInfo(CType(_dsHF.devices.Select("devicetag = '" & tagValue.Replace("'", "''") & "'"), dsHappyFish.devicesRow())(0))
                     MessageBox.Show("This device is already associated with HappyFish.  Use the Synchronization tab to set up a profile.", "You look familar...", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     FinishDeviceAssociation()
                 Case DeviceTagStates.AssociatedElsewhere
@@ -429,9 +430,9 @@ Public Class Device
         _deviceTagState = DeviceTagStates.CleanDevice
         Dim fi As New System.IO.FileInfo(DriveLetter & ":\hf.dat")
         If fi.Exists Then
-            If ForceNewTag Then
+            If ForceNewTag OrElse Not IO.File.ReadAllText(fi.FullName).Contains(";") Then
                 _deviceTagState = DeviceTagStates.CreatedNewTag
-                'this is a forced re-association of the device, so overwrite the file with a new tag
+                'this is a forced re-association of the device, or a file without the ";" separator, so overwrite the file with a new tag
                 Dim sw As New System.IO.StreamWriter(fi.OpenWrite())
                 ' Assigning Attributes replaces every attribute with Hidden alone.
                 fi.Attributes = IO.FileAttributes.Hidden
@@ -442,8 +443,8 @@ Public Class Device
                 Dim sr As System.IO.StreamReader = fi.OpenText
                 Dim fileFirstLine As String = sr.ReadLine
                 sr.Close()
-                ' Only the first line is read, and it must contain the ";" separator because
-                ' tokens(1) is used below.
+                ' Only the first line is read; a file without the ";" separator was overwritten
+                ' above.
                 Dim tokens() As String = fileFirstLine.Split(";"c)
                 If tokens(0) = _installationID Then
                     Dim devicerows() As dsHappyFish.devicesRow = CType(_dsHF.devices.Select("devicetag = '" & tokens(1) & "'"), dsHappyFish.devicesRow())
