@@ -306,12 +306,15 @@ Public Class AdvancedSearch
         ' never removed, and the form shrinks by the same 60 pixels it grew.
         If Me.Controls.Contains(srchRuleCtrl4) Then
             Me.Controls.Remove(srchRuleCtrl4)
+            srchRuleCtrl4.Dispose()
             Me.Size = New Size(Me.Size.Width, Me.Size.Height - 60)
         ElseIf Me.Controls.Contains(srchRuleCtrl3) Then
             Me.Controls.Remove(srchRuleCtrl3)
+            srchRuleCtrl3.Dispose()
             Me.Size = New Size(Me.Size.Width, Me.Size.Height - 60)
         ElseIf Me.Controls.Contains(srchRuleCtrl2) Then
             Me.Controls.Remove(srchRuleCtrl2)
+            srchRuleCtrl2.Dispose()
             Me.Size = New Size(Me.Size.Width, Me.Size.Height - 60)
         End If
     End Sub
