@@ -382,7 +382,7 @@ Public Class Device
         ' Reset first so that a stale state from an earlier device never drives the caller's
         ' Select Case.
         _deviceTagState = DeviceTagStates.CleanDevice
-        Dim tagFile As New FileInfo(DriveLetter & ":\hf.dat")
+        Dim tagFile As New FileInfo(Path.GetFullPath(DriveLetter & ":\hf.dat"))
         If tagFile.Exists Then
             If ForceNewTag OrElse Not File.ReadAllText(tagFile.FullName).Contains(";") Then
                 'just overwrite existing tag
