@@ -139,6 +139,15 @@ Public Class DeviceTests
         Assert.Equal(tag(1), _ds.devices(0).devicetag)
         Assert.Equal(1, _ds.devices(0).devicetype)
         Assert.Equal(New Integer() {_ds.devices(0).deviceid}, _parent.Finished.ToArray)
+
+        ' The same drive chosen again (by a new plug-in, as Add Device makes one): its settings
+        ' dialog shows the stored name, and OK keeps the one row.
+        Dim name As String = _ds.devices(0).name
+        Dim again As New SimpleDevice.Device
+        again.Initialize(_parent, _feeds, _ds, _config.taDevices, InstallationID)
+        Answering(Path.Combine(_dir, "E:"), AddressOf again.AssociateDevice)
+        Assert.Equal(name, Assert.Single(_ds.devices).name)
+        Assert.Equal(New Integer() {_ds.devices(0).deviceid, _ds.devices(0).deviceid}, _parent.Finished.ToArray)
     End Sub
 
     ''' <summary>Runs the job while a timer answers its dialogs.</summary>
@@ -247,6 +256,14 @@ Public Class DeviceTests
         Sync(device, ILocalFeed.SyncProfileTypes.All)
         Dim onIPod As iTunesLib.IITPlaylist = New iTunesLib.iTunesApp().Sources.ItemByName("FISHPOD").Playlists.ItemByName("FISHPOD")
         Assert.Equal(2, onIPod.Search("Episode", iTunesLib.ITPlaylistSearchField.ITPlaylistSearchFieldSongNames).Count)
+
+        ' Added again when its row holds an older name (the iPod was renamed since), the tagged
+        ' iPod is recognised and the program is handed its device ID.
+        _ds.devices(0).name = "OLDPOD"
+        Dim again As New iPodDevice.Device
+        again.Initialize(_parent, _feeds, _ds, _config.taDevices, InstallationID)
+        Answering(Nothing, AddressOf again.AssociateDevice)
+        Assert.Equal(New Integer() {_ds.devices(0).deviceid, _ds.devices(0).deviceid}, _parent.Finished.ToArray)
     End Sub
 
     <Fact>

@@ -265,6 +265,8 @@ Public Class DownloadTests
         Try
             ' A Simple device as association leaves it: the drive E: (the folder "E:") tagged, and its devices row.
             File.WriteAllText(Path.Combine(Directory.CreateDirectory("E:").FullName, "hf.dat"), _main._appSettings.InstallationID & ";42")
+            ' Polled before it, the drive D: whose hf.dat is empty is passed over.
+            File.WriteAllText(Path.Combine(Directory.CreateDirectory("D:").FullName, "hf.dat"), "")
             _main._dsHF.devices.AdddevicesRow(1, "42", "MyDevice", 0, ":\", "0;0;0;0")
             _main._dsConfig.taDevices.Update(_main._dsHF)
             _main._plugins = {New PluginService.AvailablePlugin With {.AssemblyPath = GetType(SimpleDevice.Device).Assembly.Location, .ClassName = GetType(SimpleDevice.Device).FullName}}
