@@ -40,7 +40,7 @@ Public Class ConverterTests
     End Sub
 
     ''' <summary>
-    ''' A previous version's database (004's lower-case tables, genre and text dates) with two feeds
+    ''' A previous version's database (lower-case tables, genre and text dates) with two feeds
     ''' and their items; the second feed's texts (genre, link, image ...) are NULL.
     ''' </summary>
     Friend Shared Sub MakePreviousDatabase(ByVal file As String)
