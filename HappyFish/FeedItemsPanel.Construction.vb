@@ -82,7 +82,7 @@ Partial Public Class FeedItemsPanel
     ''' The list item whose context menu is open; Nothing when several rows are selected.
     ''' </summary>
     Private _rightClickedListViewItem As System.Windows.Forms.ListViewItem
-    Private _colCategories As Integer
+    Private _colCategoriesWidth As Integer
 
 #Region " Constructors "
 
@@ -121,7 +121,7 @@ Partial Public Class FeedItemsPanel
             _colCommentWidth = .colCommentWidth
             _colFeedNameWidth = .colFeedNameWidth
             _colAuthorWidth = .colAuthorWidth
-            _colCategories = .colCategoriesWidth
+            _colCategoriesWidth = .colCategoriesWidth
             Me.tsmiColPubDate.Checked = .showColPubdate
             Me.tsmiColFileSize.Checked = .showColFileSize
             Me.tsmiColDateAquired.Checked = .showColDateAquired
@@ -161,7 +161,7 @@ Partial Public Class FeedItemsPanel
             .colCommentWidth = _colCommentWidth
             .colFeedNameWidth = _colFeedNameWidth
             .colAuthorWidth = _colAuthorWidth
-            .colCategoriesWidth = _colCategories
+            .colCategoriesWidth = _colCategoriesWidth
         End With
     End Sub
 

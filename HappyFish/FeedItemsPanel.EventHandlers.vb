@@ -827,7 +827,7 @@ Partial Public Class FeedItemsPanel
                     Case "author"
                         Me._colAuthorWidth = clmn.Width
                     Case "categories"
-                        Me._colCategories = clmn.Width
+                        Me._colCategoriesWidth = clmn.Width
                 End Select
 
             End If

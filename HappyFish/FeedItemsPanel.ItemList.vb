@@ -67,7 +67,7 @@ Partial Public Class FeedItemsPanel
             If .showColHFComments Then Me.lvFeedItems.Columns.Add("Comment", Me._colCommentWidth, HorizontalAlignment.Left)
             If .showColFeedTitle Then Me.lvFeedItems.Columns.Add("Feed Name", Me._colFeedNameWidth, HorizontalAlignment.Left)
             If .showColAuthor Then Me.lvFeedItems.Columns.Add("Author", Me._colAuthorWidth, HorizontalAlignment.Left)
-            If .showColCategories Then Me.lvFeedItems.Columns.Add("Categories", Me._colCategories, HorizontalAlignment.Left)
+            If .showColCategories Then Me.lvFeedItems.Columns.Add("Categories", Me._colCategoriesWidth, HorizontalAlignment.Left)
         End With
 
         For Each lfi In lfis
@@ -153,7 +153,7 @@ Partial Public Class FeedItemsPanel
                 If .showColHFComments Then Me.lvFeedItems.Columns.Add("Comment", Me._colCommentWidth, HorizontalAlignment.Left)
                 If .showColFeedTitle Then Me.lvFeedItems.Columns.Add("Feed Name", Me._colFeedNameWidth, HorizontalAlignment.Left)
                 If .showColAuthor Then Me.lvFeedItems.Columns.Add("Author", Me._colAuthorWidth, HorizontalAlignment.Left)
-                If .showColCategories Then Me.lvFeedItems.Columns.Add("Categories", Me._colCategories, HorizontalAlignment.Left)
+                If .showColCategories Then Me.lvFeedItems.Columns.Add("Categories", Me._colCategoriesWidth, HorizontalAlignment.Left)
             End With
 
             For i = 0 To _caller._allFeeds.Count - 1

@@ -338,10 +338,10 @@ Public Class SynchronizationPanel
     Private Sub GetPlugins()
         'Loop through and instantiate all plugin types enabling them to be used for device syncing
         For iPlugs As Integer = 0 To _caller._plugins.Length - 1
-            Dim pltf As HFInterfaces.IDevice = CType(PluginService.CreateInstance(_caller._plugins(iPlugs)), HFInterfaces.IDevice) 'Instantiate an object that implements IDevice.
-            _pluginTypeInstances.Add(pltf)
-            Dim tsmi As New ToolStripMenuItem(pltf.MenuText)
-            tsmi.Tag = pltf
+            Dim plugin As HFInterfaces.IDevice = CType(PluginService.CreateInstance(_caller._plugins(iPlugs)), HFInterfaces.IDevice) 'Instantiate an object that implements IDevice.
+            _pluginTypeInstances.Add(plugin)
+            Dim tsmi As New ToolStripMenuItem(plugin.MenuText)
+            tsmi.Tag = plugin
             ddbAddDevice.DropDownItems.Add(tsmi)
         Next
 
@@ -447,10 +447,10 @@ Public Class SynchronizationPanel
         Dim tmpDevice As HFInterfaces.IDevice = Nothing
         Dim tmpPluginTypes As New List(Of HFInterfaces.IDevice)
 
-        For Each pltf As HFInterfaces.IDevice In _pluginTypeInstances
+        For Each plugin As HFInterfaces.IDevice In _pluginTypeInstances
             Try
-                If pltf.DeviceType = DataRow.devicetype Then
-                    tmpDevice = pltf
+                If plugin.DeviceType = DataRow.devicetype Then
+                    tmpDevice = plugin
                     'Pass in the obligatory things.
                     tmpDevice.Initialize(CType(Me, HFInterfaces.IParent), _
                                      _caller._allFeeds, _
@@ -463,7 +463,7 @@ Public Class SynchronizationPanel
             Catch ex As Exception
                 'If this guy can't load properly, be rid of him
                 'Delete guy from the plugin types list
-                tmpPluginTypes.Add(pltf)
+                tmpPluginTypes.Add(plugin)
             End Try
         Next
 
@@ -473,10 +473,10 @@ Public Class SynchronizationPanel
         If tmpPluginTypes.Count > 0 Then
             'Remove bad plugin from _pluginTypeInstances
             'Remove add menu item from ddbAddDevice
-            For Each pltf As HFInterfaces.IDevice In tmpPluginTypes
-                _pluginTypeInstances.Remove(pltf)
+            For Each plugin As HFInterfaces.IDevice In tmpPluginTypes
+                _pluginTypeInstances.Remove(plugin)
                 For Each tsmi As ToolStripMenuItem In ddbAddDevice.DropDownItems
-                    If CType(tsmi.Tag, HFInterfaces.IDevice).DeviceType = pltf.DeviceType Then
+                    If CType(tsmi.Tag, HFInterfaces.IDevice).DeviceType = plugin.DeviceType Then
                         tsmi.Enabled = False
                     End If
                 Next
@@ -865,8 +865,8 @@ Public Class SynchronizationPanel
             CType(_caller._dsHF.feedSynchronizations.Select("deviceid = '" & DeviceID & "'"), _
             HappyFishDataSource.dsHappyFish.feedSynchronizationsRow())
 
-        For Each fsrmo As HappyFishDataSource.dsHappyFish.feedSynchronizationsRow In fsrSync
-            fsrmo.Delete()
+        For Each feedSyncRow As HappyFishDataSource.dsHappyFish.feedSynchronizationsRow In fsrSync
+            feedSyncRow.Delete()
         Next
 
         'Remove rows from itemSynchronizations
@@ -881,8 +881,8 @@ Public Class SynchronizationPanel
             CType(_caller._dsHF.devices.Select("deviceid = '" & DeviceID & "'"), HappyFishDataSource.dsHappyFish.devicesRow())
 
         ' The devices row goes last, after the synchronization rows that carry its id.
-        For Each devy As HappyFishDataSource.dsHappyFish.devicesRow In dev
-            devy.Delete()
+        For Each deviceRow As HappyFishDataSource.dsHappyFish.devicesRow In dev
+            deviceRow.Delete()
         Next
 
         _caller.UpdateAndFillDevices()
@@ -1395,16 +1395,16 @@ Public Class SynchronizationPanel
 
         Try
             'This invokes the AssociateDevice of the plugin
-            Dim devy As HFInterfaces.IDevice = CType(e.ClickedItem.Tag, HFInterfaces.IDevice)
+            Dim device As HFInterfaces.IDevice = CType(e.ClickedItem.Tag, HFInterfaces.IDevice)
 
             'Let the plugin do its thing
             'Pass in the obligatory things.
-            devy.Initialize(CType(Me, HFInterfaces.IParent), _
+            device.Initialize(CType(Me, HFInterfaces.IParent), _
                             _caller._allFeeds, _
                             _caller._dsHF, _
                             _caller._dsConfig.taDevices, _
                             _caller._appSettings.InstallationID)
-            devy.AssociateDevice()
+            device.AssociateDevice()
         Catch ex As Exception
             If ex.Message.ToLower.Contains("device is not ready") Then
                 MessageBox.Show("Please check that the device is attached and functioning properly." & vbCrLf & _

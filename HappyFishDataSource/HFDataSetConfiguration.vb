@@ -48,11 +48,11 @@ Public Class HFDataSetConfiguration
     End Property
 
     ''' <summary>
-    ''' ConnStr is the path of the data file. With CreateDatabase a fresh database is made there
+    ''' dataFilePath is the path of the data file. With CreateDatabase a fresh database is made there
     ''' first (an existing file at the path is replaced). The second and fourth arguments are
     ''' passed as False by every caller and change nothing: no code tells what True would select.
     ''' </summary>
-    Public Sub New(ByVal ConnStr As String, ByVal secondOption As Boolean, ByVal CreateDatabase As Boolean, ByVal fourthOption As Boolean)
+    Public Sub New(ByVal dataFilePath As String, ByVal secondOption As Boolean, ByVal CreateDatabase As Boolean, ByVal fourthOption As Boolean)
         taFeedCats = New dsHappyFishTableAdapters.feedcategoriesTableAdapter()
         taFeedSync = New dsHappyFishTableAdapters.feedsynchronizationsTableAdapter()
         taItemCats = New dsHappyFishTableAdapters.itemcategoriesTableAdapter()
@@ -72,9 +72,9 @@ Public Class HFDataSetConfiguration
 
         ' Setting this makes MySettings rewrite hfConnStr as data source="<path>", and
         ' UpgradeDatabase reads the database path back from hfConnStr.
-        My.Settings.altHFConnStrPath = ConnStr
+        My.Settings.altHFConnStrPath = dataFilePath
         If CreateDatabase Then
-            CreateNewDatabase(ConnStr)
+            CreateNewDatabase(dataFilePath)
         End If
 
     End Sub

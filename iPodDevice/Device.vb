@@ -278,8 +278,8 @@ Public Class Device
                 If potentialConnectedDevices(i).ToString.Length <= 10 Then
                     dra = _dsHF.devices.Select("name = '" & potentialConnectedDevices(i).ToString.Replace("'", "''") & "'")
                     If dra.Length = 0 Then
-                        Dim osear As New ManagementObjectSearcher("SELECT * FROM Win32_LogicalDisk")
-                        For Each o As ManagementObject In osear.Get
+                        Dim searcher As New ManagementObjectSearcher("SELECT * FROM Win32_LogicalDisk")
+                        For Each o As ManagementObject In searcher.Get
                             Dim d As ManagementObject = o
                             Dim s As String = d.GetVolumeName
                             Dim n As String = potentialConnectedDevices(i).ToString
@@ -299,8 +299,8 @@ Public Class Device
                     Dim devTruncName As String = potentialConnectedDevices(i).ToString.Substring(0, 11)
                     dra = _dsHF.devices.Select("name LIKE '" & devTruncName.Replace("'", "''") & "%'")
                     If dra.Length = 0 Then
-                        Dim osear As New ManagementObjectSearcher("SELECT * FROM Win32_LogicalDisk")
-                        For Each o As ManagementObject In osear.Get
+                        Dim searcher As New ManagementObjectSearcher("SELECT * FROM Win32_LogicalDisk")
+                        For Each o As ManagementObject In searcher.Get
                             Dim d As ManagementObject = o
                             Dim s As String = d.GetVolumeName
                             Dim n As String = potentialConnectedDevices(i).ToString
