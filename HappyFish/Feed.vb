@@ -204,7 +204,7 @@ Public Class Feed
             Dim req As WebRequest = WebRequest.Create(FeedURL)
 
             Select Case My.Settings.proxyOption
-                Case 1
+                Case frmMain.ProxyOptions.UseIEProxySettings
                     'need to look up the current value of the auto-proxy reg key 
                     Dim tempProxyStr As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Internet Settings", "ProxyServer", Nothing).ToString
                     If tempProxyStr <> "" Then
@@ -238,7 +238,7 @@ Public Class Feed
                     FillItems()
 
                     _feedLoadSucceeded = True
-                Case 2
+                Case frmMain.ProxyOptions.UseCustomProxySettings
                     req.Proxy = New System.Net.WebProxy(My.Settings.proxyURL)
                     If My.Settings.proxyRequiresAuthentication = True Then
                         req.Proxy.Credentials = New NetworkCredential(_proxyUserName, _proxyPassword)
@@ -685,10 +685,10 @@ Public Class Feed
                 .skipDownload = BooleanToBit(False)
                 .dateAdded = Now()
                 .localDirectory = GenerateLocalDirectoryPath(AppSettings.MakeSubDirs, AppSettings.DefaultSavePath)
-                .scheduleType = 1
-                .autodeletetype = 0
+                .scheduleType = HFInterfaces.IApplicationSettings.ScheduleTypes.UseGlobal
+                .autodeletetype = HFInterfaces.IApplicationSettings.AutoDeleteTypes.Never
                 .autodeleteintervalcount = 1
-                .autodeleteinterval = 2
+                .autodeleteinterval = HFInterfaces.IApplicationSettings.AutoDeleteTimeIntervals.Months
                 .keepcount = 5
                 .retainenclosures = BooleanToBit(False)
                 .lastpruned = Now()

@@ -244,7 +244,7 @@ Partial Public Class FeedItemsPanel
         Me.ShowSearchResults(found)
     End Sub
 
-#Region " Handlers without one "
+#Region " Selected items menu "
 
     Private Sub tsmiMarkSelectedRead_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsmiMarkSelectedRead.Click
         Me.ChangeReadStateOfSelectedItems(True)

@@ -401,7 +401,6 @@ Partial Public Class FeedItemsPanel
 
         If Not Me.lvFeedItems.Items.Count = 0 Then 'we have search results
             Me.Cursor = Cursors.WaitCursor
-            Dim itemrows() As HappyFishDataSource.dsHappyFish.itemsRow
             Dim feedAffected As New List(Of Integer)
             For Each lvi As ListViewItem In Me.lvFeedItems.Items
                 For X As Integer = 0 To _caller._allFeeds.Count - 1

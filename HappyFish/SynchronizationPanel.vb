@@ -452,7 +452,7 @@ Public Class SynchronizationPanel
                 If plugin.DeviceType = DataRow.devicetype Then
                     tmpDevice = plugin
                     'Pass in the obligatory things.
-                    tmpDevice.Initialize(CType(Me, HFInterfaces.IParent), _
+                    tmpDevice.Initialize(Me, _
                                      _caller._allFeeds, _
                                      _caller._dsHF, _
                                      _caller._dsConfig.taDevices, _
@@ -1399,7 +1399,7 @@ Public Class SynchronizationPanel
 
             'Let the plugin do its thing
             'Pass in the obligatory things.
-            device.Initialize(CType(Me, HFInterfaces.IParent), _
+            device.Initialize(Me, _
                             _caller._allFeeds, _
                             _caller._dsHF, _
                             _caller._dsConfig.taDevices, _

@@ -158,20 +158,19 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' The three enclosure options act as a radio group. Each handler checks its own item and
-    ''' clears the other two. The stored quickSearchEnclosures value is 0 for without, 1 for with
-    ''' and 2 for either.
+    ''' clears the other two. The stored quickSearchEnclosures value is an EnclosureStatus.
     ''' </summary>
     Private Sub tsmiQuickSearchWithoutEnclosures_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiQuickSearchWithoutEnclosures.Click
         tsmiQuickSearchWithEnclosures.Checked = False
         tsmiQuickSearchWithoutEnclosures.Checked = True
-        My.Settings.quickSearchEnclosures = 0
+        My.Settings.quickSearchEnclosures = EnclosureStatus.WithoutEnclosures
         My.Settings.Save()
         tsmiQuickSearchWithOrWithoutEnclosures.Checked = False
     End Sub
 
     Private Sub tsmiQuickSearchWithEnclosures_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiQuickSearchWithEnclosures.Click
         tsmiQuickSearchWithEnclosures.Checked = True
-        My.Settings.quickSearchEnclosures = 1
+        My.Settings.quickSearchEnclosures = EnclosureStatus.WithEnclosures
         My.Settings.Save()
         tsmiQuickSearchWithoutEnclosures.Checked = False
         tsmiQuickSearchWithOrWithoutEnclosures.Checked = False
@@ -181,7 +180,7 @@ Partial Public Class frmMain
         tsmiQuickSearchWithEnclosures.Checked = False
         tsmiQuickSearchWithoutEnclosures.Checked = False
         tsmiQuickSearchWithOrWithoutEnclosures.Checked = True
-        My.Settings.quickSearchEnclosures = 2
+        My.Settings.quickSearchEnclosures = EnclosureStatus.WithOrWithoutEnclosures
         My.Settings.Save()
     End Sub
 

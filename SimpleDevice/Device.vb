@@ -606,7 +606,7 @@ Public Class Device
             For index As Integer = 0 To _allFeeds.Count - 1
                 Select Case _allFeeds(index).SyncProfileType(_deviceID)
                     ' Profile None removes every item this device has recorded as copied.
-                    Case 0 'None
+                    Case ILocalFeed.SyncProfileTypes.NoSync
 
                         'Ya ya, this is fairly inefficent.  No reason to sync files and then delete...
                         'but heck, this way a possible alternative feature comes to mind.
@@ -621,7 +621,7 @@ Public Class Device
                             End If
 
                             'no point in checking for records where the enclosureFileName is Nothing
-                            If _allFeeds(index).Items(itemIndex).EnclosureState <> 7 Then
+                            If _allFeeds(index).Items(itemIndex).EnclosureState <> ILocalFeedItem.EnclosureStates.NotApplicable Then
                                 If _allFeeds(index).Items(itemIndex).SyncDone(_deviceID) Then
                                     Console.WriteLine("Removing file: " & _allFeeds(index).Items(itemIndex).EnclosureFileName)
                                     RemoveFile(ConstructDirectoryPath(_allFeeds(index).Title, _allFeeds(index).Items(itemIndex)), _allFeeds(index).Items(itemIndex))
@@ -631,7 +631,7 @@ Public Class Device
 
                     ' All copies every ready item not yet on the device. Nothing is removed
                     ' under this profile.
-                    Case 1 'All
+                    Case ILocalFeed.SyncProfileTypes.All
 
                         For itemIndex As Integer = 0 To _allFeeds(index).Items.Length - 1
                             If _SyncCancelRequested Then
@@ -656,7 +656,7 @@ Public Class Device
                     ' removed. The second pass copies into the room that is left. Example with
                     ' iCount 2 and items newest first A ready, B copied, C copied: pass one
                     ' counts A and B and removes C, then pass two copies A.
-                    Case 2 'Recent
+                    Case ILocalFeed.SyncProfileTypes.MostRecent
 
                         Dim iCount As Integer = _allFeeds(index).SyncRecentCount(_deviceID)
                         Dim putCount As Integer
@@ -724,7 +724,7 @@ Public Class Device
                     ' Manual looks only at items ready to sync. DoSync decides between copy
                     ' and removal, and items in other enclosure states are left as they are on
                     ' the device.
-                    Case 3 'Manual
+                    Case ILocalFeed.SyncProfileTypes.Manual
 
                         For itemIndex As Integer = 0 To _allFeeds(index).Items.Length - 1
                             If _SyncCancelRequested Then

@@ -250,7 +250,7 @@ Public Class Device
                 _createPlaylists = CInt(s(0))
                 _deleteOneStartedFiles = BitToBoolean(CInt(s(1)))
                 _mirrorDelete = BitToBoolean(CInt(s(2)))
-                _encoding = CStr(s(3))
+                _encoding = s(3)
             End If
         End With
     End Sub
