@@ -779,14 +779,13 @@ Partial Public Class FeedItemsPanel
 
     Private Sub txtURL_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtURL.KeyDown
 
-        ' Key value 13 is Enter. e.Handled is set for every key, not only Enter.
+        ' Key value 13 is Enter. Only Enter is handled here; other keys edit the box as usual.
         If e.KeyValue = 13 Then
 
             Me.wbBrowser.Navigate(Me.txtURL.Text)
 
+            e.Handled = True
         End If
-
-        e.Handled = True
 
     End Sub
 

@@ -118,6 +118,9 @@ Partial Public Class FeedItemsPanel
                         Dim oFile As FileStream = New FileStream(_tempHTMLFilePath, FileMode.Create)
                         Dim oWriter As StreamWriter = New StreamWriter(oFile)
                         With oWriter
+                            ' The description is the feed's own markup: the mark of the web keeps
+                            ' it in the Internet zone rather than with local-file rights.
+                            .WriteLine("<!-- saved from url=(0014)about:internet -->")
                             .WriteLine("<html xmlns=""http://www.w3.org/1999/xhtml"">")
                             .WriteLine("<head>")
                             .WriteLine("<meta http-equiv=""content-type"" content=""text/html; charset=utf-8"" />")
@@ -249,7 +252,7 @@ Partial Public Class FeedItemsPanel
         For Each element As HtmlElement In collection
             If element.GetAttribute("type") = "application/rss+xml" AndAlso element.GetAttribute("href") <> "" Then
                 If element.GetAttribute("href").StartsWith("/") Then
-                    btnAutoDiscoverRSS.DropDownItems.Add(wbBrowser.Url.GetLeftPart(UriPartial.Path) & element.GetAttribute("href").TrimStart("/"c))
+                    btnAutoDiscoverRSS.DropDownItems.Add(wbBrowser.Url.GetLeftPart(UriPartial.Authority) & element.GetAttribute("href"))
                 Else
                     btnAutoDiscoverRSS.DropDownItems.Add(element.GetAttribute("href"))
                 End If

@@ -398,7 +398,7 @@ Partial Public Class FeedItemsPanel
                     .WriteLine("<div class=""masthead-div""" & imageStyling & ">")
                     .WriteLine(strbFeedHeader)
                     .WriteLine(WebUtility.HtmlEncode(_caller._allFeeds(i).Title) & " <a class=""feed-info-header-a"" href=""" & WebUtility.HtmlEncode(_caller._allFeeds(i).Link) & """>" & WebUtility.HtmlEncode(_caller._allFeeds(i).Link) & "</a>")
-                    .WriteLine("<br />" & _caller._allFeeds(i).Description)
+                    .WriteLine("<br />" & WebUtility.HtmlEncode(_caller._allFeeds(i).Description))
                     .WriteLine("<br />Feed URL: <a class=""feed-info-header-a"" href=""" & WebUtility.HtmlEncode(_caller._allFeeds(i).FeedURL) & """>" & WebUtility.HtmlEncode(_caller._allFeeds(i).FeedURL) & "</a>")
                     .WriteLine("</div>")
                     ' main content bit

@@ -277,8 +277,8 @@ Partial Public Class FeedItemsPanel
         End Select
 
         Dim listOfEnclosureItems As New List(Of LocalFeedItem)
-        ' This option keeps only the has_enclosure state. Items in any other state, downloaded
-        ' included, are dropped.
+        ' This option keeps only the has_enclosure state, which is the downloaded state. Items in
+        ' any other state are dropped.
         If Rule.FilterEnclosureOption = SearchWidget.SRule.FilterEnclosureOptions.WithEnclosures Then
             For Each item As LocalFeedItem In listOfItems
                 If item.EnclosureState = HFInterfaces.ILocalFeedItem.EnclosureStates.has_enclosure Then listOfEnclosureItems.Add(item)
@@ -287,7 +287,7 @@ Partial Public Class FeedItemsPanel
         ElseIf Rule.FilterEnclosureOption = SearchWidget.SRule.FilterEnclosureOptions.WithoutEnclosures Then
             For Each item As LocalFeedItem In listOfItems
                 ' This is the exact complement of the option above. Every state other than
-                ' has_enclosure, downloaded included, counts as without an enclosure here.
+                ' has_enclosure (downloaded) counts as without an enclosure here.
                 If item.EnclosureState <> HFInterfaces.ILocalFeedItem.EnclosureStates.has_enclosure Then listOfEnclosureItems.Add(item)
             Next
 

@@ -302,6 +302,31 @@ Public Class FeedTests
     End Sub
 
     <Fact>
+    Public Sub FeedMarkup_IsEncodedOnTheFeedPage_AndKeptOutOfLocalRightsOnTheItemPage()
+        _rss = Rss(Item("Apple pie", "a1", "&lt;b&gt;red&lt;/b&gt; fruit")).Replace("<description>test</description>", "<description>&lt;b&gt;Bakery&lt;/b&gt;</description>")
+        Dim feedID As Integer = Subscribe()
+        Dim fip As FeedItemsPanel = _main._persistentFeedItemsPanel
+        Dim page As String = CStr(GetType(FeedItemsPanel).GetField("_tempHTMLFilePath", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(fip))
+
+        fip.ShowFeedItems(Tree.Nodes.Find("f" & feedID, True).Single(), True)
+        Assert.Contains("<br />&lt;b&gt;Bakery&lt;/b&gt;", File.ReadAllText(page))
+
+        _main._persistentFeedPanel.ShowSpecificItem("Apple pie")
+        Assert.StartsWith("<!-- saved from url=(0014)about:internet -->", File.ReadAllText(page))
+        Assert.Contains("<b>red</b> fruit", File.ReadAllText(page))
+    End Sub
+
+    <Fact>
+    Public Sub UrlBox_KeepsItsEditingKeys()
+        Dim box As TextBox = Friendly(Of ToolStripTextBox)(_main._persistentFeedItemsPanel, "txtURL").TextBox
+        box.Text = "xhttp://127.0.0.1/"
+        box.SelectionStart = 0
+        Dim keyDown As Message = Message.Create(box.Handle, &H100, New IntPtr(Keys.Delete), IntPtr.Zero)
+        GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, New Object() {keyDown})
+        Assert.Equal("http://127.0.0.1/", box.Text)
+    End Sub
+
+    <Fact>
     Public Sub ItemDateInUsZone_IsStoredAsItsInstant()
         _rss = Rss(Item("Apple pie", "a1", "red fruit").Replace("</item>", "<pubDate>Tue, 10 Jun 2003 04:00:00 EST</pubDate></item>"))
         Subscribe()
