@@ -129,10 +129,11 @@ Public Class HFDataSetConfiguration
             taFeedGroupSearchMembers.Fill(_dsHF.feedGroupSearchMembers)
             taUngroupedSearches.Fill(_dsHF.ungroupedSearches)
         Catch ex As Exception
-            ' Only a missing-column error starts the upgrade. Any other error is ignored, and the
-            ' dataset keeps only the tables filled before it.
+            ' Only a missing-column error starts the upgrade. Any other error goes to the caller.
             If ex.Message.Contains("no such column") Then
                 UpgradeDatabase()
+            Else
+                Throw
             End If
         End Try
 
@@ -179,9 +180,9 @@ Public Class HFDataSetConfiguration
             ' Refill now that the schema matches.
             FillDS()
         Catch ex As Exception
-            ' Failures are only logged, so callers see a partly filled or empty dataset and no
-            ' exception.
+            ' A failed upgrade goes to the caller, as any other failed fill does.
             Console.WriteLine(ex.ToString)
+            Throw
         End Try
     End Sub
 End Class

@@ -55,6 +55,31 @@ Public Class DataSourceTests
     End Sub
 
     <Fact>
+    Public Sub DataFileThatCannotBeRead_FailsToTheCaller()
+        Dim file As String = NewDataFile()
+        Try
+            ' Not a database at all.
+            IO.Directory.CreateDirectory(Path.GetDirectoryName(file))
+            IO.File.WriteAllText(file, "not a database, only text")
+            Assert.ThrowsAny(Of Exception)(Function() New HFDataSetConfiguration(file, False, False, False).HFDataSet)
+
+            ' A missing column, whose upgrade stops at the backup already there.
+            Dim config As New HFDataSetConfiguration(file, False, True, False)
+            Using connection As New System.Data.SQLite.SQLiteConnection("Data Source=" & file)
+                connection.Open()
+                Using cmd As System.Data.SQLite.SQLiteCommand = connection.CreateCommand()
+                    cmd.CommandText = "ALTER TABLE devices RENAME COLUMN name TO label"
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+            IO.File.WriteAllText(Path.Combine(Path.GetDirectoryName(file), "hf backup.db"), "")
+            Assert.ThrowsAny(Of Exception)(Function() config.HFDataSet)
+        Finally
+            IO.Directory.Delete(Path.GetDirectoryName(file), True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SavedSearch_KeepsItsRules()
         Dim file As String = NewDataFile()
         Try
