@@ -256,7 +256,7 @@ Public Class DownloadMonitorPanel
                                     'Setup the proxy server, if any, retrieved from the Operating System
                                     'Basically, we have to parse the key value and reconstruct the address:portnumber
                                     'string for handing off to WebProxy class.
-                                    Dim IEregstring As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Internet Settings", "ProxyServer", Nothing).ToString
+                                    Dim IEregstring As String = CStr(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Internet Settings", "ProxyServer", Nothing))
                                     If IEregstring <> "" Then
                                         If IEregstring.Contains(";") Then
                                             'Multiple settings in Registry:  e.g., http=host:80;https=host:80
@@ -362,15 +362,15 @@ Public Class DownloadMonitorPanel
                                     'method is not supported and retry the download
                                     local_file.Delete()
                                     local_file = Nothing
-                                    ' This re-enters DownloadEnclosures from the worker, which
-                                    ' marshals the call to the UI thread.
-                                    DownloadEnclosures(Thread.CurrentThread, _caller._allFeeds(i).FeedID, _caller._allFeeds(i).Items(j).ItemID)
+                                    ' The retry is the second attempt on this same row, whose URL
+                                    ' stays requested until it ends.
+                                    StartDownloadThread(glvi, _caller._allFeeds(i).FeedID, DownloadTimeOut, True)
+                                    Exit Sub
                                 Else
                                     UpdateEnclosureInfoFromWorker(myThreadID, _caller._allFeeds(i).Items(j), EnclosureEntities.HFComment, "Download Error: " & ex.Message)
                                     UpdateEnclosureInfoFromWorker(myThreadID, _caller._allFeeds(i).Items(j), EnclosureEntities.LocalPath, "")
                                     UpdateEnclosureInfoFromWorker(myThreadID, _caller._allFeeds(i).Items(j), EnclosureEntities.State, ILocalFeedItem.EnclosureStates.Missing)
                                 End If
-                                Exit Sub
                             ElseIf myRegexLifetime.IsMatch(ex.Message) Then
                                 UpdateEnclosureInfoFromWorker(myThreadID, _caller._allFeeds(i).Items(j), EnclosureEntities.HFComment, "Download Error: " & "Connection lost.")
                                 UpdateEnclosureInfoFromWorker(myThreadID, _caller._allFeeds(i).Items(j), EnclosureEntities.State, ILocalFeedItem.EnclosureStates.Partial)
@@ -417,13 +417,14 @@ Public Class DownloadMonitorPanel
                         If Not res.StatusCode = Net.HttpStatusCode.NotFound Then
 
                             Try
-                                If local_file.Exists() Then
+                                If local_file.Exists() AndAlso res.StatusCode = HttpStatusCode.PartialContent Then
                                     'Resume existing
                                     dpa = New DownloadProgressArgs(CType(res.ContentLength, Integer) + CType(local_file.Length, Integer), _
                                                                    CType(local_file.Length, Integer), _
                                                                    glvi)
                                     ' Append keeps the existing bytes; Create below overwrites any
-                                    ' file of that name.
+                                    ' file of that name, as when the server ignored the range and
+                                    ' sent the whole file.
                                     out = New FileStream(local_file.FullName, FileMode.Append)
                                 Else
                                     dpa = New DownloadProgressArgs(CType(res.ContentLength, Integer), _

@@ -206,7 +206,7 @@ Public Class Feed
             Select Case My.Settings.proxyOption
                 Case frmMain.ProxyOptions.UseIEProxySettings
                     'need to look up the current value of the auto-proxy reg key 
-                    Dim tempProxyStr As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Internet Settings", "ProxyServer", Nothing).ToString
+                    Dim tempProxyStr As String = CStr(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Internet Settings", "ProxyServer", Nothing))
                     If tempProxyStr <> "" Then
                         If tempProxyStr.Contains(";") = True Then
                             Dim tempProxySplit As String() = tempProxyStr.Split(";"c)

@@ -397,6 +397,7 @@ Property EnclosureState() As ILocalFeedItem.EnclosureStates Implements ILocalFee
                         'then 'dosync' is a value we want to remember...the device doesn't because everything
                         'updates when cables are attached.  i.e. it doesn't control its own synchronization.
                         drwLFISync(0).dosync = BooleanToBit(value)
+                        _taItemSyncs.Update(_dsHF.itemSynchronizations)
                         'synchro updates go from the DB to the Device...if the Device
                         'reports a new value then it's up to the FR to clean up after
                     Else

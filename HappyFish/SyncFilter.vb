@@ -201,25 +201,25 @@ Public Class SyncFilter
                                 Case "contains"
                                     ' Like treats ?, #, [ and * inside the compared text as
                                     ' pattern characters, not literals.
-                                    If LCase(lf.Title) Like "*" & LCase(Rule.SrchRule.FilterOperator) & "*" Then
+                                    If LCase(lf.Title) Like "*" & LCase(Rule.SrchRule.FilterCriterion) & "*" Then
                                         For Each lfi As LocalFeedItem In lf.Items
                                             selectedLFIs.Add(lfi)
                                         Next
                                     End If
                                 Case "does not contain"
-                                    If Not (LCase(lf.Title) Like "*" & LCase(Rule.SrchRule.FilterOperator) & "*") Then
+                                    If Not (LCase(lf.Title) Like "*" & LCase(Rule.SrchRule.FilterCriterion) & "*") Then
                                         For Each lfi As LocalFeedItem In lf.Items
                                             selectedLFIs.Add(lfi)
                                         Next
                                     End If
                                 Case "is"
-                                    If LCase(lf.Title) = LCase(Rule.SrchRule.FilterOperator) Then
+                                    If LCase(lf.Title) = LCase(Rule.SrchRule.FilterCriterion) Then
                                         For Each lfi As LocalFeedItem In lf.Items
                                             selectedLFIs.Add(lfi)
                                         Next
                                     End If
                                 Case "is not"
-                                    If Not (LCase(lf.Title) = LCase(Rule.SrchRule.FilterOperator)) Then
+                                    If Not (LCase(lf.Title) = LCase(Rule.SrchRule.FilterCriterion)) Then
                                         For Each lfi As LocalFeedItem In lf.Items
                                             selectedLFIs.Add(lfi)
                                         Next
@@ -235,9 +235,9 @@ Public Class SyncFilter
                             For Each fc As String In lf.Categories
                                 Select Case LCase(Rule.SrchRule.FilterOperator)
                                     Case "contains", "does not contain"
-                                        If LCase(fc) Like "*" & LCase(Rule.SrchRule.FilterOperator) & "*" Then bFound = True
+                                        If LCase(fc) Like "*" & LCase(Rule.SrchRule.FilterCriterion) & "*" Then bFound = True
                                     Case "is", "is not"
-                                        If LCase(fc) = LCase(Rule.SrchRule.FilterOperator) Then bFound = True
+                                        If LCase(fc) = LCase(Rule.SrchRule.FilterCriterion) Then bFound = True
                                 End Select
                             Next
                             Select Case LCase(Rule.SrchRule.FilterOperator)
@@ -259,13 +259,13 @@ Public Class SyncFilter
                         For Each lfi As LocalFeedItem In lfis
                             Select Case LCase(Rule.SrchRule.FilterOperator)
                                 Case "contains"
-                                    If LCase(lfi.Title) Like "*" & LCase(Rule.SrchRule.FilterOperator) & "*" Then selectedLFIs.Add(lfi)
+                                    If LCase(lfi.Title) Like "*" & LCase(Rule.SrchRule.FilterCriterion) & "*" Then selectedLFIs.Add(lfi)
                                 Case "does not contain"
-                                    If Not (LCase(lfi.Title) Like "*" & LCase(Rule.SrchRule.FilterOperator) & "*") Then selectedLFIs.Add(lfi)
+                                    If Not (LCase(lfi.Title) Like "*" & LCase(Rule.SrchRule.FilterCriterion) & "*") Then selectedLFIs.Add(lfi)
                                 Case "is"
-                                    If LCase(lfi.Title) = LCase(Rule.SrchRule.FilterOperator) Then selectedLFIs.Add(lfi)
+                                    If LCase(lfi.Title) = LCase(Rule.SrchRule.FilterCriterion) Then selectedLFIs.Add(lfi)
                                 Case "is not"
-                                    If Not (LCase(lfi.Title) = LCase(Rule.SrchRule.FilterOperator)) Then selectedLFIs.Add(lfi)
+                                    If Not (LCase(lfi.Title) = LCase(Rule.SrchRule.FilterCriterion)) Then selectedLFIs.Add(lfi)
                             End Select
                         Next
                     Case "item category"
@@ -275,9 +275,9 @@ Public Class SyncFilter
                             For Each fc As String In lfi.Categories
                                 Select Case LCase(Rule.SrchRule.FilterOperator)
                                     Case "contains", "does not contain"
-                                        If LCase(fc) Like "*" & LCase(Rule.SrchRule.FilterOperator) & "*" Then bFound = True
+                                        If LCase(fc) Like "*" & LCase(Rule.SrchRule.FilterCriterion) & "*" Then bFound = True
                                     Case "is", "is not"
-                                        If LCase(fc) = LCase(Rule.SrchRule.FilterOperator) Then bFound = True
+                                        If LCase(fc) = LCase(Rule.SrchRule.FilterCriterion) Then bFound = True
                                 End Select
                             Next
                             Select Case LCase(Rule.SrchRule.FilterOperator)
@@ -291,13 +291,13 @@ Public Class SyncFilter
                         For Each lfi As LocalFeedItem In lfis
                             Select Case LCase(Rule.SrchRule.FilterOperator)
                                 Case "contains"
-                                    If LCase(lfi.Author) Like "*" & LCase(Rule.SrchRule.FilterOperator) & "*" Then selectedLFIs.Add(lfi)
+                                    If LCase(lfi.Author) Like "*" & LCase(Rule.SrchRule.FilterCriterion) & "*" Then selectedLFIs.Add(lfi)
                                 Case "does not contain"
-                                    If Not (LCase(lfi.Author) Like "*" & LCase(Rule.SrchRule.FilterOperator) & "*") Then selectedLFIs.Add(lfi)
+                                    If Not (LCase(lfi.Author) Like "*" & LCase(Rule.SrchRule.FilterCriterion) & "*") Then selectedLFIs.Add(lfi)
                                 Case "is"
-                                    If LCase(lfi.Author) = LCase(Rule.SrchRule.FilterOperator) Then selectedLFIs.Add(lfi)
+                                    If LCase(lfi.Author) = LCase(Rule.SrchRule.FilterCriterion) Then selectedLFIs.Add(lfi)
                                 Case "is not"
-                                    If Not (LCase(lfi.Author) = LCase(Rule.SrchRule.FilterOperator)) Then selectedLFIs.Add(lfi)
+                                    If Not (LCase(lfi.Author) = LCase(Rule.SrchRule.FilterCriterion)) Then selectedLFIs.Add(lfi)
                             End Select
                         Next
                     Case "file name"
@@ -307,13 +307,13 @@ Public Class SyncFilter
                             If Not (lfi.EnclosureState = HFInterfaces.ILocalFeedItem.EnclosureStates.none) Then
                                 Select Case LCase(Rule.SrchRule.FilterOperator)
                                     Case "contains"
-                                        If LCase(lfi.EnclosureFileName) Like "*" & LCase(Rule.SrchRule.FilterOperator) & "*" Then selectedLFIs.Add(lfi)
+                                        If LCase(lfi.EnclosureFileName) Like "*" & LCase(Rule.SrchRule.FilterCriterion) & "*" Then selectedLFIs.Add(lfi)
                                     Case "does not contain"
-                                        If Not (LCase(lfi.EnclosureFileName) Like "*" & LCase(Rule.SrchRule.FilterOperator) & "*") Then selectedLFIs.Add(lfi)
+                                        If Not (LCase(lfi.EnclosureFileName) Like "*" & LCase(Rule.SrchRule.FilterCriterion) & "*") Then selectedLFIs.Add(lfi)
                                     Case "is"
-                                        If LCase(lfi.EnclosureFileName) = LCase(Rule.SrchRule.FilterOperator) Then selectedLFIs.Add(lfi)
+                                        If LCase(lfi.EnclosureFileName) = LCase(Rule.SrchRule.FilterCriterion) Then selectedLFIs.Add(lfi)
                                     Case "is not"
-                                        If Not (LCase(lfi.EnclosureFileName) = LCase(Rule.SrchRule.FilterOperator)) Then selectedLFIs.Add(lfi)
+                                        If Not (LCase(lfi.EnclosureFileName) = LCase(Rule.SrchRule.FilterCriterion)) Then selectedLFIs.Add(lfi)
                                 End Select
                             End If
                         Next
@@ -337,8 +337,8 @@ Public Class SyncFilter
                 Select Case LCase(Rule.SrchRule.FilterTypeText)
                     Case "file size"
                         For Each lfi In lfis
-                            ' Only items whose enclosure state is none are compared by size here.
-                            If lfi.EnclosureState = HFInterfaces.ILocalFeedItem.EnclosureStates.none Then
+                            ' As with file names, items whose enclosure state is none are skipped.
+                            If Not (lfi.EnclosureState = HFInterfaces.ILocalFeedItem.EnclosureStates.none) Then
                                 Select Case LCase(Rule.SrchRule.FilterOperator)
                                     Case "is smaller than"
                                         ' FilterFileSize is scaled by 1048576 (1024 × 1024), so 5
@@ -352,11 +352,11 @@ Public Class SyncFilter
                 End Select
         End Select
 
-        ' Every rule's result passes through this pass, which keeps only items whose enclosure
-        ' state is none and that are among the items passed in.
+        ' Every rule's result passes through this pass, which keeps only items that have an
+        ' enclosure (state not none) and that are among the items passed in.
         Dim outLfis As New List(Of LocalFeedItem)
         For Each lfi In selectedLFIs
-            If lfi.EnclosureState = HFInterfaces.ILocalFeedItem.EnclosureStates.none AndAlso lfis.Contains(lfi) Then outLfis.Add(lfi)
+            If lfi.EnclosureState <> HFInterfaces.ILocalFeedItem.EnclosureStates.none AndAlso lfis.Contains(lfi) Then outLfis.Add(lfi)
         Next
         Return outLfis
     End Function

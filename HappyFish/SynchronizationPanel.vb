@@ -10,10 +10,9 @@ Public Class SynchronizationPanel
     Private _selectedDevice As TSMITag
     Private _pluginTypeInstances As New List(Of HFInterfaces.IDevice)
     ''' <summary>
-    ''' Devices with a sync in progress. Entries are TSMITag references, and Contains, LastIndexOf
-    ''' and Remove compare them by reference. A check therefore finds a device only through the same
-    ''' object that was queued. Manual syncs queue _selectedDevice; automatic ones queue the tag of
-    ''' the menu item.
+    ''' Devices with a sync in progress. Manual syncs queue _selectedDevice; automatic ones queue the
+    ''' tag of the menu item. Contains, LastIndexOf and Remove compare tags by their devices row, so
+    ''' either finds the device whichever object was queued.
     ''' </summary>
     Private _devicesBeingSynched As New List(Of TSMITag)
     Private _editingSyncProfile As Boolean = False
@@ -64,6 +63,15 @@ Public Class SynchronizationPanel
             DataRow = DevicesDataRow
             DriveLetter = DriveDesignation
         End Sub
+
+        ''' <summary>Tags for the same devices row stand for the same device.</summary>
+        Public Overrides Function Equals(ByVal obj As Object) As Boolean
+            Return TypeOf obj Is TSMITag AndAlso CType(obj, TSMITag).DataRow Is DataRow
+        End Function
+
+        Public Overrides Function GetHashCode() As Integer
+            Return DataRow.GetHashCode()
+        End Function
 
     End Class
 
@@ -728,11 +736,16 @@ Public Class SynchronizationPanel
 
     ''' <summary>
     ''' Runs off the UI thread. Synchronize blocks until the plugin finishes. Invoke then hands
-    ''' completion back to the UI thread, since DeviceSyncComplete changes controls.
+    ''' completion back to the UI thread, since DeviceSyncComplete changes controls; a plugin that
+    ''' throws ends its sync there too.
     ''' </summary>
     Private Sub SynchronizeDevice(ByVal sender As Object, ByRef DeviceToSync As TSMITag, ByVal IsManual As Boolean, ByRef ftc() As HFInterfaces.ILocalFeed)
         Dim cda As New ConnectedDeviceArgs(DeviceToSync.DriveLetter, IsManual)
-        DeviceToSync.Device.Synchronize(cda, _caller._appSettings.DefaultSyncItemCount)
+        Try
+            DeviceToSync.Device.Synchronize(cda, _caller._appSettings.DefaultSyncItemCount)
+        Catch ex As Exception
+            Console.WriteLine(ex.ToString)
+        End Try
 
         'Call the refresh after synch function
         Dim dLoadFeeds As SynchronizationPanel.DeviceSyncCompleteDelegate = AddressOf Me.DeviceSyncComplete
@@ -1021,7 +1034,7 @@ Public Class SynchronizationPanel
 
     Private Sub tvContentSelected_AfterCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tvContentSelected.AfterCheck
 
-        ' Changes are ignored while the selected device is syncing, using the reference match
+        ' Changes are ignored while the selected device is syncing, using the devices-row match
         ' described at _devicesBeingSynched.
         If (_devicesBeingSynched.Count = 0) OrElse (_devicesBeingSynched.LastIndexOf(_selectedDevice) = -1) Then
             If (Not _editingSyncProfile) And (e.Action <> TreeViewAction.Unknown) Then
@@ -1430,7 +1443,7 @@ Public Class SynchronizationPanel
     ''' <summary>
     ''' The save prompt comes before ManageDeviceSynchronization, so a Yes writes the lists to the
     ''' feeds before the sync starts. Both branches do the same thing. The only case refused is the
-    ''' selected device already syncing, matched by reference.
+    ''' selected device already syncing, matched by its devices row.
     ''' </summary>
     Private Sub btnManualSync_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnManualSync.Click
         If _devicesBeingSynched.Count = 0 Then

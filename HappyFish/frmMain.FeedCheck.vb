@@ -204,6 +204,8 @@ Partial Public Class frmMain
             'There are no feeds to check
             If FeedCheckArgs.IsManualCheck Then
                 MessageBox.Show("There are no feeds to check.", "Feed check error...", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                ' Ends the check without the result window: clears the in-progress flag and the cancel label.
+                FinishFeedCheck(Threading.Thread.CurrentThread, False)
                 Exit Sub
             End If
         End If
@@ -315,8 +317,16 @@ Partial Public Class frmMain
             _feedCheckOrSubscriptionInProgress = True
             Dim ths As New CheckFeedDelegate(AddressOf CheckFeed)
             ' CheckFeed runs asynchronously on another thread. This method returns at once, and
-            ' the worker finishes through FinishFeedCheck.
-            ths.BeginInvoke(fcArgs, Nothing, Nothing)
+            ' the worker finishes through FinishFeedCheck; when CheckFeed throws, the callback
+            ' does. A canceled check has already finished in CancelFeedCheck.
+            ths.BeginInvoke(fcArgs, Sub(ar)
+                                        Try
+                                            ths.EndInvoke(ar)
+                                        Catch ex As Exception When Not TypeOf ex Is Threading.ThreadAbortException
+                                            Console.WriteLine(ex.ToString)
+                                            FinishFeedCheck(Threading.Thread.CurrentThread, fcArgs.IsManualCheck)
+                                        End Try
+                                    End Sub, Nothing)
         Else
             'Pop-up window warning the user than a Feed Check is in progress and that they
             'need to wait for it to finish before trying again.

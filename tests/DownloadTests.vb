@@ -20,6 +20,7 @@ Public Class DownloadTests
     Private ReadOnly _mp3 As Byte() = Mp3()
     Private ReadOnly _main As New frmMain
     Private _slowServe As Boolean = False
+    Private _refusedOnce As Boolean = False
 
     Public Sub New()
         Directory.CreateDirectory(_dir)
@@ -73,7 +74,21 @@ Public Class DownloadTests
                         "<item><title>Episode 1</title><guid>e1</guid><enclosure url=""" & _url & "ep1.mp3"" length=""8340"" type=""audio/mpeg""/></item>" &
                         "<item><title>Episode 2</title><guid>e2</guid><enclosure url=""" & _url & "gone.mp3"" length=""10"" type=""audio/mpeg""/></item>" &
                         "<item><title>Episode 3</title><guid>e3</guid><enclosure url=""" & _url & "chunked.mp3"" length=""0"" type=""audio/mpeg""/></item>" &
-                        "<item><title>Episode 4</title><guid>e4</guid><enclosure url=""" & _url & "cut.mp3"" length=""8340"" type=""audio/mpeg""/></item></channel></rss>")
+                        "<item><title>Episode 4</title><guid>e4</guid><enclosure url=""" & _url & "cut.mp3"" length=""8340"" type=""audio/mpeg""/></item>" &
+                        "<item><title>Episode 5</title><guid>e5</guid><enclosure url=""" & _url & "norange.mp3"" length=""8340"" type=""audio/mpeg""/></item>" &
+                        "<item><title>Episode 6</title><guid>e6</guid><enclosure url=""" & _url & "once405.mp3"" length=""8340"" type=""audio/mpeg""/></item>" &
+                        "<item><title>Episode 7</title><guid>e7</guid><enclosure url=""" & _url & "always405.mp3"" length=""8340"" type=""audio/mpeg""/></item></channel></rss>")
+                Case "/norange.mp3"
+                    ' Ignores any Range header and sends the whole file.
+                    body = _mp3
+                Case "/once405.mp3", "/always405.mp3"
+                    ' 405 for the first request of once405, and for every request of always405.
+                    body = _mp3
+                    If ctx.Request.Url.AbsolutePath = "/always405.mp3" OrElse Not _refusedOnce Then
+                        _refusedOnce = True
+                        ctx.Response.StatusCode = 405
+                        body = Text.Encoding.UTF8.GetBytes("not allowed")
+                    End If
                 Case "/cut.mp3"
                     ' Announces the whole file, sends half, then drops the connection.
                     ctx.Response.ContentLength64 = _mp3.Length
@@ -157,6 +172,9 @@ Public Class DownloadTests
         Dim onDisk As Byte() = IO.File.ReadAllBytes(file)
         Assert.Equal(_mp3, onDisk.Skip(onDisk.Length - 128 - _mp3.Length).Take(_mp3.Length).ToArray())
         Assert.Equal("TAG", Text.Encoding.ASCII.GetString(onDisk, onDisk.Length - 128, 3))
+        Using t As TagLib.File = TagLib.File.Create(file)
+            Assert.Equal(CLng(_mp3.Length), t.InvariantEndPosition - t.InvariantStartPosition)
+        End Using
     End Sub
 
     <Fact>
@@ -196,6 +214,11 @@ Public Class DownloadTests
         Download(lf, lfi, ILocalFeedItem.EnclosureStates.Complete)
 
         AssertAudioIntact(lfi.EnclosureLocalPath)
+        ' A server that ignores the range sends the whole file, which replaces the partial one.
+        lfi = ItemTitled(lf, "Episode 5")
+        File.WriteAllBytes(lf.LocalDirectory & "\norange.mp3", _mp3.Take(3000).ToArray())
+        Download(lf, lfi, ILocalFeedItem.EnclosureStates.Complete)
+        AssertAudioIntact(lfi.EnclosureLocalPath)
     End Sub
 
     <Fact>
@@ -213,6 +236,31 @@ Public Class DownloadTests
         Dim lfi As ILocalFeedItem = ItemTitled(lf, "Episode 2")
         Download(lf, lfi, ILocalFeedItem.EnclosureStates.Missing)
         Assert.Equal("Download Error: File not found.", lfi.HFComment)
+    End Sub
+
+    <Fact>
+    Public Sub RefusedMethod_IsTriedOnceMore_ThenMarkedMissing()
+        Dim lf As ILocalFeed = Subscribe()
+        Dim once As ILocalFeedItem = ItemTitled(lf, "Episode 6")
+        Download(lf, once, ILocalFeedItem.EnclosureStates.Complete)
+        Assert.Equal("Complete", Row("Episode 6"))
+        AssertAudioIntact(once.EnclosureLocalPath)
+
+        Download(lf, ItemTitled(lf, "Episode 7"), ILocalFeedItem.EnclosureStates.Missing)
+        WaitFor(Function() Row("Episode 7") = "Download Error")
+    End Sub
+
+    <Fact>
+    Public Sub SystemProxySettingWithNoProxyValue_DownloadsDirectly()
+        Dim settings As System.Configuration.ApplicationSettingsBase = CType(GetType(frmMain).Assembly.GetType("HappyFish.My.MySettings").GetProperty("Default").GetValue(Nothing), System.Configuration.ApplicationSettingsBase)
+        Dim was As Object = settings("proxyOption")
+        settings("proxyOption") = CInt(frmMain.ProxyOptions.UseIEProxySettings)
+        Try
+            Dim lf As ILocalFeed = Subscribe()
+            Download(lf, ItemTitled(lf, "Episode 1"), ILocalFeedItem.EnclosureStates.Complete)
+        Finally
+            settings("proxyOption") = was
+        End Try
     End Sub
 
     <Fact>
@@ -279,7 +327,18 @@ Public Class DownloadTests
         Dim panel As SynchronizationPanel = _main._persistentSynchronizationPanel
         Dim ddb = CType(GetType(SynchronizationPanel).GetProperty("ddbDevices", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(panel), ToolStripDropDownButton)
         Assert.Equal("E"c, CType(ddb.DropDownItems.Cast(Of ToolStripItem)().Single().Tag, SynchronizationPanel.TSMITag).DriveLetter)
-        Assert.True(CType(GetType(SynchronizationPanel).GetProperty("btnManualSync", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(panel), ToolStripButton).Enabled)
+        Dim manualSync As ToolStripButton = CType(GetType(SynchronizationPanel).GetProperty("btnManualSync", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(panel), ToolStripButton)
+        Assert.True(manualSync.Enabled)
+
+        ' While the device's automatic sync (of its menu tag) runs, a manual sync of it waits.
+        Dim syncing = CType(GetType(SynchronizationPanel).GetField("_devicesBeingSynched", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(panel), List(Of SynchronizationPanel.TSMITag))
+        syncing.Add(CType(ddb.DropDownItems(0).Tag, SynchronizationPanel.TSMITag))
+        Dim boxes As New List(Of String)
+        Using ServicesTests.StartClosingMessageBoxes(boxes)
+            manualSync.PerformClick()
+        End Using
+        Assert.Equal({"Device Being Synchronized"}, boxes.ToArray())
+        Assert.Single(syncing)
     End Sub
 
 End Class

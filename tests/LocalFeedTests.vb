@@ -72,6 +72,10 @@ Public Class LocalFeedTests
         lf.Items(0).DoSync(3) = True
         lf.Items(0).SyncDone(3) = True
         lf.ResetDeviceProfile(3)
+        ' Sync switched off for an item already copied to a device is kept.
+        lf.Items(0).DoSync(5) = True
+        lf.Items(0).SyncDone(5) = True
+        lf.Items(0).DoSync(5) = False
 
         Dim again As dsHappyFish = New HFDataSetConfiguration(file, False, False, False).HFDataSet
         Dim lf2 As New LocalFeed(again, config.taFeeds, config.taItems, config.taFeedSync, config.taItemSyncs, lf.FeedID, False)
@@ -79,6 +83,7 @@ Public Class LocalFeedTests
         Assert.Equal(ILocalFeed.SyncProfileTypes.Ignore, lf2.SyncProfileType(4))
         Assert.True(lf2.Items(0).DoSync(3))
         Assert.False(lf2.Items(0).SyncDone(3))
+        Assert.False(lf2.Items(0).DoSync(5))
         Assert.Equal(New String() {"News"}, lf2.Items(0).Categories)
         Assert.Equal("http://127.0.0.1/cat", lf2.Items(0).CategoryDomains("News"))
     End Sub
