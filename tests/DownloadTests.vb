@@ -252,7 +252,7 @@ Public Class DownloadTests
 
     <Fact>
     Public Sub SystemProxySettingWithNoProxyValue_DownloadsDirectly()
-        Dim settings As System.Configuration.ApplicationSettingsBase = CType(GetType(frmMain).Assembly.GetType("HappyFish.My.MySettings").GetProperty("Default").GetValue(Nothing), System.Configuration.ApplicationSettingsBase)
+        Dim settings As Object = StartTests.Setting(GetType(frmMain).Assembly)
         Dim was As Object = settings("proxyOption")
         settings("proxyOption") = CInt(frmMain.ProxyOptions.UseIEProxySettings)
         Try

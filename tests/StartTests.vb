@@ -11,7 +11,7 @@ Imports HappyFish
 <Collection("HappyFishDataSource settings")>
 Public Class StartTests
 
-    Private Shared Function Setting(ByVal asm As [Assembly]) As Object
+    Friend Shared Function Setting(ByVal asm As [Assembly]) As Object
         Return asm.GetType("HappyFish.My.MySettings").GetProperty("Default", BindingFlags.Public Or BindingFlags.Static).GetValue(Nothing, Nothing)
     End Function
 
