@@ -913,6 +913,9 @@ Public Class DownloadMonitorPanel
         Dim i As Integer
         Dim j As Integer
 
+        ' A completed download has nothing left to cancel and keeps its state.
+        If glvi.SubItems(3).Text = "Complete" Then Exit Sub
+
         For i = 0 To _caller._allFeeds.Count - 1
             If _caller._allFeeds(i).FeedID = CType(glvi.SubItems(3).Tag.ToString, Integer) Then
                 For j = 0 To _caller._allFeeds(i).Items.Length - 1
@@ -1031,7 +1034,7 @@ Public Class DownloadMonitorPanel
 
         Dim d As New List(Of GLItem)
 
-        ' Cancels every row, whatever its status.
+        ' Clears every row; CancelDownload leaves a completed one's state alone.
         For Each item As GLItem In glvDownloads.Items
             CancelDownload(item)
             d.Add(item)

@@ -388,7 +388,7 @@ Public Class SynchronizationPanel
                 SelectDevice(ddbDevices.DropDownItems(0))
             End If
 
-            ddbDevices.Text = _selectedDevice.Device.Name
+            ddbDevices.Text = _selectedDevice.DataRow.name
         Else
             ddbDevices.Text = "(No Device Profiles)"
             ddbDevices.Enabled = False
@@ -410,7 +410,7 @@ Public Class SynchronizationPanel
 
             SelectDevice(ddbDevices.DropDownItems(0))
 
-            ddbDevices.Text = _selectedDevice.Device.Name
+            ddbDevices.Text = _selectedDevice.DataRow.name
         Else
             ddbDevices.Text = "(No Device Profiles)"
             ddbDevices.Enabled = False
@@ -436,10 +436,6 @@ Public Class SynchronizationPanel
                 'If the device is set to autosync then start the process.
                 If tmpDevice.AutoSync Then
                     ManageDeviceSynchronization(CType(tsmi.Tag, TSMITag), False)
-                    ' Exit For stops after the first auto-sync device in menu order, so at most
-                    ' one automatic sync starts per call. Devices after it in the menu are neither
-                    ' marked connected nor synced by this call.
-                    Exit For
                 End If
             End If
         Next
@@ -689,9 +685,9 @@ Public Class SynchronizationPanel
 
                 For Each tsmi As ToolStripMenuItem In ddbDevices.DropDownItems
                     Dim tsmiTag As TSMITag = CType(tsmi.Tag, TSMITag)
-                    ' A device counts as waiting when it is single-instance or has a drive letter,
-                    ' is set to auto-sync, and is not already being synced.
-                    If tsmiTag.Device.IsSingleInstanceDevice Or (tsmiTag.DriveLetter <> Nothing) Then
+                    ' A device whose plugin is loaded counts as waiting when it is single-instance or
+                    ' has a drive letter, is set to auto-sync, and is not already being synced.
+                    If (Not tsmiTag.Device Is Nothing) AndAlso (tsmiTag.Device.IsSingleInstanceDevice Or (tsmiTag.DriveLetter <> Nothing)) Then
                         If tsmiTag.Device.AutoSync Then
                             If Not _devicesBeingSynched.Contains(tsmiTag) Then
                                 ManageDeviceSynchronization(tsmiTag, False)
@@ -797,8 +793,7 @@ Public Class SynchronizationPanel
                     'If the device is set to autosync then start the process.
                     If tmpDevice.AutoSync Then
                         ManageDeviceSynchronization(CType(tsmi.Tag, TSMITag), False)
-                        ' As in MountSingleInstanceDevices, the loop ends at the first matching
-                        ' auto-sync device.
+                        ' The loop ends at the first matching auto-sync device.
                         Exit For
                     End If
                 End If
@@ -861,7 +856,7 @@ Public Class SynchronizationPanel
             _selectedDevice = New TSMITag(CastDevice(dev.DataRow), dev.DataRow, dev.DriveLetter)
             ShowDeviceSettings()
             btnManualSync.Enabled = Not dev.DriveLetter = Nothing
-            btnOptions.Enabled = True
+            btnOptions.Enabled = Not _selectedDevice.Device Is Nothing
         Else
             _selectedDevice = Nothing
             btnManualSync.Enabled = False

@@ -266,14 +266,20 @@ Public Class DeviceTests
         Assert.Equal(New Integer() {_ds.devices(0).deviceid, _ds.devices(0).deviceid}, _parent.Finished.ToArray)
     End Sub
 
-    <Fact>
-    Public Sub ITunesDevice_CanBeSynchronizedRightAfterItIsAdded()
+    ''' <summary>The main window over this data file, with the iTunes plug-in as its one plug-in.</summary>
+    Private Function NewMain() As HappyFish.frmMain
         Dim main As New HappyFish.frmMain
         main._dsConfig = _config
         main._dsHF = _ds
         main._appSettings = New HappyFish.ApplicationSettings(_ds, _config.taAppSettings)
         main._allFeeds = _feeds
         main._plugins = {New HappyFish.PluginService.AvailablePlugin With {.AssemblyPath = GetType(iTunesDevice.Device).Assembly.Location, .ClassName = "iTunesDevice.Device"}}
+        Return main
+    End Function
+
+    <Fact>
+    Public Sub ITunesDevice_CanBeSynchronizedRightAfterItIsAdded()
+        Dim main As HappyFish.frmMain = NewMain()
         main._persistentSynchronizationPanel.Show()
         Dim bar As ToolStrip = CType(main._persistentSynchronizationPanel.Controls.Find("tsSynchronization", True)(0), ToolStrip)
         Answering(Nothing, AddressOf CType(bar.Items("ddbAddDevice"), ToolStripDropDownButton).DropDownItems(0).PerformClick)
@@ -288,6 +294,40 @@ Public Class DeviceTests
             Application.DoEvents()
         Loop
         Assert.NotNull(library.Search("Episode one", iTunesLib.ITPlaylistSearchField.ITPlaylistSearchFieldSongNames))
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub SyncPanel_ListsADeviceWithoutItsPlugin_AndMarksEverySingleInstanceDeviceConnected()
+        ' First a row whose plug-in is not loaded, then two iTunes rows, the first set to auto-sync.
+        _ds.devices.AdddevicesRow(NewDeviceRow(77, "9", "Gone Player", "0;0;0;0"))
+        Dim auto As dsHappyFish.devicesRow = NewDeviceRow(3, "3", "iTunes Library", "0;0;0;none")
+        auto.autosync = 1
+        _ds.devices.AdddevicesRow(auto)
+        _ds.devices.AdddevicesRow(NewDeviceRow(3, "4", "Second Library", "0;0;0;none"))
+        _config.taDevices.Update(_ds)
+        Dim main As HappyFish.frmMain = NewMain()
+        Dim panel As HappyFish.SynchronizationPanel = main._persistentSynchronizationPanel
+        ' The panel's message on the missing plug-in is answered.
+        Answering(Nothing, AddressOf panel.Show)
+
+        Dim bar As ToolStrip = CType(panel.Controls.Find("tsSynchronization", True)(0), ToolStrip)
+        Assert.Equal("Gone Player", bar.Items("ddbDevices").Text)
+        Assert.False(bar.Items("btnOptions").Enabled)
+        Dim marks As New List(Of Char)
+        For Each tsmi As ToolStripItem In CType(bar.Items("ddbDevices"), ToolStripDropDownButton).DropDownItems
+            marks.Add(CType(tsmi.Tag, HappyFish.SynchronizationPanel.TSMITag).DriveLetter)
+        Next
+        Assert.Equal(New Char() {Nothing, "0"c, "0"c}, marks.ToArray)
+
+        ' New material passes over the device without its plug-in.
+        panel.SyncNewMaterialToWaitingDevices(Nothing)
+        Dim syncing = CType(GetType(HappyFish.SynchronizationPanel).GetField("_devicesBeingSynched", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(panel), List(Of HappyFish.SynchronizationPanel.TSMITag))
+        Dim until As Date = Now.AddSeconds(10)
+        Do While syncing.Count > 0 AndAlso Now < until
+            Application.DoEvents()
+        Loop
+        Assert.Empty(syncing)
         main.Dispose()
     End Sub
 

@@ -265,8 +265,12 @@ Public Class DownloadTests
 
     <Fact>
     Public Sub CanceledDownload_StaysCanceled()
-        _slowServe = True
         Dim lf As ILocalFeed = Subscribe()
+        ' A completed row still in the list is not canceled with the rest.
+        Dim done As ILocalFeedItem = ItemTitled(lf, "Episode 5")
+        Download(lf, done, ILocalFeedItem.EnclosureStates.Complete)
+        Assert.Equal("Complete", Row("Episode 5"))
+        _slowServe = True
         Dim lfi As ILocalFeedItem = ItemTitled(lf, "Episode 1")
         _main._persistentDownloadMonitorPanel.DownloadEnclosures(Nothing, lf.FeedID, lfi.ItemID)
         WaitFor(Function() File.Exists(lf.LocalDirectory & "\ep1.mp3"))
@@ -279,6 +283,7 @@ Public Class DownloadTests
 
         Assert.Equal(ILocalFeedItem.EnclosureStates.Canceled, lfi.EnclosureState)
         Assert.Equal("Download Canceled", lfi.HFComment)
+        Assert.Equal(ILocalFeedItem.EnclosureStates.Complete, done.EnclosureState)
         Assert.Equal(0, Rows().Count)
     End Sub
 
